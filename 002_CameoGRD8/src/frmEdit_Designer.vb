@@ -1,0 +1,4 @@
+Partial Class frmEdit
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,61 @@
+Partial Class frmPointGrade
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtXCoor3 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtYCoor3 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtYCoor2 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtYCoor1 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtYCoor0 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtXCoor9 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtXCoor8 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtXCoor7 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtXCoor6 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtXCoor5 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtXCoor4 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtXCoor2 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtXCoor1 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtXCoor0 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblSize19 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents XtraScrollableControl3 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents XtraScrollableControl4 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optDirection1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents btnRotate As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents optDirection0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cboSizes As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents btnFind As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblChest As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btnSet As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lblCmd As System.Windows.Forms.Label
+    Friend WithEvents tvPatterns As System.Windows.Forms.TreeView
+    Friend WithEvents imgPatterns As System.Windows.Forms.ImageList
+    Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents lblScreen As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnStart As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAttach As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGrade As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSkip As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnClear As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAdd As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnUpdate As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnZoomAll As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnZoomWin As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnConstPts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMovePt As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnLabels As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDone As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+
+End Class

@@ -1,0 +1,5 @@
+Module modArticlesLearning
+
+    Friend Sub Article()
+    End Sub
+End Module

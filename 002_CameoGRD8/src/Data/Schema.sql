@@ -1,0 +1,1 @@
+-- Database schema of the grading program: one SQLite file, created by the start when it is missing.

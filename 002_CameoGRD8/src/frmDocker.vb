@@ -1,0 +1,3 @@
+Public Class frmDocker
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

@@ -1,0 +1,3 @@
+Public Class frmEditSetup
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

@@ -1,0 +1,3 @@
+Public Class frmFilter
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

@@ -1,0 +1,3 @@
+Public Class frmGridCGR
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

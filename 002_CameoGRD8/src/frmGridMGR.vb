@@ -1,0 +1,3 @@
+Public Class frmGridMGR
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

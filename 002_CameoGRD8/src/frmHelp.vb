@@ -1,0 +1,3 @@
+Public Class frmHelp
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

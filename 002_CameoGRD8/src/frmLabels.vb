@@ -1,0 +1,3 @@
+Public Class frmLabels
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

@@ -1,0 +1,3 @@
+Public Class frmPrintSettings
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

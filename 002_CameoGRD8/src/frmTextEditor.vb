@@ -1,0 +1,3 @@
+Public Class frmTextEditor
+    Inherits DevExpress.XtraEditors.XtraForm
+End Class

@@ -6,15 +6,15 @@ Option Explicit On
 ''' controls when it loads.
 ''' </summary>
 Module modControlArrays
-    Friend txtSize As New List(Of Object)
-    Friend cboColor As New List(Of Object)
-    Friend cboInc As New List(Of Object)
-    Friend lblSizeFrom As New List(Of Object)
-    Friend lblSizeTo As New List(Of Object)
-    Friend chkDarts As New List(Of Object)
-    Friend txtXCoor As New List(Of Object)
-    Friend txtYCoor As New List(Of Object)
-    Friend lblSize As New List(Of Object)
+    Friend txtSize As New List(Of TextBox)
+    Friend cboColor As New List(Of DevExpress.XtraEditors.ColorEdit)
+    Friend cboInc As New List(Of DevExpress.XtraEditors.ComboBoxEdit)
+    Friend lblSizeFrom As New List(Of TextBox)
+    Friend lblSizeTo As New List(Of TextBox)
+    Friend chkDarts As New List(Of DevExpress.XtraEditors.CheckEdit)
+    Friend txtXCoor As New List(Of TextBox)
+    Friend txtYCoor As New List(Of TextBox)
+    Friend lblSize As New List(Of TextBox)
     Friend lblCmd As Label
     Friend tvTables As TreeView
     Friend lstRules As ListBox
@@ -24,7 +24,7 @@ Module modControlArrays
     ''' <summary>
     ''' Fills lstArray with the controls named sName & 0 to sName & iLast on frm.
     ''' </summary>
-    Private Sub LoadArray(ByVal lstArray As List(Of Object), ByVal frm As Form, ByVal sName As String, ByVal iLast As Integer)
+    Private Sub LoadArray(Of T As Control)(ByVal lstArray As List(Of T), ByVal frm As Form, ByVal sName As String, ByVal iLast As Integer)
         lstArray.Clear()
         For i As Integer = 0 To iLast
             lstArray.Add(frm.Controls.Find(sName & i, True)(0))

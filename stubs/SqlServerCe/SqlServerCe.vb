@@ -43,13 +43,19 @@ End Class
 
 Public Class SqlCeCommand
     Implements IDisposable
-    Friend ReadOnly Inner As New SqliteCommand()
+    Friend ReadOnly Inner As SqliteCommand
     Private cConnection As SqlCeConnection
 
     Public Sub New()
+        Inner = New SqliteCommand()
+    End Sub
+
+    Friend Sub New(ByVal cmd As SqliteCommand)
+        Inner = cmd
     End Sub
 
     Public Sub New(ByVal sSQL As String, ByVal Conn As SqlCeConnection)
+        Me.New()
         CommandText = sSQL
         Connection = Conn
     End Sub
@@ -73,11 +79,7 @@ Public Class SqlCeCommand
         End Set
     End Property
 
-    Public ReadOnly Property Parameters As SqliteParameterCollection
-        Get
-            Return Inner.Parameters
-        End Get
-    End Property
+    Public ReadOnly Property Parameters As New SqlCeParameterCollection(Me)
 
     Public Function ExecuteNonQuery() As Integer
         Try
@@ -102,13 +104,10 @@ Public Class SqlCeDataAdapter
 
     Public Sub New(ByVal sSQL As String, ByVal Conn As SqlCeConnection)
         Inner = New SqliteDataAdapter(sSQL, Conn.Inner)
+        SelectCommand = New SqlCeCommand(Inner.SelectCommand)
     End Sub
 
-    Public ReadOnly Property SelectCommand As SqliteCommand
-        Get
-            Return Inner.SelectCommand
-        End Get
-    End Property
+    Public ReadOnly Property SelectCommand As SqlCeCommand
 
     Public Function Fill(ByVal dt As DataTable) As Integer
         Return Inner.Fill(dt)
@@ -120,6 +119,22 @@ Public Class SqlCeDataAdapter
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Inner.Dispose()
+    End Sub
+End Class
+
+Public Class SqlCeParameterCollection
+    Private ReadOnly cCommand As SqlCeCommand
+
+    Friend Sub New(ByVal cmd As SqlCeCommand)
+        cCommand = cmd
+    End Sub
+
+    Public Sub AddWithValue(ByVal sName As String, ByVal oValue As Object)
+        cCommand.Inner.Parameters.AddWithValue(sName, oValue)
+    End Sub
+
+    Public Sub Clear()
+        cCommand.Inner.Parameters.Clear()
     End Sub
 End Class
 

@@ -64,4 +64,61 @@ Friend Module TestSupport
         Cmd.ExecuteNonQuery()
         Conn.Close()
     End Sub
+
+    ''' <summary>
+    ''' Saves a size range of the current body type through the program's own record code.
+    ''' </summary>
+    Friend Sub InsertSizeRange(ByVal sName As String, ByVal sBaseSize As String, ByVal ParamArray sSizes() As String)
+        With CameoGRD8.modStructures.udtSizeRange
+            .SizeRangeName = sName
+            .BaseSizeName = sBaseSize
+            .SizeCount = sSizes.Length
+            .iBaseSize = Array.IndexOf(sSizes, sBaseSize)
+            .Sizes = sSizes
+            .Colors = sSizes.Select(Function(x, i) Drawing.Color.FromArgb(255, 40 * i, 0, 255 - 40 * i)).ToArray
+        End With
+        CameoGRD8.modSizeRangesDBRecords.SaveSizeRangeRecord()
+    End Sub
+
+    ''' <summary>
+    ''' Adds an active style of the current body type with its pieces, as the pattern-design part
+    ''' writes it.
+    ''' </summary>
+    Friend Sub InsertStyle(ByVal sStyleNum As String, ByVal sGarmentType As String, ByVal sSeason As String, ByVal sDateCreated As String, ByVal ParamArray sPieces() As String)
+        ExecuteSQL("INSERT INTO Styles (StyleNum, StyleName, sGarmentType, Season, DateCreated, StyleActive, BodyType, CGRGradeMethod, MGRGradeMethod, CGRGradingDone, MGRGradingDone) VALUES (@p0, @p0, @p1, @p2, @p3, 1, @p4, 1, 1, 0, 0)",
+                   sStyleNum, sGarmentType, sSeason, sDateCreated, CameoGRD8.modStructures.udtGlobal.BodyType)
+        For i As Integer = 0 To sPieces.Length - 1
+            ExecuteSQL("INSERT INTO Patterns (StyleNum, PieceNum, PieceName, PieceType, BodySide, NumDarts) VALUES (@p0, @p1, @p2, @p2, 0, 0)", sStyleNum, i, sPieces(i))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Adds a CGR rule table (master row and rule table with the zero rule) in the fixed layout:
+    ''' ID, Description, Rules, XY and one Size_ column per size.
+    ''' </summary>
+    Friend Sub InsertCGRTable(ByVal sTableName As String, ByVal sSizeRangeName As String, ByVal iBaseSize As Integer, ByVal iGradeUnits As Integer, ByVal ParamArray sSizes() As String)
+        Dim sColumns As String = "TableName, GradeMethod, BodyType, SizeRangeName, BaseSize, iBaseSize, SizeCount, GradeUnits"
+        Dim sValues As String = "@p0, 2, @p1, @p2, @p3, @p4, @p5, @p6"
+        Dim oValues As New List(Of Object) From {sTableName, CameoGRD8.modStructures.udtGlobal.BodyType, sSizeRangeName, sSizes(iBaseSize), iBaseSize, sSizes.Length, iGradeUnits}
+        For i As Integer = 0 To sSizes.Length - 1
+            sColumns &= ", Size" & i
+            sValues &= ", @p" & oValues.Count
+            oValues.Add(sSizes(i))
+        Next
+        ExecuteSQL("INSERT INTO RuleTables (" & sColumns & ") VALUES (" & sValues & ")", oValues.ToArray)
+        ExecuteSQL("CREATE TABLE " & sTableName & " (ID INTEGER PRIMARY KEY, Description TEXT, Rules INTEGER, XY TEXT" & String.Concat(sSizes.Select(Function(x) ", Size_" & x & " FLOAT")) & ")")
+        InsertCGRRule(sTableName, 0, "Zero", sSizes.Select(Function(x) 0.0).ToArray, sSizes.Select(Function(x) 0.0).ToArray)
+    End Sub
+
+    ''' <summary>
+    ''' Adds rule iRule (an X row and a Y row, one value per size in order) to a CGR rule table.
+    ''' </summary>
+    Friend Sub InsertCGRRule(ByVal sTableName As String, ByVal iRule As Integer, ByVal sDescription As String, ByVal dX() As Double, ByVal dY() As Double)
+        For Each sXY As String In {"X", "Y"}
+            Dim dValues() As Double = If(sXY = "X", dX, dY)
+            Dim oValues As New List(Of Object) From {sDescription, iRule, sXY}
+            oValues.AddRange(dValues.Cast(Of Object))
+            ExecuteSQL("INSERT INTO " & sTableName & " VALUES (NULL, @p0, @p1, @p2" & String.Concat(dValues.Select(Function(d, i) ", @p" & (i + 3))) & ")", oValues.ToArray)
+        Next
+    End Sub
 End Module

@@ -1,7 +1,6 @@
 ' Stand-in for the DevExpress WinForms controls (thin subclasses of WinForms controls): the
 ' DevExpress.XtraBars.BarManager. In EndInit (every designer calls it) each Bar becomes a real
 ' ToolStrip on the manager's form, with one ToolStripItem per link; clicks raise the items' events.
-Option Strict On
 Imports System.ComponentModel
 Imports System.Windows.Forms
 Imports DevExpress.XtraEditors.Repository

@@ -2,7 +2,6 @@
 ' DevExpress.Utils part. Appearance, image options and look-and-feel objects only hold the values
 ' the designers set; a control that owns one applies Font / BackColor / ForeColor to itself.
 ' Skins are rendering and do nothing here.
-Option Strict On
 Imports System.ComponentModel
 Imports System.Drawing
 

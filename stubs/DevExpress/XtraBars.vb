@@ -2,7 +2,6 @@
 ' DevExpress.XtraBars toolbar items, bars and their settings. BarManager.vb turns the bars into
 ' real ToolStrips; each item keeps the ToolStripItems made for it and updates them whenever its
 ' Caption, Enabled, Visibility, Hint, image or Checked / EditValue changes.
-Option Strict On
 Imports System.ComponentModel
 Imports System.Drawing
 Imports System.Windows.Forms

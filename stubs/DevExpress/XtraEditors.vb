@@ -1,7 +1,6 @@
 ' Stand-in for the DevExpress WinForms controls (thin subclasses of WinForms controls): the
 ' DevExpress.XtraEditors editors and containers the grading screens use. Each one is the plain
 ' WinForms control it looks like, plus the DevExpress members the designers and code set.
-Option Strict On
 Imports System.ComponentModel
 Imports System.Drawing
 Imports System.Windows.Forms

@@ -1,6 +1,5 @@
 ' Stand-in for the DevExpress WinForms controls (thin subclasses of WinForms controls): the
 ' DevExpress.XtraTab tab control, a TabControl whose pages are TabPages.
-Option Strict On
 Imports System.ComponentModel
 Imports System.Windows.Forms
 Imports DevExpress.Utils

@@ -36,6 +36,7 @@ Public Class frmGradeSetup
             cboShowSeason.Text = "All"
             udtShow.ShowGarmentType = "All"
             udtShow.ShowSeason = "All"
+            udtShow.ShowView = 0
 
             Select Case udtRuleTable.GradeMethod
                 Case enGradeMethod.MGR

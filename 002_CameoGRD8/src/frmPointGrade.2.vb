@@ -5,7 +5,7 @@ Imports CADEngine.NET
 Partial Public Class frmPointGrade
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub frmPointGrade_Load(sender As Object, e As EventArgs)
+    Private Sub frmPointGrade_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' This stays True only while the form loads. Finally clears it even when loading
             ' fails.
@@ -16,7 +16,7 @@ Partial Public Class frmPointGrade
 
             gsFormFlag = "frmPointGrade"
             gActiveCAD = CAD1
-            lblCmd = lblCmd
+            modControlArrays.lblCmd = lblCmd
             lblCmd.Text = ""
 
             ' Get the path to the pattern file.
@@ -191,7 +191,8 @@ Partial Public Class frmPointGrade
                 Select Case lKind
                     Case gCircle, gArc, gEllipse
                         ' Three points
-                        For giPointCounter = 0 To 2
+                        giPointCounter = 0
+                        For iPoint As Integer = 0 To 2
                             Call ApplyPoints()
                         Next
 
@@ -199,7 +200,8 @@ Partial Public Class frmPointGrade
                         Call GradePoints()
 
                     Case gInvisibleLine, gBoundLine, gCurve     ' Two points
-                        For giPointCounter = 0 To 1
+                        giPointCounter = 0
+                        For iPoint As Integer = 0 To 1
                             Call ApplyPoints()
                         Next
 

@@ -661,6 +661,15 @@ Namespace NET
             Invalidate()
         End Sub
 
+        ''' <summary>Turns the selected entities by angleDeg degrees (counter-clockwise) about (centerX, centerY).</summary>
+        Public Sub RotateSelected(ByVal centerX As Double, ByVal centerY As Double, ByVal angleDeg As Double)
+            For Each e As CadEntity In Selected()
+                e.Transform(-centerX, -centerY, 0)
+                e.Transform(centerX, centerY, angleDeg)
+            Next
+            Invalidate()
+        End Sub
+
         ''' <summary>Marks the selected entities erased (PurgeErased removes them).</summary>
         Public Function EraseSelected() As Boolean
             Dim list As List(Of CadEntity) = Selected()

@@ -30,6 +30,15 @@ Namespace XtraEditors
         Private Sub ApplyAppearance(ByVal a As AppearanceObject)
             a.ApplyTo(Me)
         End Sub
+
+        ''' <summary>
+        ''' A dialog disposed while shown ends as a closed one does; disposed at once, Mono's
+        ''' dialog loop would leave the other windows disabled.
+        ''' </summary>
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso Modal AndAlso Visible Then Close()
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     ''' <summary>

@@ -409,7 +409,9 @@ Public Class frmSizeRanges
             udtGlobal.BodyType = cmbBodyType.SelectedIndex
             bBodyTypeClickedFlag = True
             'Clear the textboxes
-            For iCount As Integer = 0 To udtSizeRange.SizeCount - 1
+            ReDim udtSizeRange.Sizes(20)
+            ReDim udtSizeRange.Colors(20)
+            For iCount As Integer = 0 To 19
                 txtSize.Item(iCount).Text = ""
                 txtSize.Item(iCount).Enabled = False
                 udtSizeRange.Sizes(iCount) = ""

@@ -61,8 +61,12 @@ Module modSizeRangesDBRecords
         ExecuteSizeRangeCommand("UPDATE SizeRanges SET " & sSet & " WHERE SizeRangeName = @Name AND BodyType = @BodyType")
     End Sub
 
+    ''' <summary>
+    ''' Removes the range named in udtSizeRange from the current body type and from frmSizeRanges' list.
+    ''' </summary>
     Friend Sub DeleteSizeRange()
         ExecuteSizeRangeCommand("DELETE FROM SizeRanges WHERE SizeRangeName = @Name AND BodyType = @BodyType")
+        LoadSizeRangesListBox()
     End Sub
 
     ''' <summary>

@@ -113,6 +113,7 @@ Public Class SizeRangeTests
             AnswerNextDialog("Yes")
             frm.btnDelete.PerformClick()
             Assert.Equal("", frm.txtSizeRangeName.Text)
+            Assert.DoesNotContain("Girls", ListedRanges(frm))
             frm.cmbBodyType.SelectedIndex = 0
             frm.cmbBodyType.SelectedIndex = 2
             Assert.DoesNotContain("Girls", ListedRanges(frm))

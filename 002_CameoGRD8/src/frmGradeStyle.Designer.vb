@@ -23,11 +23,6 @@ Partial Class frmGradeStyle
         Me.btnGrade = New DevExpress.XtraBars.BarButtonItem()
         Me.btnShowRules = New DevExpress.XtraBars.BarButtonItem()
         Me.btnHideRules = New DevExpress.XtraBars.BarButtonItem()
-        Me.mnuTextHeight = New DevExpress.XtraBars.BarSubItem()
-        Me.btnHeight0 = New DevExpress.XtraBars.BarButtonItem()
-        Me.btnHeight1 = New DevExpress.XtraBars.BarButtonItem()
-        Me.btnHeight2 = New DevExpress.XtraBars.BarButtonItem()
-        Me.btnHeight3 = New DevExpress.XtraBars.BarButtonItem()
         Me.btnZoomAll = New DevExpress.XtraBars.BarButtonItem()
         Me.btnSave = New DevExpress.XtraBars.BarButtonItem()
         Me.btnHelp = New DevExpress.XtraBars.BarButtonItem()
@@ -40,9 +35,15 @@ Partial Class frmGradeStyle
         Me.lblMeasure = New DevExpress.XtraBars.BarStaticItem()
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
         Me.CAD1 = New CADEngine.NET.CADControl()
+        Me.pnlRules = New DevExpress.XtraEditors.PanelControl()
         Me.lstRules = New System.Windows.Forms.ListBox()
+        Me.cboTextHeight = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.lblTextHeight = New System.Windows.Forms.Label()
         CType(Me.barTools, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BarStatus, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.pnlRules, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnlRules.SuspendLayout()
+        CType(Me.cboTextHeight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'barTools
@@ -50,8 +51,8 @@ Partial Class frmGradeStyle
         Me.barTools.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.Bar1})
         Me.barTools.DockControls.Add(Me.BarDockControl1)
         Me.barTools.Form = Me
-        Me.barTools.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.lblScreen, Me.btnGrade, Me.btnShowRules, Me.btnHideRules, Me.mnuTextHeight, Me.btnHeight0, Me.btnHeight1, Me.btnHeight2, Me.btnHeight3, Me.btnZoomAll, Me.btnSave, Me.btnHelp, Me.btnDone})
-        Me.barTools.MaxItemId = 13
+        Me.barTools.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.lblScreen, Me.btnGrade, Me.btnShowRules, Me.btnHideRules, Me.btnZoomAll, Me.btnSave, Me.btnHelp, Me.btnDone})
+        Me.barTools.MaxItemId = 8
         '
         'Bar1
         '
@@ -59,7 +60,7 @@ Partial Class frmGradeStyle
         Me.Bar1.DockCol = 0
         Me.Bar1.DockRow = 0
         Me.Bar1.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
-        Me.Bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.lblScreen), New DevExpress.XtraBars.LinkPersistInfo(Me.btnGrade, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnShowRules, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnHideRules), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuTextHeight), New DevExpress.XtraBars.LinkPersistInfo(Me.btnZoomAll, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSave, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnHelp), New DevExpress.XtraBars.LinkPersistInfo(Me.btnDone, True)})
+        Me.Bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.lblScreen), New DevExpress.XtraBars.LinkPersistInfo(Me.btnGrade, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnShowRules, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnHideRules), New DevExpress.XtraBars.LinkPersistInfo(Me.btnZoomAll, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSave, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnHelp), New DevExpress.XtraBars.LinkPersistInfo(Me.btnDone, True)})
         Me.Bar1.OptionsBar.AllowQuickCustomization = False
         Me.Bar1.OptionsBar.DrawDragBorder = False
         Me.Bar1.OptionsBar.UseWholeRow = True
@@ -92,46 +93,10 @@ Partial Class frmGradeStyle
         Me.btnHideRules.Id = 3
         Me.btnHideRules.Name = "btnHideRules"
         '
-        'mnuTextHeight
-        '
-        Me.mnuTextHeight.Caption = "Text Height"
-        Me.mnuTextHeight.Hint = "Text height of the rule labels"
-        Me.mnuTextHeight.Id = 4
-        Me.mnuTextHeight.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnHeight0), New DevExpress.XtraBars.LinkPersistInfo(Me.btnHeight1), New DevExpress.XtraBars.LinkPersistInfo(Me.btnHeight2), New DevExpress.XtraBars.LinkPersistInfo(Me.btnHeight3)})
-        Me.mnuTextHeight.Name = "mnuTextHeight"
-        '
-        'btnHeight0
-        '
-        Me.btnHeight0.Caption = "0.125"
-        Me.btnHeight0.Id = 5
-        Me.btnHeight0.Name = "btnHeight0"
-        Me.btnHeight0.Tag = "0.125"
-        '
-        'btnHeight1
-        '
-        Me.btnHeight1.Caption = "0.25"
-        Me.btnHeight1.Id = 6
-        Me.btnHeight1.Name = "btnHeight1"
-        Me.btnHeight1.Tag = "0.25"
-        '
-        'btnHeight2
-        '
-        Me.btnHeight2.Caption = "0.5"
-        Me.btnHeight2.Id = 7
-        Me.btnHeight2.Name = "btnHeight2"
-        Me.btnHeight2.Tag = "0.5"
-        '
-        'btnHeight3
-        '
-        Me.btnHeight3.Caption = "1.0"
-        Me.btnHeight3.Id = 8
-        Me.btnHeight3.Name = "btnHeight3"
-        Me.btnHeight3.Tag = "1.0"
-        '
         'btnZoomAll
         '
         Me.btnZoomAll.Caption = "Zoom All"
-        Me.btnZoomAll.Id = 9
+        Me.btnZoomAll.Id = 4
         Me.btnZoomAll.Name = "btnZoomAll"
         Me.btnZoomAll.ShortcutKeyDisplayString = "ZA"
         '
@@ -139,20 +104,20 @@ Partial Class frmGradeStyle
         '
         Me.btnSave.Caption = "Save"
         Me.btnSave.Hint = "Save the graded nest"
-        Me.btnSave.Id = 10
+        Me.btnSave.Id = 5
         Me.btnSave.Name = "btnSave"
         '
         'btnHelp
         '
         Me.btnHelp.Caption = "Help"
-        Me.btnHelp.Id = 11
+        Me.btnHelp.Id = 6
         Me.btnHelp.Name = "btnHelp"
         '
         'btnDone
         '
         Me.btnDone.Caption = "Done"
         Me.btnDone.Hint = "Back to the welcome screen"
-        Me.btnDone.Id = 12
+        Me.btnDone.Id = 7
         Me.btnDone.Name = "btnDone"
         '
         'BarDockControl1
@@ -212,14 +177,40 @@ Partial Class frmGradeStyle
         Me.CAD1.Name = "CAD1"
         Me.CAD1.TabIndex = 0
         '
+        'pnlRules
+        '
+        Me.pnlRules.Controls.Add(Me.lstRules)
+        Me.pnlRules.Controls.Add(Me.cboTextHeight)
+        Me.pnlRules.Controls.Add(Me.lblTextHeight)
+        Me.pnlRules.Dock = System.Windows.Forms.DockStyle.Right
+        Me.pnlRules.Name = "pnlRules"
+        Me.pnlRules.Size = New System.Drawing.Size(240, 500)
+        Me.pnlRules.TabIndex = 1
+        '
         'lstRules
         '
-        Me.lstRules.Dock = System.Windows.Forms.DockStyle.Right
+        Me.lstRules.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lstRules.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.lstRules.IntegralHeight = False
         Me.lstRules.Name = "lstRules"
-        Me.lstRules.Size = New System.Drawing.Size(240, 500)
-        Me.lstRules.TabIndex = 1
+        Me.lstRules.TabIndex = 2
+        '
+        'cboTextHeight
+        '
+        Me.cboTextHeight.Dock = System.Windows.Forms.DockStyle.Top
+        Me.cboTextHeight.Name = "cboTextHeight"
+        Me.cboTextHeight.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboTextHeight.Properties.Items.AddRange(New Object() {"0.125", "0.25", "0.5", "1.0"})
+        Me.cboTextHeight.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cboTextHeight.TabIndex = 1
+        '
+        'lblTextHeight
+        '
+        Me.lblTextHeight.Dock = System.Windows.Forms.DockStyle.Top
+        Me.lblTextHeight.Name = "lblTextHeight"
+        Me.lblTextHeight.Size = New System.Drawing.Size(240, 20)
+        Me.lblTextHeight.Text = "Rule Text Height:"
+        Me.lblTextHeight.TabIndex = 0
         '
         'frmGradeStyle
         '
@@ -227,7 +218,7 @@ Partial Class frmGradeStyle
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 600)
         Me.Controls.Add(Me.CAD1)
-        Me.Controls.Add(Me.lstRules)
+        Me.Controls.Add(Me.pnlRules)
         Me.Controls.Add(Me.barDockControlBottom)
         Me.Controls.Add(Me.BarDockControl1)
         Me.Name = "frmGradeStyle"
@@ -235,6 +226,9 @@ Partial Class frmGradeStyle
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         CType(Me.barTools, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BarStatus, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.pnlRules, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnlRules.ResumeLayout(False)
+        CType(Me.cboTextHeight.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
@@ -245,11 +239,6 @@ Partial Class frmGradeStyle
     Friend WithEvents btnGrade As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnShowRules As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnHideRules As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents mnuTextHeight As DevExpress.XtraBars.BarSubItem
-    Friend WithEvents btnHeight0 As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents btnHeight1 As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents btnHeight2 As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents btnHeight3 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnZoomAll As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnSave As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnHelp As DevExpress.XtraBars.BarButtonItem
@@ -262,5 +251,8 @@ Partial Class frmGradeStyle
     Friend WithEvents lblMeasure As DevExpress.XtraBars.BarStaticItem
     Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
     Friend WithEvents CAD1 As CADEngine.NET.CADControl
+    Friend WithEvents pnlRules As DevExpress.XtraEditors.PanelControl
     Friend WithEvents lstRules As System.Windows.Forms.ListBox
+    Friend WithEvents cboTextHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lblTextHeight As System.Windows.Forms.Label
 End Class

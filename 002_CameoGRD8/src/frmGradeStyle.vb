@@ -90,8 +90,8 @@ Public Class frmGradeStyle
         gActiveCAD.RedrawTool()
     End Sub
 
-    Private Sub btnHeight_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnHeight0.ItemClick, btnHeight1.ItemClick, btnHeight2.ItemClick, btnHeight3.ItemClick
-        Dim dTextHeight As Double = Val(e.Item.Tag)
+    Private Sub cboTextHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboTextHeight.SelectedIndexChanged
+        Dim dTextHeight As Double = Val(cboTextHeight.Text)
         ' Labels shown later take the same height.
         gActiveCAD.SetTextHeight(-1, dTextHeight)
         Call ChangeRuleTextHeight(dTextHeight)

@@ -484,7 +484,8 @@ Module modGradeCGRStyles
                 Do While Temp
                     Index = gActiveCAD.GetXData(HandleIndex, 0)
                     Index = Mid(Index, 1, 2)
-                    If Index = PieceNumber + 10 Then
+                    ' Graded copies (a size layer in XData slot 4) carry no rule numbers.
+                    If Index = PieceNumber + 10 And gActiveCAD.GetXData(HandleIndex, 4) < 50 Then
                         Kind = gActiveCAD.GetKind(HandleIndex)
                         Select Case Kind
                             ' Lines and circles have two rule points, arcs three, points and

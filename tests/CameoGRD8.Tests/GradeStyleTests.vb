@@ -117,12 +117,12 @@ Public Class GradeStyleTests
         Assert.Equal(8, Entities(cad).Count)
         Assert.False(frm.btnGrade.Enabled)
 
-        ' Show Rules labels the base points on layer 47 with their rule numbers; a text height
-        ' choice resizes the labels; Hide Rules erases them.
+        ' Show Rules labels the base points (not the graded copies) on layer 47 with their rule
+        ' numbers; a text height choice resizes the labels; Hide Rules erases them.
         frm.btnShowRules.PerformClick()
         Dim lLabels As List(Of Long) = Entities(cad).Where(Function(h) cad.GetLayer(h) = 47).ToList
-        Assert.Equal({"1", "1", "2", "2", "3"}, lLabels.Select(Function(h) cad.GetTextString(h)).Where(Function(s) s <> "0").OrderBy(Function(s) s).ToArray)
-        frm.btnHeight2.PerformClick()
+        Assert.Equal({"1", "1", "2", "2", "3"}, lLabels.Select(Function(h) cad.GetTextString(h)).OrderBy(Function(s) s).ToArray)
+        frm.cboTextHeight.SelectedIndex = 2
         Assert.All(lLabels, Sub(h) Assert.Equal(0.5, cad.GetTextHeight(h)))
         frm.btnHideRules.PerformClick()
         Assert.False(cad.GetLayerHasData(47))

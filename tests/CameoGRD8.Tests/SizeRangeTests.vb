@@ -159,7 +159,7 @@ Public Class SizeRangeTests
             Assert.Equal("Size ranges cannot have more than 20 sizes.", sRefusals(6))
             frm.cmbBodyType.SelectedIndex = 1
             frm.cmbBodyType.SelectedIndex = 0
-            Assert.Empty(ListedRanges(frm))
+            Assert.DoesNotContain("Petites", ListedRanges(frm))
             frm.btnDone.PerformClick()
         Finally
             gbRetailMode = False

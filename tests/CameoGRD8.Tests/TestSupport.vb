@@ -28,6 +28,20 @@ Friend Module TestSupport
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", "Schema.sql"), Path.Combine(sDataFolder, "Data", "Schema.sql"))
         CameoGRD8.modStart.StartSettings(sDataFolder)
         CameoGRD8.modLicense.StartProgram()
+        tmrWatchdog.Start()
+    End Sub
+
+    Private WithEvents tmrWatchdog As New Timer With {.Interval = 5000}
+    Private frmSeen As Form
+
+    ''' <summary>
+    ''' Closes a dialog that no test answers (an error message, say), so the run fails instead of
+    ''' hanging.
+    ''' </summary>
+    Private Sub tmrWatchdog_Tick(sender As Object, e As EventArgs) Handles tmrWatchdog.Tick
+        Dim frmDialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
+        If frmDialog IsNot Nothing AndAlso frmDialog Is frmSeen Then frmDialog.Close()
+        frmSeen = frmDialog
     End Sub
 
     ''' <summary>

@@ -22,12 +22,13 @@ Module modControlArrays
     Friend cboPGRRules As DevExpress.XtraEditors.ComboBoxEdit
 
     ''' <summary>
-    ''' Fills lstArray with the controls named sName & 0 to sName & iLast on frm.
+    ''' Fills lstArray with the controls named sName & 0 to sName & iLast on frm (Nothing where the
+    ''' form has no such control).
     ''' </summary>
     Private Sub LoadArray(Of T As Control)(ByVal lstArray As List(Of T), ByVal frm As Form, ByVal sName As String, ByVal iLast As Integer)
         lstArray.Clear()
         For i As Integer = 0 To iLast
-            lstArray.Add(frm.Controls.Find(sName & i, True)(0))
+            lstArray.Add(frm.Controls.Find(sName & i, True).FirstOrDefault)
         Next
     End Sub
 
@@ -47,7 +48,8 @@ Module modControlArrays
 
     Friend Sub LoadCreateMGRTableControlArrays()
         LoadArray(txtSize, frmCreateMGRTable, "txtSize", 19)
-        LoadArray(cboInc, frmCreateMGRTable, "cboInc", 18)
+        ' LoadMGRIncrements clears cboInc(0) to cboInc(19), skipping the missing cboInc19.
+        LoadArray(cboInc, frmCreateMGRTable, "cboInc", 19)
         LoadArray(lblSizeFrom, frmCreateMGRTable, "lblSizeFrom", 18)
         LoadArray(lblSizeTo, frmCreateMGRTable, "lblSizeTo", 18)
         tvTables = frmCreateMGRTable.tvTables

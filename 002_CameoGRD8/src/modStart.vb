@@ -30,6 +30,7 @@ Module modStart
                 .RoundUnits = 3
                 .BodyType = 0
             End With
+            gbCommaSep = (Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator = ",")
             If Not File.Exists(sDataFile) Then
                 Directory.CreateDirectory(Path.GetDirectoryName(sDataFile))
                 Dim Conn As New System.Data.SqlServerCe.SqlCeConnection(gsGradingData)

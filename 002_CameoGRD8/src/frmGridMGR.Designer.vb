@@ -85,6 +85,7 @@ Partial Class frmGridMGR
         '
         Me.grdSizes.AllowUserToAddRows = False
         Me.grdSizes.AllowUserToDeleteRows = False
+        Me.grdSizes.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.grdSizes.Dock = System.Windows.Forms.DockStyle.Fill
         Me.grdSizes.Font = New System.Drawing.Font("Verdana", 10.0!)
         Me.grdSizes.Name = "grdSizes"

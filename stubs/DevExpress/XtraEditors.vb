@@ -30,6 +30,15 @@ Namespace XtraEditors
         Private Sub ApplyAppearance(ByVal a As AppearanceObject)
             a.ApplyTo(Me)
         End Sub
+
+        ''' <summary>
+        ''' A dialog that disposes itself while shown modally is closed first, so its modal loop
+        ''' ends and enables the other forms again (Mono leaves them disabled otherwise).
+        ''' </summary>
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso Modal AndAlso Visible Then Close()
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     ''' <summary>

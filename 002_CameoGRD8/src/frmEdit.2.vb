@@ -16,7 +16,7 @@ Partial Public Class frmEdit
             Me.LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
             Call Me.BarAndDockingController1.LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
             gActiveCAD = Me.CAD1
-            lblCmd = Me.lblCmd
+            modControlArrays.lblCmd = Me.lblCmd
             With lblCmd
                 .Text = ""
             End With

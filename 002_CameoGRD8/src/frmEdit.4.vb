@@ -105,7 +105,7 @@ UngroupNow:
                     ' Zoom to everything in the drawing.
                     bReturn = gActiveCAD.SelectAll()
                     Call gActiveCAD.ZoomSelectedTool()
-                    Call GetCurrentZoomBP(uMinBP, uMaxBP)
+                    Call GetCurrentZoomBP(uMaxBP, uMinBP)
                     'Move 1 to the right
                     uMaxBP.X += 1
 

@@ -21,9 +21,11 @@ Module modStyleRecords
     End Function
 
     ''' <summary>
-    ''' Copies the columns of Dr into the fields of the same name of a record.
+    ''' Copies the columns of Dr into the fields of the same name of a record. The record is passed
+    ''' as ValueType so that its one box is filled (Visual Basic copies a boxed structure passed on
+    ''' as Object).
     ''' </summary>
-    Friend Function RowToRecord(ByVal Dr As DataRow, ByVal oRecord As Object) As Object
+    Friend Function RowToRecord(ByVal Dr As DataRow, ByVal oRecord As ValueType) As Object
         For Each fField As Reflection.FieldInfo In oRecord.GetType.GetFields
             If Dr.Table.Columns.Contains(fField.Name) AndAlso Not DBNull.Value.Equals(Dr(fField.Name)) Then
                 fField.SetValue(oRecord, Convert.ChangeType(Dr(fField.Name), fField.FieldType))

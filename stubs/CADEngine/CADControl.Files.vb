@@ -9,7 +9,7 @@
 '   SYMBOL <name> <do-not-explode 0/1> <entity count>    (followed by that many ENTITY lines)
 '   ENTITY <handle> <kind> <layer> <ARGB colour> <line type> <line width> <selected 0/1>
 '          <symbol name> <symbol angle> <text> <text height> <text angle> <font> <justification>
-'          <xdata 0> ... <xdata 9> <point count> <x> <y> ...
+'          <xdata 0> ... <xdata 9> <point count> <x> <y> ... <symbol mirrored 0/1>
 Imports System.Collections.Generic
 Imports System.Drawing
 Imports System.Globalization
@@ -68,6 +68,7 @@ Namespace NET
                 f.Add(Num(p.X))
                 f.Add(Num(p.Y))
             Next
+            f.Add(Flag(e.SymMirror))
             Return String.Join(vbTab, f)
         End Function
 
@@ -87,6 +88,7 @@ Namespace NET
             For i As Integer = 0 To n - 1
                 e.Points.Add(New PtD(Double.Parse(f(26 + 2 * i), Inv), Double.Parse(f(27 + 2 * i), Inv)))
             Next
+            If f.Length > 26 + 2 * n Then e.SymMirror = (f(26 + 2 * n) = "1")
             Return e
         End Function
 

@@ -16,6 +16,8 @@ Namespace NET
         Private mMouseWorld As PtD
         Private mLastClick As PtD
         Private mHasLastClick As Boolean
+        ' Clicks taken so far by the line tool (2 make a line) or the arc tool (3 make an arc).
+        Private ReadOnly mToolClicks As New List(Of PtD)
         Private mDelayTimer As Timer
 
 #Region "Zoom"
@@ -259,6 +261,10 @@ Namespace NET
                 RaiseEvent UserToolLButtonDown(mLastClick.X, mLastClick.Y)
                 Return
             End If
+            If mToolId = ToolLine OrElse mToolId = ToolArc Then
+                ToolClick(Snap(world))
+                Return
+            End If
             Dim hit As CadEntity = Pick(world)
             If hit IsNot Nothing Then
                 If Not mAddToSelection Then
@@ -274,6 +280,26 @@ Namespace NET
                 DeSelectAll()
                 RaiseEvent DeSelectAllEvent()
             End If
+        End Sub
+
+        ''' <summary>
+        ''' A click of the line or arc tool: the last click draws the entity with the current
+        ''' settings, ends the tool and raises ToolComplete.
+        ''' </summary>
+        Private Sub ToolClick(ByVal p As PtD)
+            mToolClicks.Add(p)
+            Dim added As Long = -1
+            If mToolId = ToolLine AndAlso mToolClicks.Count = 2 Then
+                added = AddLine(mToolClicks(0).X, mToolClicks(0).Y, p.X, p.Y)
+            ElseIf mToolId = ToolArc AndAlso mToolClicks.Count = 3 Then
+                added = AddArc3Points(mToolClicks(0).X, mToolClicks(0).Y, mToolClicks(1).X, mToolClicks(1).Y, p.X, p.Y)
+            End If
+            If added = -1 Then Return
+            mToolClicks.Clear()
+            If added = 0 Then Return
+            Dim id As Integer = mToolId
+            mToolId = 0
+            RaiseEvent ToolComplete(id)
         End Sub
 
         ''' <summary>

@@ -159,11 +159,17 @@ Namespace NET
             Dim d As CadSymbolDef = FindDef(e.SymbolName)
             If d Is Nothing OrElse depth > 16 Then Return result
             For Each child As CadEntity In d.Entities
-                Dim c As CadEntity = child.Clone()
-                c.Transform(e.Points(0).X, e.Points(0).Y, e.SymAngle)
-                result.AddRange(WorldPrimitives(c, depth + 1))
+                result.AddRange(WorldPrimitives(Placed(child, e), depth + 1))
             Next
             Return result
+        End Function
+
+        ''' <summary>A copy of a definition's entity placed by a symbol instance.</summary>
+        Private Shared Function Placed(ByVal child As CadEntity, ByVal inst As CadEntity) As CadEntity
+            Dim c As CadEntity = child.Clone()
+            If inst.SymMirror Then c.Mirror(0, 0, 1, 0)
+            c.Transform(inst.Points(0).X, inst.Points(0).Y, inst.SymAngle)
+            Return c
         End Function
 
         Private Function Extents(ByVal list As IEnumerable(Of CadEntity), ByRef minP As PtD, ByRef maxP As PtD) As Boolean
@@ -473,6 +479,14 @@ Namespace NET
             Return If(e Is Nothing, "", e.Text)
         End Function
 
+        Public Function SetTextString(ByVal handle As Long, ByVal text As String) As Boolean
+            Dim e As CadEntity = Find(handle)
+            If e Is Nothing OrElse e.Kind <> 7 Then Return False
+            e.Text = If(text, "")
+            Invalidate()
+            Return True
+        End Function
+
         Public Function SetTextAngle(ByVal handle As Long, ByVal angle As Double) As Boolean
             If handle = -1 Then
                 mCurTextAngle = angle
@@ -661,6 +675,50 @@ Namespace NET
             Invalidate()
         End Sub
 
+        ''' <summary>
+        ''' Adds a copy of each selected entity moved by (dx, dy), with its XData; the copies become
+        ''' the selection. Returns how many were copied.
+        ''' </summary>
+        Public Function CopySelected(ByVal dx As Double, ByVal dy As Double) As Integer
+            Dim list As List(Of CadEntity) = Selected()
+            For Each e As CadEntity In list
+                Dim c As CadEntity = e.Clone()
+                c.Handle = mNextHandle
+                mNextHandle += 1
+                c.Transform(dx, dy, 0)
+                e.Selected = False
+                Append(c)
+            Next
+            Return list.Count
+        End Function
+
+        ''' <summary>Mirrors the selected entities about the line through (x1,y1) and (x2,y2).</summary>
+        Public Sub MirrorSelected(ByVal x1 As Double, ByVal y1 As Double, ByVal x2 As Double, ByVal y2 As Double)
+            For Each e As CadEntity In Selected()
+                e.Mirror(x1, y1, x2, y2)
+            Next
+            Invalidate()
+        End Sub
+
+        ''' <summary>Scales the selected entities by (sx, sy) about (x, y).</summary>
+        Public Sub ScaleSelected(ByVal x As Double, ByVal y As Double, ByVal sx As Double, ByVal sy As Double)
+            For Each e As CadEntity In Selected()
+                e.Scale(x, y, sx, sy)
+            Next
+            Invalidate()
+        End Sub
+
+        ''' <summary>Turns the selected entities by angleDeg (counter-clockwise) about (x, y).</summary>
+        Public Sub RotateSelected(ByVal x As Double, ByVal y As Double, ByVal angleDeg As Double)
+            Dim a As Double = angleDeg * Math.PI / 180.0
+            Dim dx As Double = x - (x * Math.Cos(a) - y * Math.Sin(a))
+            Dim dy As Double = y - (x * Math.Sin(a) + y * Math.Cos(a))
+            For Each e As CadEntity In Selected()
+                e.Transform(dx, dy, angleDeg)
+            Next
+            Invalidate()
+        End Sub
+
         ''' <summary>Marks the selected entities erased (PurgeErased removes them).</summary>
         Public Function EraseSelected() As Boolean
             Dim list As List(Of CadEntity) = Selected()
@@ -752,8 +810,7 @@ Namespace NET
                 Dim d As CadSymbolDef = FindDef(inst.SymbolName)
                 If d Is Nothing OrElse d.DoNotExplode Then Continue For
                 For Each child As CadEntity In d.Entities
-                    Dim c As CadEntity = child.Clone()
-                    c.Transform(inst.Points(0).X, inst.Points(0).Y, inst.SymAngle)
+                    Dim c As CadEntity = Placed(child, inst)
                     c.Handle = mNextHandle
                     mNextHandle += 1
                     c.Selected = True
@@ -816,6 +873,7 @@ Namespace NET
         Private Sub StartTool(ByVal id As Integer)
             mToolId = id
             mUserTool = 0
+            mToolClicks.Clear()
         End Sub
 
         Public Function GetCurrentToolId() As Integer

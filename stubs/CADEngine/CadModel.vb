@@ -37,6 +37,9 @@ Namespace NET
         Public XData As String() = New String(9) {"", "", "", "", "", "", "", "", "", ""}
         Public SymbolName As String = ""
         Public SymAngle As Double
+        ''' <summary>A symbol instance drawn mirrored: its definition is mirrored about its own X axis
+        ''' before it is turned by SymAngle.</summary>
+        Public SymMirror As Boolean
         Public Selected As Boolean
         Public Erased As Boolean
 
@@ -60,6 +63,35 @@ Namespace NET
                 If Kind = 7 Then TextAngle += angleDeg
                 If Kind = 14 Then SymAngle += angleDeg
             End If
+        End Sub
+
+        ''' <summary>
+        ''' Mirrors about the line through (x1,y1) and (x2,y2). Text stays readable (only its point
+        ''' moves); a symbol instance is mirrored through SymMirror and its angle.
+        ''' </summary>
+        Public Sub Mirror(ByVal x1 As Double, ByVal y1 As Double, ByVal x2 As Double, ByVal y2 As Double)
+            Dim dx As Double = x2 - x1, dy As Double = y2 - y1
+            Dim l2 As Double = dx * dx + dy * dy
+            If l2 = 0 Then Return
+            For i As Integer = 0 To Points.Count - 1
+                Dim p As PtD = Points(i)
+                Dim t As Double = ((p.X - x1) * dx + (p.Y - y1) * dy) / l2
+                Points(i) = New PtD(2 * (x1 + t * dx) - p.X, 2 * (y1 + t * dy) - p.Y)
+            Next
+            If Kind = 14 Then
+                SymAngle = 2 * Math.Atan2(dy, dx) * 180.0 / Math.PI - SymAngle
+                SymMirror = Not SymMirror
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' Scales by (sx, sy) about (x, y). Text and symbol instances keep their size; only their
+        ''' point moves.
+        ''' </summary>
+        Public Sub Scale(ByVal x As Double, ByVal y As Double, ByVal sx As Double, ByVal sy As Double)
+            For i As Integer = 0 To Points.Count - 1
+                Points(i) = New PtD(x + (Points(i).X - x) * sx, y + (Points(i).Y - y) * sy)
+            Next
         End Sub
     End Class
 

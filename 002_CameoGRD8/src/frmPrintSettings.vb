@@ -50,6 +50,8 @@ Public Class frmPrintSettings
             End With
             EraseStyleText()
             AddStyleText()
+            ' The style text stands above the pieces, outside the view of the nest alone.
+            gActiveCAD.ZoomAllTool()
             gActiveCAD.RedrawTool()
             Me.Close()
         Catch ex As Exception

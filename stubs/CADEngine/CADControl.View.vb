@@ -1,6 +1,6 @@
 ' Plain stand-in for the CAD engine control (CADEngine.NET.CADControl). This part: the view
 ' rectangle and the zoom calls, painting the drawing scaled to fit, and mouse and keyboard input
-' (picking, user-tool clicks, the key events).
+' (picking, user-tool clicks, the clicks of the line and arc tools, the key events).
 Imports System.Collections.Generic
 Imports System.Drawing
 Imports System.Drawing.Drawing2D

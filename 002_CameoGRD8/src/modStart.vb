@@ -31,6 +31,7 @@ Module modStart
                 .BodyType = 0
             End With
             gbCommaSep = (Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator = ",")
+            KillTempFiles()
             If Not File.Exists(sDataFile) Then
                 Directory.CreateDirectory(Path.GetDirectoryName(sDataFile))
                 Dim Conn As New System.Data.SqlServerCe.SqlCeConnection(gsGradingData)

@@ -84,6 +84,7 @@ Partial Public Class frmCreateCGRTable
             End If
 
             udtRuleTable.TableName = Trim(txtTableName.Text)
+            udtRuleTable.Notes = txtNotes.Text
 
             ' A table type is required only when giRuleTableType is 1.
             If giRuleTableType = 1 And udtRuleTable.TableType = "" Then

@@ -1,3 +1,66 @@
+Imports System.Data.SqlServerCe
+
+''' <summary>
+''' The rules of the grade rule table in udtRuleTable, one row per X or Y row of a rule, one
+''' column per size.
+''' </summary>
 Public Class frmGridCGR
-    Inherits DevExpress.XtraEditors.XtraForm
+    Private da As SqlCeDataAdapter
+    Private cb As SqlCeCommandBuilder
+    Private dtRules As New DataTable
+    Private sMsg As String = ""
+    Private iResponse As Integer = 0
+
+    Private Sub frmGridCGR_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+            LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+            gsFormFlag = "frmGridCGR"
+            lblScreen.Caption = "Grade Rules: " & udtRuleTable.TableName
+
+            da = New SqlCeDataAdapter("SELECT * FROM " & udtRuleTable.TableName & " ORDER BY ID", New SqlCeConnection(gsGradingData))
+            cb = New SqlCeCommandBuilder(da)
+            da.Fill(dtRules)
+            grdRules.DataSource = dtRules
+
+            For Each col As DataGridViewColumn In grdRules.Columns
+                If col.Name.StartsWith("Size_") Then col.HeaderText = col.Name.Substring(5)
+            Next
+            grdRules.Columns("ID").Visible = False
+            grdRules.Columns("Rules").HeaderText = "Rule"
+            grdRules.Columns("Rules").DisplayIndex = 0
+            grdRules.Columns("XY").HeaderText = "X/Y"
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    Private Sub btnSave_ItemClick(sender As Object, e As EventArgs) Handles btnSave.ItemClick
+        If gbRetailMode = False Or udtModules.GRD = False Then
+            sMsg = "This program is running in evaluation mode.  This feature has been disabled."
+            iResponse = CustomBox(sMsg, 1)
+            Exit Sub
+        End If
+
+        Try
+            grdRules.EndEdit()
+            da.Update(dtRules)
+            sMsg = "Grade rule table " & udtRuleTable.TableName & " has been saved."
+            iResponse = CustomBox(sMsg, 1)
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    Private Sub btnBack_ItemClick(sender As Object, e As EventArgs) Handles btnBack.ItemClick
+        Me.Dispose()
+        gsFormFlag = "frmCreateCGRTable"
+        ShowForm()
+    End Sub
+
+    Private Sub btnDone_ItemClick(sender As Object, e As EventArgs) Handles btnDone.ItemClick
+        Me.Dispose()
+        gsFormFlag = "frmWelcome"
+        ShowForm()
+    End Sub
+
 End Class

@@ -48,9 +48,10 @@ CREATE TABLE SizeRanges (
     Color19 INTEGER
 );
 -- Master table of the CGR and MGR tables. Columns 0-7 first and the size names from column 8 on:
--- LoadCGRRuleTable reads size i from column i + 8.
+-- LoadCGRRuleTable reads size i from column i + 8. Names compare without case, as table names do
+-- (the rule table trees tag their nodes with the upper-cased name).
 CREATE TABLE RuleTables (
-    TableName TEXT,
+    TableName TEXT COLLATE NOCASE,
     GradeMethod INTEGER,
     BodyType INTEGER,
     SizeRangeName TEXT,

@@ -8,20 +8,7 @@ Module modCreateMGRTables
     ''' udtRuleTable's grade method.
     ''' </summary>
     Friend Function CheckForRuleTableName() As Boolean
-        Dim Dt As New DataTable
-        Try
-            Dim da As New SqlCeDataAdapter("SELECT TableName FROM RuleTables WHERE TableName = @TableName AND BodyType = @BodyType AND GradeMethod = @GradeMethod", New SqlCeConnection(gsGradingData))
-            da.SelectCommand.Parameters.AddWithValue("@TableName", If(udtRuleTable.TableName, ""))
-            da.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
-            da.SelectCommand.Parameters.AddWithValue("@GradeMethod", udtRuleTable.GradeMethod)
-            da.Fill(Dt)
-            Return Dt.Rows.Count > 0
-        Catch ex As Exception
-            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
-            Return False
-        Finally
-            Dt.Dispose()
-        End Try
+        Return CheckForRuleTableNameToCopy(udtRuleTable.TableName)
     End Function
     ''' <summary>
     ''' The measurements of a size table, in the names GetSizeData and GetBaseSizeData read, and the

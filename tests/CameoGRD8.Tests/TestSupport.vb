@@ -22,7 +22,15 @@ Friend Module TestSupport
     End Property
 
     Friend Sub StartProgramForTest()
-        If sDataFolder IsNot Nothing Then Return
+        If sDataFolder IsNot Nothing Then
+            ' Every test starts from the welcome screen, as a user does after each screen's Done.
+            For Each frm As Form In Screens.frmMain.MdiChildren
+                If frm IsNot Screens.frmWelcome Then frm.Dispose()
+            Next
+            CameoGRD8.modGlobals.gsFormFlag = "frmWelcome"
+            CameoGRD8.modStart.ShowForm()
+            Return
+        End If
         sDataFolder = Path.Combine(Path.GetTempPath(), "grading" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Path.Combine(sDataFolder, "Data"))
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", "Schema.sql"), Path.Combine(sDataFolder, "Data", "Schema.sql"))

@@ -32,6 +32,9 @@ Friend Module TestSupport
             Return
         End If
         sDataFolder = Path.Combine(Path.GetTempPath(), "grading" & Guid.NewGuid.ToString("N"))
+        ' Mono's file dialog starts in the folder it last closed in, kept in this file; the import
+        ' test types a full path, which it refuses from its Desktop view.
+        File.Delete(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".mono", "mwf_config"))
         Directory.CreateDirectory(Path.Combine(sDataFolder, "Data"))
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", "Schema.sql"), Path.Combine(sDataFolder, "Data", "Schema.sql"))
         CameoGRD8.modStart.StartSettings(sDataFolder)

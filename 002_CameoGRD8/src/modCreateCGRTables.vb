@@ -13,19 +13,6 @@ Module modCreateCGRTables
         Dim Conn As New SqlCeConnection(gsGradingData)
         Dim i As Integer
         Try
-            Dim sColumns As String = "TableName, GradeMethod, BodyType, SizeRangeName, BaseSize, iBaseSize, SizeCount, GradeUnits, TableType, BaseChartName, Notes"
-            Dim sValues As String = "@TableName, @GradeMethod, @BodyType, @SizeRangeName, @BaseSize, @iBaseSize, @SizeCount, @GradeUnits, @TableType, @BaseChartName, @Notes"
-            For i = 0 To 19
-                sColumns &= ", Size" & i
-                sValues &= ", @Size" & i
-            Next
-            For i = 0 To 6
-                sColumns &= ", DartType" & i
-                sValues &= ", @DartType" & i
-            Next
-            Dim cmd As New SqlCeCommand("INSERT INTO RuleTables (" & sColumns & ") VALUES (" & sValues & ")", Conn)
-            AddMasterRowParameters(cmd)
-
             Dim sTable As String = "CREATE TABLE " & udtRuleTable.TableName & " (ID INTEGER PRIMARY KEY, Description TEXT, Rules INTEGER, XY TEXT"
             For i = 0 To udtRuleTable.SizeCount - 1
                 sTable &= ", [Size_" & udtRuleTable.Sizes(i) & "] FLOAT"
@@ -34,7 +21,7 @@ Module modCreateCGRTables
 
             Conn.Open()
             Call New SqlCeCommand(sTable, Conn).ExecuteNonQuery()
-            cmd.ExecuteNonQuery()
+            AddRuleTableMasterRow(Conn)
             Conn.Close()
 
             If gbCopyTableFlag = False Then
@@ -131,6 +118,25 @@ Module modCreateCGRTables
             Dt.Dispose()
         End Try
     End Function
+
+    ''' <summary>
+    ''' Adds udtRuleTable's row to RuleTables on the open connection Conn.
+    ''' </summary>
+    Friend Sub AddRuleTableMasterRow(ByVal Conn As SqlCeConnection)
+        Dim sColumns As String = "TableName, GradeMethod, BodyType, SizeRangeName, BaseSize, iBaseSize, SizeCount, GradeUnits, TableType, BaseChartName, Notes"
+        Dim sValues As String = "@TableName, @GradeMethod, @BodyType, @SizeRangeName, @BaseSize, @iBaseSize, @SizeCount, @GradeUnits, @TableType, @BaseChartName, @Notes"
+        For i As Integer = 0 To 19
+            sColumns &= ", Size" & i
+            sValues &= ", @Size" & i
+        Next
+        For i As Integer = 0 To 6
+            sColumns &= ", DartType" & i
+            sValues &= ", @DartType" & i
+        Next
+        Dim cmd As New SqlCeCommand("INSERT INTO RuleTables (" & sColumns & ") VALUES (" & sValues & ")", Conn)
+        AddMasterRowParameters(cmd)
+        cmd.ExecuteNonQuery()
+    End Sub
 
     ''' <summary>
     ''' udtRuleTable's master-row fields as the parameters of cmd; sizes past SizeCount and

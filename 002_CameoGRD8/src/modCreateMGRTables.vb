@@ -38,35 +38,22 @@ Module modCreateMGRTables
         Dim k As Integer
         Try
             ' GradeUnits 1: the measurements are not divided into grade units.
-            Dim sColumns As String = "TableName, GradeMethod, BodyType, SizeRangeName, BaseSize, iBaseSize, SizeCount, GradeUnits, BaseChartName, Notes"
-            Dim sValues As String = "@TableName, 1, @BodyType, @SizeRangeName, @BaseSize, @iBaseSize, @SizeCount, 1, @BaseChartName, @Notes"
+            udtRuleTable.GradeMethod = GradeMethod.eMGR
+            udtRuleTable.GradeUnits = 1
+            udtRuleTable.Notes = frmCreateMGRTable.txtNotes.Text
             Dim sSizeColumns As String = ""
             Dim sSizeValues As String = ""
             Dim sSizeDefinitions As String = ""
             For i = 0 To udtRuleTable.SizeCount - 1
-                sColumns &= ", Size" & i
-                sValues &= ", @Size" & i
                 sSizeColumns &= ", Size_" & udtRuleTable.Sizes(i)
                 sSizeValues &= ", @Size" & i
                 sSizeDefinitions &= ", Size_" & udtRuleTable.Sizes(i) & " FLOAT"
             Next i
 
-            Dim Cmd As New SqlCeCommand("INSERT INTO RuleTables (" & sColumns & ") VALUES (" & sValues & ")", Conn)
-            Cmd.Parameters.AddWithValue("@TableName", udtRuleTable.TableName)
-            Cmd.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
-            Cmd.Parameters.AddWithValue("@SizeRangeName", If(udtRuleTable.SizeRangeName, ""))
-            Cmd.Parameters.AddWithValue("@BaseSize", If(udtRuleTable.BaseSizeName, ""))
-            Cmd.Parameters.AddWithValue("@iBaseSize", udtRuleTable.iBaseSize)
-            Cmd.Parameters.AddWithValue("@SizeCount", udtRuleTable.SizeCount)
-            Cmd.Parameters.AddWithValue("@BaseChartName", If(udtRuleTable.BaseChartName, ""))
-            Cmd.Parameters.AddWithValue("@Notes", frmCreateMGRTable.txtNotes.Text)
-            For i = 0 To udtRuleTable.SizeCount - 1
-                Cmd.Parameters.AddWithValue("@Size" & i, udtRuleTable.Sizes(i))
-            Next i
             Conn.Open()
-            Cmd.ExecuteNonQuery()
+            AddRuleTableMasterRow(Conn)
 
-            Cmd = New SqlCeCommand("CREATE TABLE " & udtRuleTable.TableName & " (ID INTEGER PRIMARY KEY, Measurement TEXT" & sSizeDefinitions & ")", Conn)
+            Dim Cmd As New SqlCeCommand("CREATE TABLE " & udtRuleTable.TableName & " (ID INTEGER PRIMARY KEY, Measurement TEXT" & sSizeDefinitions & ")", Conn)
             Cmd.ExecuteNonQuery()
 
             If gbCopyTableFlag Then Return

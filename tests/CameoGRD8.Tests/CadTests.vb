@@ -24,17 +24,6 @@ Public Class CadTests
         Return gActiveCAD
     End Function
 
-    Private Shared Function AllHandles(ByVal cad As CADControl) As List(Of Long)
-        Dim lHandle As Long
-        Dim result As New List(Of Long)
-        Dim bOk As Boolean = cad.First(lHandle)
-        While bOk
-            result.Add(lHandle)
-            bOk = cad.Next(lHandle)
-        End While
-        Return result
-    End Function
-
     Private Shared Function PointOf(ByVal lHandle As Long, ByVal i As Integer) As Point2d
         Dim p As Point2d
         Assert.True(GetPointBP(lHandle, i, p))

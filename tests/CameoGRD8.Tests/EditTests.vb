@@ -80,14 +80,7 @@ Public Class EditTests
     End Function
 
     Private Shared Function EntitiesOf(ByVal frm As frmEdit, ByVal iKind As Integer) As List(Of Long)
-        Dim lHandle As Long
-        Dim result As New List(Of Long)
-        Dim bOk As Boolean = frm.CAD1.First(lHandle)
-        While bOk
-            If frm.CAD1.GetKind(lHandle) = iKind Then result.Add(lHandle)
-            bOk = frm.CAD1.Next(lHandle)
-        End While
-        Return result
+        Return AllHandles(frm.CAD1).FindAll(Function(h) frm.CAD1.GetKind(h) = iKind)
     End Function
 
     Private Shared Function LineAt(ByVal frm As frmEdit, ByVal dX1 As Double, ByVal dY1 As Double, ByVal dX2 As Double, ByVal dY2 As Double) As Long
@@ -244,14 +237,7 @@ Public Class EditTests
             Dim cad As New CADEngine.NET.CADControl()
             Assert.True(cad.LoadLAS(sFile))
             gActiveCAD = cad
-            Dim lSymbols As New List(Of String)
-            Dim lHandle As Long
-            Dim bOk As Boolean = cad.First(lHandle)
-            While bOk
-                lSymbols.Add(cad.GetSymbolName(lHandle))
-                bOk = cad.Next(lHandle)
-            End While
-            Assert.Equal({"BACKL", "BACKM", "BACKS", "FRONTL", "FRONTM", "FRONTS"}, lSymbols.OrderBy(Function(x) x).ToArray)
+            Assert.Equal({"BACKL", "BACKM", "BACKS", "FRONTL", "FRONTM", "FRONTS"}, AllHandles(cad).Select(Function(h) cad.GetSymbolName(h)).OrderBy(Function(x) x).ToArray)
         Finally
             gbRetailMode = False
             udtModules.GRD = False

@@ -64,20 +64,9 @@ Public Class GradeStyleTests
         Return frm
     End Function
 
-    Private Shared Function Entities(ByVal cad As CADControl) As List(Of Long)
-        Dim lHandle As Long
-        Dim result As New List(Of Long)
-        Dim bOk As Boolean = cad.First(lHandle)
-        While bOk
-            result.Add(lHandle)
-            bOk = cad.Next(lHandle)
-        End While
-        Return result
-    End Function
-
     ''' <summary>The graded copies of one kind for size i (XData slot 4 = 50 + i).</summary>
     Private Shared Function Copies(ByVal cad As CADControl, ByVal iKind As Integer, ByVal i As Integer) As List(Of Long)
-        Return Entities(cad).Where(Function(h) cad.GetKind(h) = iKind AndAlso cad.GetXData(h, 4) = CStr(50 + i)).ToList
+        Return AllHandles(cad).Where(Function(h) cad.GetKind(h) = iKind AndAlso cad.GetXData(h, 4) = CStr(50 + i)).ToList
     End Function
 
     Private Shared Sub AssertPoint(ByVal cad As CADControl, ByVal lHandle As Long, ByVal iPoint As Integer, ByVal dX As Double, ByVal dY As Double)
@@ -99,7 +88,7 @@ Public Class GradeStyleTests
         Assert.Same(cad, gActiveCAD)
         Assert.Same(frm.lstRules, modControlArrays.lstRules)
         Assert.Equal({"0 Zero", "1 Rule 1", "2 Rule 2", "3 Rule 3"}, frm.lstRules.Items.Cast(Of String).ToArray)
-        Assert.Equal(2, Entities(cad).Count)
+        Assert.Equal(2, AllHandles(cad).Count)
 
         frm.btnGrade.PerformClick()
         ' Line (0,0)-(10,0) with rules 1, 2; arc (10,0)-(15,5)-(20,0) with rules 2, 3, 1.
@@ -114,13 +103,13 @@ Public Class GradeStyleTests
             Assert.Equal("10" & (50 + i), cad.GetXData(lLine, 0))
             Assert.Equal("10" & (50 + i), cad.GetXData(lArc, 0))
         Next
-        Assert.Equal(8, Entities(cad).Count)
+        Assert.Equal(8, AllHandles(cad).Count)
         Assert.False(frm.btnGrade.Enabled)
 
         ' Show Rules labels the base points (not the graded copies) on layer 47 with their rule
         ' numbers; a text height choice resizes the labels; Hide Rules erases them.
         frm.btnShowRules.PerformClick()
-        Dim lLabels As List(Of Long) = Entities(cad).Where(Function(h) cad.GetLayer(h) = 47).ToList
+        Dim lLabels As List(Of Long) = AllHandles(cad).Where(Function(h) cad.GetLayer(h) = 47).ToList
         Assert.Equal({"1", "1", "2", "2", "3"}, lLabels.Select(Function(h) cad.GetTextString(h)).OrderBy(Function(s) s).ToArray)
         frm.cboTextHeight.SelectedIndex = 2
         Assert.All(lLabels, Sub(h) Assert.Equal(0.5, cad.GetTextHeight(h)))
@@ -212,18 +201,18 @@ Public Class GradeStyleTests
 
         ' The base patterns are erased and each piece in each size is one symbol on its size layer.
         Dim sNames() As String = {"BackL", "BackM", "BackS", "FrontL", "FrontM", "FrontS"}
-        Assert.All(Entities(cad), Sub(h) Assert.Equal(14, cad.GetKind(h)))
-        Assert.Equal(sNames, Entities(cad).Select(Function(h) cad.GetSymbolName(h)).OrderBy(Function(s) s).ToArray)
-        Assert.All(Entities(cad), Sub(h) Assert.Equal(50 + Array.IndexOf({"S", "M", "L"}, cad.GetSymbolName(h).Substring(cad.GetSymbolName(h).Length - 1)), cad.GetLayer(h)))
+        Assert.All(AllHandles(cad), Sub(h) Assert.Equal(14, cad.GetKind(h)))
+        Assert.Equal(sNames, AllHandles(cad).Select(Function(h) cad.GetSymbolName(h)).OrderBy(Function(s) s).ToArray)
+        Assert.All(AllHandles(cad), Sub(h) Assert.Equal(50 + Array.IndexOf({"S", "M", "L"}, cad.GetSymbolName(h).Substring(cad.GetSymbolName(h).Length - 1)), cad.GetLayer(h)))
 
         Dim cadLoaded As New CADControl()
         Assert.True(cadLoaded.LoadLAS(gsSystemPath & "\Styles\Graded\STY300.las"))
-        Assert.Equal(sNames, Entities(cadLoaded).Select(Function(h) cadLoaded.GetSymbolName(h)).OrderBy(Function(s) s).ToArray)
+        Assert.Equal(sNames, AllHandles(cadLoaded).Select(Function(h) cadLoaded.GetSymbolName(h)).OrderBy(Function(s) s).ToArray)
         Assert.Equal(6, cadLoaded.GetSymbolDefinitionCount())
         ' Exploding FrontL gives back its line and arc of size L.
         cadLoaded.SelectSymbolsByName("FrontL")
         cadLoaded.ExplodeTool()
-        Assert.Equal({1, 8}, Entities(cadLoaded).Where(Function(h) cadLoaded.GetXData(h, 0) = "1052").Select(Function(h) cadLoaded.GetKind(h)).OrderBy(Function(k) k).ToArray)
+        Assert.Equal({1, 8}, AllHandles(cadLoaded).Where(Function(h) cadLoaded.GetXData(h, 0) = "1052").Select(Function(h) cadLoaded.GetKind(h)).OrderBy(Function(k) k).ToArray)
 
         LoadStyleRecord()
         Assert.True(udtStyle.CGRGradingDone)

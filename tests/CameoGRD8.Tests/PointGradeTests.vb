@@ -55,14 +55,7 @@ Public Class PointGradeTests
     End Sub
 
     Private Shared Function Entities(ByVal cad As CADControl, ByVal iKind As Integer, ByVal iLayer As Integer) As List(Of Long)
-        Dim lHandle As Long
-        Dim result As New List(Of Long)
-        Dim bOk As Boolean = cad.First(lHandle)
-        While bOk
-            If cad.GetKind(lHandle) = iKind And cad.GetLayer(lHandle) = iLayer Then result.Add(lHandle)
-            bOk = cad.Next(lHandle)
-        End While
-        Return result
+        Return AllHandles(cad).FindAll(Function(h) cad.GetKind(h) = iKind And cad.GetLayer(h) = iLayer)
     End Function
 
     Private Shared Sub AssertPoint(ByVal cad As CADControl, ByVal lHandle As Long, ByVal i As Integer, ByVal dX As Double, ByVal dY As Double)

@@ -146,4 +146,18 @@ Friend Module TestSupport
             ExecuteSQL("INSERT INTO " & sTableName & " VALUES (NULL, @p0, @p1, @p2" & String.Concat(dValues.Select(Function(d, i) ", @p" & (i + 3))) & ")", oValues.ToArray)
         Next
     End Sub
+
+    ''' <summary>
+    ''' The handles of a drawing's entities, walked with First/Next as the program walks them.
+    ''' </summary>
+    Friend Function AllHandles(ByVal cad As CADEngine.NET.CADControl) As List(Of Long)
+        Dim lHandle As Long
+        Dim lHandles As New List(Of Long)
+        Dim bOk As Boolean = cad.First(lHandle)
+        While bOk
+            lHandles.Add(lHandle)
+            bOk = cad.Next(lHandle)
+        End While
+        Return lHandles
+    End Function
 End Module

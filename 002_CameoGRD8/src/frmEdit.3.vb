@@ -453,6 +453,7 @@ Partial Public Class frmEdit
         Dim bResult As Boolean
         Dim sSymbolName As String
         Dim lGroupData As Long
+        Dim lPieceData As Long
         Dim lEntityCnt, lTempLayer As Long
         Dim temp As Long = 0
         Dim ptPiece As Point2d
@@ -479,6 +480,7 @@ Partial Public Class frmEdit
                         ' to 89 and the size index is 0 to 49.
                         If xData = CInt((giEditPieceNum + 10) & (giEditSizeLayer + 50)) Then
                             gActiveCAD.SetSelected(temp, True)
+                            lPieceData = lGroupData
                         End If
                     End If
                 End If
@@ -500,7 +502,7 @@ Partial Public Class frmEdit
                     ' piece and size, so the regrouped piece returns to its place in the layout.
                     gActiveCAD.MoveSelected(ptPiece.X, ptPiece.Y, dpPatternPt(giEditPieceNum, giEditSizeLayer).X, dpPatternPt(giEditPieceNum, giEditSizeLayer).Y)
                 End If
-                bResult = gActiveCAD.SetXData(lEntityCnt, 0, lGroupData)
+                bResult = gActiveCAD.SetXData(lEntityCnt, 0, lPieceData)
                 ' Slot 4 receives the layer number of the edited size (size index + 50).
                 bResult = gActiveCAD.SetXData(lEntityCnt, 4, 50 + giEditSizeLayer)
             End If

@@ -116,6 +116,7 @@ Partial Class frmEditSetup
         Me.Font = New System.Drawing.Font("Verdana", 9.75!)
         Me.Name = "frmEditSetup"
         Me.Text = "Edit Setup"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         CType(Me.barTools, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.grpStyles, System.ComponentModel.ISupportInitialize).EndInit()
         Me.grpStyles.ResumeLayout(False)

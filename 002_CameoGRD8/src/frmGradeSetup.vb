@@ -13,6 +13,7 @@ Public Class frmGradeSetup
             bIsLoading = True
             LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
             udtStyle.StyleNum = ""
+            udtRuleTable.TableName = ""
             giPieceCounter = 0
 
             '*** Load the grading tab page object arrays ***

@@ -100,7 +100,7 @@ Module modCreateCGRTables
 
     ''' <summary>
     ''' True when RuleTables holds sTableName for the current body type and udtRuleTable's grade
-    ''' method.
+    ''' method; point grading uses CGR tables.
     ''' </summary>
     Friend Function CheckForRuleTableNameToCopy(ByVal sTableName As String) As Boolean
         Dim Dt As New DataTable
@@ -108,7 +108,7 @@ Module modCreateCGRTables
             Dim da As New SqlCeDataAdapter("SELECT TableName FROM RuleTables WHERE TableName = @TableName AND BodyType = @BodyType AND GradeMethod = @GradeMethod", New SqlCeConnection(gsGradingData))
             da.SelectCommand.Parameters.AddWithValue("@TableName", If(sTableName, ""))
             da.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
-            da.SelectCommand.Parameters.AddWithValue("@GradeMethod", udtRuleTable.GradeMethod)
+            da.SelectCommand.Parameters.AddWithValue("@GradeMethod", If(udtRuleTable.GradeMethod = enGradeMethod.PGR, enGradeMethod.CGR, udtRuleTable.GradeMethod))
             da.Fill(Dt)
             Return Dt.Rows.Count > 0
         Catch ex As Exception

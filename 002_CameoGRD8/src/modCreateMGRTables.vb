@@ -45,22 +45,21 @@ Module modCreateMGRTables
             Dim sSizeValues As String = ""
             Dim sSizeDefinitions As String = ""
             For i = 0 To udtRuleTable.SizeCount - 1
-                sSizeColumns &= ", Size_" & udtRuleTable.Sizes(i)
+                sSizeColumns &= ", [Size_" & udtRuleTable.Sizes(i) & "]"
                 sSizeValues &= ", @Size" & i
-                sSizeDefinitions &= ", Size_" & udtRuleTable.Sizes(i) & " FLOAT"
+                sSizeDefinitions &= ", [Size_" & udtRuleTable.Sizes(i) & "] FLOAT"
             Next i
 
             Conn.Open()
-            AddRuleTableMasterRow(Conn)
-
             Dim Cmd As New SqlCeCommand("CREATE TABLE " & udtRuleTable.TableName & " (ID INTEGER PRIMARY KEY, Measurement TEXT" & sSizeDefinitions & ")", Conn)
             Cmd.ExecuteNonQuery()
+            AddRuleTableMasterRow(Conn)
 
             If gbCopyTableFlag Then Return
 
-            Dim da As New SqlCeDataAdapter("SELECT * FROM MeasurementCharts WHERE ChartName = @ChartName AND ChartType = @ChartType", Conn)
+            Dim da As New SqlCeDataAdapter("SELECT * FROM MeasurementCharts WHERE ChartName = @ChartName AND ChartType IN (@ChartType, @ChartType2)", Conn)
             da.SelectCommand.Parameters.AddWithValue("@ChartName", If(udtRuleTable.BaseChartName, ""))
-            da.SelectCommand.Parameters.AddWithValue("@ChartType", udtGlobal.BodyType)
+            AddChartTypeParameters(da)
             da.Fill(Dt)
 
             For i = 0 To sMeasurements.Length - 1
@@ -106,7 +105,7 @@ Module modCreateMGRTables
         Try
             Dim sColumns As String = "Measurement"
             For i As Integer = 0 To udtRuleTable.SizeCount - 1
-                sColumns &= ", Size_" & udtRuleTable.Sizes(i)
+                sColumns &= ", [Size_" & udtRuleTable.Sizes(i) & "]"
             Next i
             Dim Cmd As New SqlCeCommand("INSERT INTO " & udtRuleTable.TableName & " (" & sColumns & ") SELECT " & sColumns & " FROM " & sOldTableName & " ORDER BY ID", Conn)
             Conn.Open()
@@ -248,8 +247,8 @@ Module modCreateMGRTables
         Dim Dt As New DataTable
         Try
             frmCreateMGRTable.cboBaseChart.Properties.Items.Clear()
-            Dim da As New SqlCeDataAdapter("SELECT ChartName FROM MeasurementCharts WHERE ChartType = @ChartType ORDER BY ChartName", New SqlCeConnection(gsGradingData))
-            da.SelectCommand.Parameters.AddWithValue("@ChartType", udtGlobal.BodyType)
+            Dim da As New SqlCeDataAdapter("SELECT ChartName FROM MeasurementCharts WHERE ChartType IN (@ChartType, @ChartType2) ORDER BY ChartName", New SqlCeConnection(gsGradingData))
+            AddChartTypeParameters(da)
             da.Fill(Dt)
             For Each Dr As DataRow In Dt.Rows
                 frmCreateMGRTable.cboBaseChart.Properties.Items.Add(CStr(Dr("ChartName")))
@@ -259,5 +258,14 @@ Module modCreateMGRTables
         Finally
             Dt.Dispose()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The chart types of the current body type (ChartType 1 woman, 2 man, 3 girl, 4 boy): Women 1,
+    ''' Men 2, Children 3 and 4.
+    ''' </summary>
+    Private Sub AddChartTypeParameters(ByVal da As SqlCeDataAdapter)
+        da.SelectCommand.Parameters.AddWithValue("@ChartType", udtGlobal.BodyType + 1)
+        da.SelectCommand.Parameters.AddWithValue("@ChartType2", If(udtGlobal.BodyType = 2, 4, udtGlobal.BodyType + 1))
     End Sub
 End Module

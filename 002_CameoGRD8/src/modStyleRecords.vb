@@ -22,12 +22,16 @@ Module modStyleRecords
 
     ''' <summary>
     ''' Copies the columns of Dr into the fields of the same name of a record. The record is held
-    ''' as a ValueType: passed on as an Object, Visual Basic would hand SetValue a copy of it.
+    ''' as a ValueType: passed on as an Object, Visual Basic would hand SetValue a copy of it. A NULL
+    ''' column gives its field the empty value ("", 0, False).
     ''' </summary>
     Friend Function RowToRecord(ByVal Dr As DataRow, ByVal oRecord As Object) As Object
         Dim vRecord As ValueType = oRecord
         For Each fField As Reflection.FieldInfo In vRecord.GetType.GetFields
-            If Dr.Table.Columns.Contains(fField.Name) AndAlso Not DBNull.Value.Equals(Dr(fField.Name)) Then
+            If Not Dr.Table.Columns.Contains(fField.Name) Then Continue For
+            If DBNull.Value.Equals(Dr(fField.Name)) Then
+                fField.SetValue(vRecord, If(fField.FieldType Is GetType(String), "", Activator.CreateInstance(fField.FieldType)))
+            Else
                 fField.SetValue(vRecord, Convert.ChangeType(Dr(fField.Name), fField.FieldType))
             End If
         Next

@@ -27,14 +27,16 @@ Module modUtilities
             frmBox.Text = udtGlobal.ProgramTitle
             frmBox.FormBorderStyle = FormBorderStyle.FixedDialog
             frmBox.StartPosition = FormStartPosition.CenterScreen
-            frmBox.ClientSize = New Size(420, 170)
             frmBox.MinimizeBox = False
             frmBox.MaximizeBox = False
-            Dim lblMsg As New Label With {.Text = sMsg, .Location = New Point(12, 12), .Size = New Size(396, 100), .Font = New Font("Verdana", 10.0!)}
+            ' The box grows with the message, so every line of it shows.
+            Dim lblMsg As New Label With {.Text = sMsg, .Location = New Point(12, 12), .Font = New Font("Verdana", 10.0!)}
+            lblMsg.Size = New Size(396, Math.Max(100, MessageHeight(sMsg, lblMsg.Font, 396)))
+            frmBox.ClientSize = New Size(420, lblMsg.Bottom + 58)
             frmBox.Controls.Add(lblMsg)
             For i As Integer = 0 To sButtons.Length - 1
                 Dim iCode As Integer = iCodes(i)
-                Dim btn As New DevExpress.XtraEditors.SimpleButton With {.Text = sButtons(i), .Size = New Size(90, 32), .Location = New Point(420 - (sButtons.Length - i) * 100, 124)}
+                Dim btn As New DevExpress.XtraEditors.SimpleButton With {.Text = sButtons(i), .Size = New Size(90, 32), .Location = New Point(420 - (sButtons.Length - i) * 100, lblMsg.Bottom + 12)}
                 AddHandler btn.Click, Sub()
                                           iResult = iCode
                                           frmBox.Close()
@@ -55,13 +57,21 @@ Module modUtilities
             frmBox.Text = udtGlobal.ProgramTitle
             frmBox.FormBorderStyle = FormBorderStyle.FixedDialog
             frmBox.StartPosition = FormStartPosition.CenterScreen
-            frmBox.ClientSize = New Size(420, 100)
-            frmBox.Controls.Add(New Label With {.Text = sMsg, .Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter, .Font = New Font("Verdana", 10.0!)})
+            Dim lblMsg As New Label With {.Text = sMsg, .Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter, .Font = New Font("Verdana", 10.0!)}
+            frmBox.ClientSize = New Size(420, Math.Max(100, MessageHeight(sMsg, lblMsg.Font, 396) + 24))
+            frmBox.Controls.Add(lblMsg)
             AddHandler tmrClose.Tick, Sub() frmBox.Close()
             tmrClose.Start()
             frmBox.ShowDialog()
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The height sMsg takes in fntMsg, wrapped to iWidth.
+    ''' </summary>
+    Private Function MessageHeight(ByVal sMsg As String, ByVal fntMsg As Font, ByVal iWidth As Integer) As Integer
+        Return TextRenderer.MeasureText(sMsg, fntMsg, New Size(iWidth, 0), TextFormatFlags.WordBreak).Height
+    End Function
 
     ''' <summary>
     ''' Replaces every space in sText with sReplacement.

@@ -42,12 +42,6 @@ Public Class CGRTableTests
         tmr.Start()
     End Sub
 
-    Private Shared Function ReadTable(ByVal sSQL As String) As DataTable
-        Dim Dt As New DataTable
-        Call New System.Data.SqlServerCe.SqlCeDataAdapter(sSQL, New System.Data.SqlServerCe.SqlCeConnection(gsGradingData)).Fill(Dt)
-        Return Dt
-    End Function
-
     Private Shared Function RuleNumbers(ByVal sTableName As String) As Integer()
         Return ReadTable("SELECT Rules FROM " & sTableName & " ORDER BY ID").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray
     End Function
@@ -199,6 +193,8 @@ Public Class CGRTableTests
         Assert.Equal(4, grid.grdRules.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
 
         grid.grdRules.Rows(2).Cells("Size_12").Value = 0.75
+        ' A rule the user adds in the grid's new row.
+        Dim iRow As Integer = grid.grdRules.Rows.Add(Nothing, "Hem", 2, "X", -1.0, 0.0, 1.0)
         AnswerNextDialog("OK")
         grid.btnSave.PerformClick()
         Assert.Equal("This program is running in evaluation mode.  This feature has been disabled.", sLastMessage)
@@ -207,10 +203,15 @@ Public Class CGRTableTests
         Try
             AnswerNextDialog("OK")
             grid.btnSave.PerformClick()
+            Assert.Equal(1.0, ReadTable("SELECT Size_12 FROM Skirts WHERE Rules = 2 AND XY = 'X' AND Description = 'Hem'").Rows(0)(0))
+            grid.grdRules.Rows(iRow).Cells("Size_12").Value = 1.25
+            AnswerNextDialog("OK")
+            grid.btnSave.PerformClick()
         Finally
             gbRetailMode = False
         End Try
         Assert.Equal(0.75, ReadTable("SELECT Size_12 FROM Skirts WHERE Rules = 1 AND XY = 'X'").Rows(0)(0))
+        Assert.Equal(1.25, ReadTable("SELECT Size_12 FROM Skirts WHERE Rules = 2").Rows(0)(0))
 
         grid.btnBack.PerformClick()
         Assert.True(grid.IsDisposed)

@@ -109,8 +109,12 @@ Public Class EditTests
             Assert.False(frm.CAD1.GetLayerDisplay(52))
             Assert.False(frm.btnNest.Enabled)
             Assert.False(frm.btnLine.Enabled)
+
+            frm.btnBack.PerformClick()
+            Assert.True(Screens.frmEditSetup.Visible)
+            Assert.Equal(FormWindowState.Maximized, Screens.frmEditSetup.WindowState)
         Finally
-            frm.btnDone.PerformClick()
+            If Not frm.IsDisposed Then frm.btnDone.PerformClick()
         End Try
     End Sub
 
@@ -127,6 +131,11 @@ Public Class EditTests
                                    Assert.Equal("50", frm.CAD1.GetXData(h, 4))
                                End Sub)
 
+            ' Style text added while the piece is ungrouped is not part of it.
+            udtPrintInfo.StyleNum = True
+            AddStyleText()
+            udtPrintInfo.StyleNum = False
+            Assert.Single(EntitiesOf(frm, 7))
             frm.btnReset.PerformClick()
             Assert.Empty(EntitiesOf(frm, 1))
             Dim lFront As Long = EntitiesOf(frm, 14).Single(Function(h) frm.CAD1.GetSymbolName(h) = "FRONTS")

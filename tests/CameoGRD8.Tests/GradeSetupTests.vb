@@ -24,6 +24,15 @@ Public Class GradeSetupTests
     End Function
 
     ''' <summary>
+    ''' Clicks style sStyleNum in the style tree, as the user does.
+    ''' </summary>
+    Private Shared Sub ClickStyle(ByVal sStyleNum As String)
+        Dim tvStyles As TreeView = Screens.frmGradeSetup.tvStyles
+        Dim Nodx As TreeNode = tvStyles.Nodes.Cast(Of TreeNode).SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)).First(Function(n) n.Tag.ToString = sStyleNum)
+        GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tvStyles, {New TreeNodeMouseClickEventArgs(Nodx, MouseButtons.Left, 1, 0, 0)})
+    End Sub
+
+    ''' <summary>
     ''' Sets the date range in the filter dialog once it shows, and clicks OK or Cancel.
     ''' </summary>
     Private Shared Sub AnswerFilter(ByVal dFrom As Date, ByVal dTo As Date, ByVal bOK As Boolean)
@@ -91,6 +100,35 @@ Public Class GradeSetupTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Point grading shows the style's CGR table; a new setup starts without the table picked
+    ''' before, so a style without one is asked for it.
+    ''' </summary>
+    <Fact>
+    Public Sub SetupShowsTheStylesTableAndForgetsTheLastOne()
+        InsertSizeRange("GS_Range", "M", "S", "M", "L")
+        InsertCGRTable("GS_Rules", "GS_Range", 1, 16, "S", "M", "L")
+        InsertStyle("GS_T1", "GS_Top", "GS_Spring", "2025-03-01", "Front")
+        InsertStyle("GS_T2", "GS_Top", "GS_Spring", "2025-03-01", "Front")
+        ExecuteSQL("UPDATE Styles SET CGRTableName = 'GS_Rules' WHERE StyleNum = 'GS_T1'")
+        Try
+            Screens.frmWelcome.btnGradePGR.PerformClick()
+            ClickStyle("GS_T1")
+            Assert.Equal("GS_Rules", Screens.frmGradeSetup.cboRuleTable.Text)
+            Screens.frmGradeSetup.btnBack.PerformClick()
+
+            Screens.frmWelcome.btnGradeCGR.PerformClick()
+            ClickStyle("GS_T2")
+            AnswerNextDialog("OK")
+            Screens.frmGradeSetup.btnNext.PerformClick()
+            Assert.Equal("Please select a grade rule table.", sLastMessage)
+            Screens.frmGradeSetup.btnBack.PerformClick()
+        Finally
+            ExecuteSQL("DELETE FROM Styles WHERE StyleNum LIKE 'GS%'")
+            ExecuteSQL("DELETE FROM Patterns WHERE StyleNum LIKE 'GS%'")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub StyleAndPieceRecordsRoundTripAndGradingDonePersists()
         InsertStyle("RT1", "Dress", "Winter", "2025-01-20", "Bodice Front", "Bodice Back")
@@ -122,9 +160,16 @@ Public Class GradeSetupTests
             LoadStyleRecord()
             Assert.True(udtStyle.CGRGradingDone)
             Assert.False(udtStyle.MGRGradingDone)
+
+            ' A NULL field of the next style is empty, not the last style's value.
+            InsertStyle("RT2", "Dress", "Winter", "2025-01-20")
+            udtStyle.StyleNum = "RT2"
+            LoadStyleRecord()
+            Assert.Equal("", udtStyle.CGRTableName)
+            Assert.Equal(0, udtStyle.StyleType)
         Finally
-            ExecuteSQL("DELETE FROM Styles WHERE StyleNum = 'RT1'")
-            ExecuteSQL("DELETE FROM Patterns WHERE StyleNum = 'RT1'")
+            ExecuteSQL("DELETE FROM Styles WHERE StyleNum LIKE 'RT%'")
+            ExecuteSQL("DELETE FROM Patterns WHERE StyleNum LIKE 'RT%'")
         End Try
     End Sub
 

@@ -13,7 +13,7 @@ Public Class MGRTableTests
     ''' </summary>
     Private Sub InsertChart(ByVal sChartName As String, ByVal dChest As Double)
         ExecuteSQL("INSERT INTO MeasurementCharts (ChartName, ChestCir, Cb, BWidth, NeckCir, WaistCir, HipCir, CrotchLength, ShWrist, Bicep, Height, BraCupSize, UnderBust, BustDepth, BustPoint, BraBustCir, BraBustPt, BustMound, BustCurve, BustRadius, ChartType) " &
-                   "VALUES (@p0, @p1, 16, 15, 14, 28, 38, 28, 23, 11, 66, 'b', 30, 3, 9, 1, 0.5, 2, 4, 5, 0)", sChartName, dChest)
+                   "VALUES (@p0, @p1, 16, 15, 14, 28, 38, 28, 23, 11, 66, 'b', 30, 3, 9, 1, 0.5, 2, 4, 5, 1)", sChartName, dChest)
     End Sub
 
     Private Function ReadSizeTable(ByVal sTableName As String) As DataTable
@@ -31,8 +31,12 @@ Public Class MGRTableTests
     Public Sub NewSizeTableFromChartAndSizeRangeThenEditedInTheGrid()
         InsertSizeRange("MissesMGR", "10", "6", "8", "10", "12", "14")
         InsertChart("Misses10", 36)
+        InsertChart("Mens40", 40)
+        ExecuteSQL("UPDATE MeasurementCharts SET ChartType = 2 WHERE ChartName = 'Mens40'")
         Screens.frmWelcome.btnMGRTables.PerformClick()
         Dim frm As frmCreateMGRTable = Screens.frmCreateMGRTable
+        Assert.Contains("Misses10", frm.cboBaseChart.Properties.Items.Cast(Of String))
+        Assert.DoesNotContain("Mens40", frm.cboBaseChart.Properties.Items.Cast(Of String))
         frm.txtTableName.Text = "Misses_Sizes"
         frm.cboSizeRange.Text = "MissesMGR"
         frm.cboBaseChart.Text = "Misses10"
@@ -84,7 +88,7 @@ Public Class MGRTableTests
 
     <Fact>
     Public Sub OpenCopyAndDeleteSizeTable()
-        InsertSizeRange("PetiteMGR", "S", "XS", "S", "M")
+        InsertSizeRange("PetiteMGR", "S", "XS/S", "S", "M")
         InsertChart("PetiteS", 34)
         With udtRuleTable
             .TableName = "Petite_Sizes"
@@ -93,7 +97,7 @@ Public Class MGRTableTests
             .BaseSizeName = "S"
             .iBaseSize = 1
             .SizeCount = 3
-            .Sizes = {"XS", "S", "M"}
+            .Sizes = {"XS/S", "S", "M"}
         End With
         gdSizeIncrements = {1, 2}
         AddNewMGRTableToMasterTable()
@@ -120,11 +124,20 @@ Public Class MGRTableTests
         For i As Integer = 0 To 17
             Assert.Equal(DtOld.Rows(i).ItemArray, DtNew.Rows(i).ItemArray)
         Next
-        Assert.Equal(33.0, CDbl(FindRow(DtNew, "Chest Circumference")("Size_XS")))
+        Assert.Equal(33.0, CDbl(FindRow(DtNew, "Chest Circumference")("Size_XS/S")))
         udtRuleTable.TableName = "Petite_Copy"
         LoadMGRRuleTable()
         Assert.Equal("PetiteS", udtRuleTable.BaseChartName)
-        Assert.Equal({"XS", "S", "M"}, udtRuleTable.Sizes.Take(3))
+        Assert.Equal({"XS/S", "S", "M"}, udtRuleTable.Sizes.Take(3))
+
+        ' A copy to a name in use fails before it adds a master row.
+        udtRuleTable.TableName = "Petite_Sizes"
+        gbCopyTableFlag = True
+        AnswerNextDialog("OK")
+        AddNewMGRTableToMasterTable()
+        gbCopyTableFlag = False
+        Assert.Contains("already exists", sLastMessage)
+        Assert.Equal(1L, ReadTable("SELECT COUNT(*) FROM RuleTables WHERE TableName = 'Petite_Sizes'").Rows(0)(0))
 
         LoadMGRRuleTablesListBox()
         udtRuleTable.TableName = frm.tvTables.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "PETITE_COPY").Tag

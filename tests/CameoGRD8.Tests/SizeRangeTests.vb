@@ -174,10 +174,17 @@ Public Class SizeRangeTests
         Dim frmHelpScreen As frmHelp = Screens.frmHelp
         Assert.True(frmHelpScreen.Visible)
         Dim sRows As List(Of String) = HelpRows()
-        Assert.Equal({"Done|", "Open|", "Save|", "Delete|", "New|", "Help|", "Size Ranges|"}, sRows)
+        Assert.Equal({"New|", "Open|", "Save|", "Delete|", "Help|", "Done|"}, sRows)
+
+        ' Left open, it follows the screen it is next asked from.
+        frm.btnDone.PerformClick()
+        Screens.frmWelcome.btnMGRTables.PerformClick()
+        Screens.frmCreateMGRTable.btnHelp.PerformClick()
+        Assert.Equal("Help - Create Size Tables", frmHelpScreen.Text)
+        Assert.Equal({"Back|", "New|", "Open|", "Save|", "Copy|", "Delete|", "Help|", "Next|"}, HelpRows())
         frmHelpScreen.btnDone.PerformClick()
         Assert.True(frmHelpScreen.IsDisposed)
-        frm.btnDone.PerformClick()
+        Screens.frmCreateMGRTable.btnBack.PerformClick()
 
         Screens.frmHelp.Show()
         sRows = HelpRows()

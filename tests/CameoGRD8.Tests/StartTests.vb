@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Windows.Forms
 Imports CameoGRD8
 Imports Xunit
 
@@ -54,5 +55,22 @@ Public Class StartTests
         Assert.Equal(gCancel, CustomBox("Continue?", gOKCancel))
         AnswerNextDialog("OK")
         Assert.Equal(1, CustomBox("Continue?", gOKCancel))
+
+        ' A long message shows whole, above the buttons.
+        Dim sMsg As String = String.Join(vbCrLf & vbCrLf, Enumerable.Repeat("This command will renumber the grade rules consecutively in table MISSESCGR.", 4))
+        Dim bWhole As Boolean
+        Dim tmr As New Timer With {.Interval = 20}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frmBox As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
+                                 If frmBox Is Nothing Then Return
+                                 tmr.Stop()
+                                 Dim lblMsg As Label = frmBox.Controls.OfType(Of Label).Single
+                                 bWhole = lblMsg.Height >= TextRenderer.MeasureText(sMsg, lblMsg.Font, New Drawing.Size(lblMsg.Width, 0), TextFormatFlags.WordBreak).Height AndAlso
+                                     frmBox.Controls.OfType(Of Button).All(Function(b) b.Top >= lblMsg.Bottom AndAlso b.Bottom <= frmBox.ClientSize.Height)
+                                 frmBox.Close()
+                             End Sub
+        tmr.Start()
+        CustomBox(sMsg, 3)
+        Assert.True(bWhole)
     End Sub
 End Class

@@ -91,6 +91,15 @@ Friend Module TestSupport
     End Sub
 
     ''' <summary>
+    ''' The rows sSQL reads from the program's database.
+    ''' </summary>
+    Friend Function ReadTable(ByVal sSQL As String) As DataTable
+        Dim Dt As New DataTable
+        Call New System.Data.SqlServerCe.SqlCeDataAdapter(sSQL, New System.Data.SqlServerCe.SqlCeConnection(CameoGRD8.modGlobals.gsGradingData)).Fill(Dt)
+        Return Dt
+    End Function
+
+    ''' <summary>
     ''' Saves a size range of the current body type through the program's own record code.
     ''' </summary>
     Friend Sub InsertSizeRange(ByVal sName As String, ByVal sBaseSize As String, ByVal ParamArray sSizes() As String)

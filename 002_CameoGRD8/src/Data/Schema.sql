@@ -90,7 +90,7 @@ CREATE TABLE RuleTables (
     DartType5 BIT,
     DartType6 BIT
 );
--- Measurement charts (the Measures fields), ChartType = body type.
+-- Measurement charts (the Measures fields), ChartType 1 woman, 2 man, 3 girl, 4 boy, 5 garment.
 CREATE TABLE MeasurementCharts (
     ChartName TEXT,
     ChestCir FLOAT,

@@ -211,6 +211,14 @@ Partial Public Class frmCreateCGRTable
             ' An empty name from the input form means the copy was cancelled.
             If Len(udtRuleTable.TableName) = 0 Then Exit Sub
             udtRuleTable.TableName = ReplaceSpace(udtRuleTable.TableName, "_")
+
+            If CheckForRuleTableName() = True Then
+                sMsg = "Grade rule table " & udtRuleTable.TableName & " already exists.  Please enter a different name."
+                udtRuleTable.TableName = ""
+                iResponse = modUtilities.CustomBox(sMsg, vbOK)
+                Exit Sub
+            End If
+
             gbCopyTableFlag = True
 
             Me.Cursor = Cursors.WaitCursor

@@ -54,7 +54,7 @@ Partial Public Class frmCreateCGRTable
                 Next iItemPtr
                 ' Row i shows the step from size i to size i + 1, so the "to" label reads the next
                 ' entry in Sizes.
-                For iItemPtr = 0 To udtSizeRange.SizeCount - 1
+                For iItemPtr = 0 To udtSizeRange.SizeCount - 2
                     lblSizeFrom(iItemPtr).Visible = True
                     lblSizeFrom(iItemPtr).Text = udtSizeRange.Sizes(iItemPtr)
                     lblSizeTo(iItemPtr).Visible = True

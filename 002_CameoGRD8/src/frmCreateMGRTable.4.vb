@@ -73,14 +73,8 @@ Partial Public Class frmCreateMGRTable
                         lblSizeFrom(X).Font = New Font(lblSizeFrom(X).Font, FontStyle.Bold)
                     End If
                     If CType(lblSizeTo(X), TextBox).Text = udtSizeRange.BaseSizeName Then
-                        ' Row 0 has no earlier row, so X - 1 would be -1.
-                        If X <> 0 Then
-                            lblSizeTo(X - 1).ForeColor = Color.DarkBlue
-                            lblSizeTo(X - 1).Font = New Font(lblSizeTo(X).Font, FontStyle.Bold)
-                        Else
-                            lblSizeTo(X).ForeColor = Color.DarkBlue
-                            lblSizeTo(X).Font = New Font(lblSizeTo(X).Font, FontStyle.Bold)
-                        End If
+                        lblSizeTo(X).ForeColor = Color.DarkBlue
+                        lblSizeTo(X).Font = New Font(lblSizeTo(X).Font, FontStyle.Bold)
                     End If
 
                     cboInc(X).Visible = True

@@ -109,6 +109,8 @@ Partial Public Class frmEdit
             Exit Sub
         Catch ex As Exception
             Call GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
+        Finally
+            bSelectAllFlag = False
         End Try
     End Sub
     Private Sub CAD1_DeSelectAllEvent() Handles CAD1.DeSelectAllEvent

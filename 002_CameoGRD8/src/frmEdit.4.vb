@@ -117,13 +117,15 @@ UngroupNow:
                     bReturn = gActiveCAD.DeSelectAll()
                     Call gActiveCAD.SelectSymbolsByName(sPieceSizeName)
                     bReturn = gActiveCAD.FirstSelected(lFirstNode)
-                    ' The move is from the first point of the first selected entity, so that
-                    ' point, not the piece's left edge, ends up at the target.
+                    ' The height of the move comes from the first point of the first selected
+                    ' entity; the piece's left edge ends up at the target.
                     Call gActiveCAD.GetPoint(lFirstNode, 0, uOldBP.X, uOldBP.Y)
 
                     ' Move it over
                     If gActiveCAD.IsAnythingSelected Then
-                        Call gActiveCAD.MoveSelected(uOldBP.X, uOldBP.Y, uCurrentZoomBP.X, uCurrentZoomBP.Y)
+                        Call gActiveCAD.ZoomSelectedTool()
+                        Call GetCurrentZoomBP(uMaxBP, uMinBP)
+                        Call gActiveCAD.MoveSelected(uMinBP.X, uOldBP.Y, uCurrentZoomBP.X, uCurrentZoomBP.Y)
                     End If
                     bReturn = gActiveCAD.DeSelectAll()
                 Next j

@@ -32,7 +32,7 @@ Public Class frmInput
             gsInputBox = txtInput.Text
             Me.Dispose()
         Else
-            sMsg = sInputText
+            sMsg = "Please enter a table name."
             iResponse = CustomBox(sMsg, 1)
         End If
     End Sub

@@ -387,6 +387,7 @@ Partial Public Class frmPointGrade
             Me.Dispose()
             gsFormFlag = "frmWelcome"
             ShowForm()
+            Exit Sub
         End If
 
         If iResponse = 2 Then

@@ -114,7 +114,7 @@ Partial Public Class frmPointGrade
 
         Dim n As Long
         Dim iPieceNum As Integer   'this is the PieceNum for each pattern piece selected
-        Dim sDartName As Long
+        Dim sDartName As String
         Dim bMoreEntities As Boolean
         n = -1
         Try
@@ -123,9 +123,8 @@ Partial Public Class frmPointGrade
             bMoreEntities = gActiveCAD.First(n)		'get first entity
             Do While bMoreEntities
                 sDartName = gActiveCAD.GetXData(n, gXData_PatternType)	 'store sDartName as Xdata for the nth entity
-                ' A non-numeric prefix throws here, which ends the scan through the Catch and
-                ' skips the redraw.
-                iPieceNum = CInt(Mid(sDartName, 1, 2))	 'get  xData
+                ' A non-numeric prefix matches no piece, so the scan goes on to the next entity.
+                If IsNumeric(Mid(sDartName, 1, 2)) Then iPieceNum = CInt(Mid(sDartName, 1, 2)) Else iPieceNum = -1	 'get  xData
                 ' Entity piece numbers are offset by 10 from tree indices, e.g. tree piece 3
                 ' matches XData starting "13".
                 If iPieceNum = (iSelectedPieceNum + 10) Then

@@ -95,7 +95,7 @@ Public Class frmSizeRanges
         Try
             ' Without a fresh list click, Open falls back to whatever name udtSizeRange already
             ' holds, such as the range last opened or saved.
-            If bRangeSelected Then
+            If bRangeSelected AndAlso lstSizeRanges.SelectedItem IsNot Nothing Then
                 udtSizeRange.SizeRangeName = lstSizeRanges.SelectedItem.ToString()
             End If
             If udtSizeRange.SizeRangeName = "" Then
@@ -287,14 +287,20 @@ Public Class frmSizeRanges
             If txtNumSizes.Text <> "" Then
                 ' CInt rounds any fraction and throws on non-numeric text, and the Catch reports
                 ' it. Entering 5 enables slots 0 to 4.
-                udtSizeRange.SizeCount = CInt(txtNumSizes.Text)
+                Dim iCountEntered As Integer = CInt(txtNumSizes.Text)
+                If iCountEntered > 20 Then
+                    sMsg = "Size ranges cannot have more than 20 sizes."
+                    iResponse = CustomBox(sMsg, 1)
+                    Exit Sub
+                End If
+                udtSizeRange.SizeCount = iCountEntered
             Else
                 sMsg = "Please enter the number of sizes."
                 iResponse = CustomBox(sMsg, 1)
                 Exit Sub
             End If
-            ' The count is not capped here, and the control lists hold twenty entries, indexes 0
-            ' to 19.
+            ' Counts above twenty are refused above, and the control lists hold twenty entries,
+            ' indexes 0 to 19.
             For iCount As Integer = 0 To udtSizeRange.SizeCount - 1
                 txtSize.Item(iCount).Enabled = True
                 cboColor.Item(iCount).Enabled = True

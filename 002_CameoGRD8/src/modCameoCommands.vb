@@ -682,14 +682,17 @@ Module modCameoCommands
                 For i = 0 To lSelCount - 1
                     lKind = gActiveCAD.GetKind(lEHandle)
 
-                    ' Each line or arc writes its length into one variable and zeroes the other,
-                    ' so the sum adds only the current entity.
+                    ' Each line, arc or polyline writes its length into one variable and zeroes
+                    ' the other, so the sum adds only the current entity.
                     If lKind = eCameoObjects.cpLine Then
                         bStatus = gActiveCAD.EntityLength(lEHandle, dEntLen1)
                         dEntLen2 = 0
                     ElseIf lKind = eCameoObjects.cpArc Then
                         bStatus = gActiveCAD.EntityLength(lEHandle, dEntLen2)
                         dEntLen1 = 0
+                    ElseIf lKind = eCameoObjects.cpPoly Then
+                        bStatus = gActiveCAD.EntityLength(lEHandle, dEntLen1)
+                        dEntLen2 = 0
                     End If
                     If lKind = eCameoObjects.cpLine Or lKind = eCameoObjects.cpArc Or lKind = eCameoObjects.cpPoly Then
                         dTotalLength = dTotalLength + dEntLen1 + dEntLen2
@@ -853,10 +856,10 @@ Module modCameoCommands
             Dim iCount As Integer = 0
             Dim i As Long = 0
 
-            bStatus = gActiveCAD.First(lEHandle)
             ' Everything is deselected first, so only the entities flagged during the walk are
             ' erased at the end.
             bStatus = gActiveCAD.DeSelectAll
+            bStatus = gActiveCAD.First(lEHandle)
 
             Do While bStatus
 
@@ -927,8 +930,8 @@ Module modCameoCommands
             Dim p0 As Point2d
             Dim p2 As Point2d
 
-            bStatus = gActiveCAD.First(lEHandle)
             bStatus = gActiveCAD.DeSelectAll
+            bStatus = gActiveCAD.First(lEHandle)
 
             Do While bStatus
 
@@ -936,9 +939,9 @@ Module modCameoCommands
 
                 If lKind = eCameoObjects.cpSymbol Then
                     gActiveCAD.GetEntityExtents(lEHandle, p0.X, p0.Y, p2.X, p2.Y)
-                    ' A symbol counts as empty when the absolute minimum and maximum coordinates
+                    ' A symbol counts as empty when the minimum and maximum coordinates
                     ' of its extents match on both axes, as with extents (0,0) to (0,0).
-                    If Math.Abs(p0.X) = Math.Abs(p2.X) And Math.Abs(p0.Y) = Math.Abs(p2.Y) Then
+                    If p0.X = p2.X And p0.Y = p2.Y Then
                         bStatus = gActiveCAD.SetSelected(lEHandle, True)
                         iCount = iCount + 1
                     End If

@@ -85,10 +85,11 @@ Module modGradeCGRStyles
             ' parameter.
             Cmd = "SELECT * FROM " & udtRuleTable.TableName & " WHERE Rules = @Rule"
 
-            Dim DA As New SqlCeDataAdapter(Cmd, Conn)
-            DA.SelectCommand.Parameters.AddWithValue("@Rule", RuleNum)
+            Using DA As New SqlCeDataAdapter(Cmd, Conn), SelCmd As SqlCeCommand = DA.SelectCommand
+                DA.SelectCommand.Parameters.AddWithValue("@Rule", RuleNum)
 
-            DA.Fill(RuleNumDT)
+                DA.Fill(RuleNumDT)
+            End Using
             For Each ROWS As DataRow In RuleNumDT.Rows
                 ROWS = RuleNumDT.Rows(Counter)
                 If CStr(ROWS("XY")) = "X" Then
@@ -130,10 +131,11 @@ Module modGradeCGRStyles
         Try
             Cmd = "SELECT * FROM " & udtRuleTable.TableName & " WHERE Rules = @Rule"
 
-            Dim DA As New SqlCeDataAdapter(Cmd, Conn)
-            DA.SelectCommand.Parameters.AddWithValue("@Rule", RuleNum)
+            Using DA As New SqlCeDataAdapter(Cmd, Conn), SelCmd As SqlCeCommand = DA.SelectCommand
+                DA.SelectCommand.Parameters.AddWithValue("@Rule", RuleNum)
 
-            DA.Fill(RuleNumDT)
+                DA.Fill(RuleNumDT)
+            End Using
             Total = RuleNumDT.Rows.Count
 
             For Each ROWS As DataRow In RuleNumDT.Rows
@@ -174,10 +176,11 @@ Module modGradeCGRStyles
         Try
             Cmd = "SELECT * FROM " & udtRuleTable.TableName & " WHERE Rules = @Rule"
 
-            Dim DA As New SqlCeDataAdapter(Cmd, Conn)
-            DA.SelectCommand.Parameters.AddWithValue("@Rule", RuleNum)
+            Using DA As New SqlCeDataAdapter(Cmd, Conn), SelCmd As SqlCeCommand = DA.SelectCommand
+                DA.SelectCommand.Parameters.AddWithValue("@Rule", RuleNum)
 
-            DA.Fill(RuleNumDT)
+                DA.Fill(RuleNumDT)
+            End Using
             Total = RuleNumDT.Rows.Count
 
             For Each ROWS As DataRow In RuleNumDT.Rows
@@ -278,6 +281,8 @@ Module modGradeCGRStyles
                         ' Zero-length line copies are not drawn.
                         If linelen > 0 Then
                             Call AddLineBP(p1, p2)
+                        Else
+                            Continue For
                         End If
                         gActiveCAD.Last(Last)
                         gActiveCAD.SetCurrentEntity(Last)
@@ -319,6 +324,8 @@ Module modGradeCGRStyles
                         ' length.
                         If arclen > 0 Then
                             Call AddArcBP(p1, p2, p3)
+                        Else
+                            Continue For
                         End If
                         gActiveCAD.Last(Last)
                         gActiveCAD.SetCurrentEntity(Last)

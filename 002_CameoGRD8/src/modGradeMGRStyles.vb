@@ -140,10 +140,12 @@ Module modGradeMGRStyles
                         'Add the line
                         Dim dLL As Double = LINELENGTH(P1, P2)
 
-                        ' When both graded ends coincide the length is 0 and no line is drawn.
-                        ' bLineAdded then keeps its previous value.
+                        ' When both graded ends coincide the length is 0, no line is drawn and
+                        ' the size is skipped.
                         If dLL > 0 Then
                             bLineAdded = AddLineBP(P1, P2)
+                        Else
+                            Continue For
                         End If
 
 

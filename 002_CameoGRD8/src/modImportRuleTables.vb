@@ -19,7 +19,7 @@ Module modImportRuleTables
             ' The file must follow a fixed line order. There are five header lines, then a
             ' grade-units line only when units are not METRIC, then the table name, base size,
             ' size count and size list. Each field is the text after ": ".
-            Dim clsStreamReader As New IO.StreamReader(sFileName)
+            Using clsStreamReader As New IO.StreamReader(sFileName)
             Dim sRecord As String = ""
             sRecord = clsStreamReader.ReadLine()
 
@@ -164,6 +164,7 @@ Module modImportRuleTables
             ' Both open it for reading only.
             GetGradeRules(sFileName)
             clsStreamReader.Close()
+            End Using
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)

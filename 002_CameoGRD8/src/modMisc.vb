@@ -460,7 +460,6 @@ Module modMisc
                             bOk = gActiveCAD.SetSelected(glEHandle, True)
                         End If
                     End If
-                    glEHandle = i
                     bOk = gActiveCAD.Next(glEHandle)
                 End While
 
@@ -698,6 +697,9 @@ Module modMisc
                 dArcLength = LENGTHOFARC(bpP1, bpP2, bpP3)
                 dLineLength = 0
                 sType = "Arc"
+            Else
+                dLineLength = 0
+                dArcLength = 0
             End If
 
             ' Lines and arcs are summed, e.g. lines of 2.5 and 1.25 show 3.75. The type, layer,

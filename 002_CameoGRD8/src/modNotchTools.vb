@@ -55,18 +55,18 @@ Module modNotchTools
 		For Ndx = 0 To DefCount - 1
 			
 			' With Option Compare Text, InStr ignores case here. Any definition name containing
-			' "Slit" is counted, and with none the loop does not run.
+			' "Slit" is looked at, and with none the loop does not run.
 			SplitPos = InStr(1, SNString, "Slit")
 			If SplitPos > 0 Then
 				'found one
-				SSNum = SSNum + 1
+				SSNum = Math.Max(SSNum, CLng(Val(Mid(SNString, SplitPos + 4))) + 1)
 			End If
 			
 			SNString = gActiveCAD.GetNextSymbolDefName
 			
 		Next 
-		' The count becomes the suffix. With three matching definitions the name is "Slit3", and
-		' with none it is "Slit0".
+		' One past the highest suffix in use becomes the suffix. With "Slit0" to "Slit2" the name
+		' is "Slit3", and with none it is "Slit0".
 		SNString = "Slit" & SSNum
 		gActiveCAD.SymbolCreate(SNString, Pt3.X, Pt3.Y)
 		gActiveCAD.SetDoNotExplodeDef(SNString, True)

@@ -389,11 +389,13 @@ Module modPointGrade
                 ErasePoints()
 
                 frmPointGrade.CAD1.SetLayer(-1, 1)
+                frmPointGrade.btnStart.Enabled = True
                 frmPointGrade.btnGrade.Enabled = False
                 frmPointGrade.btnAttach.Enabled = False
 
                 frmPointGrade.CAD1.RedrawTool()
 
+                gbStart = True
                 gbGrade = False
                 gbAttach = False
             Else

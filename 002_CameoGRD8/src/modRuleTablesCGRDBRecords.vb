@@ -232,6 +232,8 @@ Module modRuleTablesCGRDBRecords
 
         Catch ex As Exception
             GeneralError(MethodBase.GetCurrentMethod().Name, ex)
+        Finally
+            Conn.Close()
         End Try
     End Sub
 
@@ -290,12 +292,13 @@ Module modRuleTablesCGRDBRecords
                 If CStr(Dr("XY")) = "X" Then
                     sTemp = ""
                     If Not DBNull.Value.Equals(Dr("Description")) Then sDesc = Dr("Description")
-                    ' XRule and YRule hold 21 values, so SizeCount above 21 fails here. The arrays
-                    ' are module level, so a null cell reuses the value left at that index by an
-                    ' earlier row or call.
+                    ' XRule and YRule hold 21 values, so SizeCount above 21 fails here. A null
+                    ' cell is written as 0.
                     For i = 0 To udtRuleTable.SizeCount - 1
                         If Not DBNull.Value.Equals(Dr("Size_" & udtRuleTable.Sizes(i))) Then
                             XRule(i) = (Dr("Size_" & udtRuleTable.Sizes(i)))
+                        Else
+                            XRule(i) = 0
                         End If
                         ' Invariant culture always writes a "." decimal point, so a value such as
                         ' 0.25 cannot be split by the ", " separators.
@@ -317,6 +320,8 @@ Module modRuleTablesCGRDBRecords
                     For i = 0 To udtRuleTable.SizeCount - 1
                         If Not DBNull.Value.Equals(Dr("Size_" & udtRuleTable.Sizes(i))) Then
                             YRule(i) = (Dr("Size_" & udtRuleTable.Sizes(i)))
+                        Else
+                            YRule(i) = 0
                         End If
                         sTemp += YRule(i).ToString(Globalization.CultureInfo.InvariantCulture)
                         If i <> udtRuleTable.SizeCount - 1 Then
@@ -330,7 +335,7 @@ Module modRuleTablesCGRDBRecords
             Next
 
         Catch ex As Exception
-            GeneralErrorNoDialog(MethodBase.GetCurrentMethod().Name, ex)
+            GeneralError(MethodBase.GetCurrentMethod().Name, ex)
         Finally
             Dt.Dispose()
         End Try
@@ -352,7 +357,7 @@ Module modRuleTablesCGRDBRecords
 
         Try
             'Read Rule Table into datatable
-            sSql = "SELECT * FROM " & udtRuleTable.TableName
+            sSql = "SELECT * FROM " & udtRuleTable.TableName & " ORDER BY Rules, XY"
             Dim da As New SqlCeDataAdapter(sSql, Conn)
 
             da.Fill(Dt)
@@ -363,17 +368,16 @@ Module modRuleTablesCGRDBRecords
                 Dr = Dt.Rows(iRule)
 
                 If CStr(Dr("XY")) = "X" Then
-                    ' The rule number read from the X row is reused for the Y row that follows.
-                    ' This relies on rows coming back as X then Y for each rule.
+                    ' The rows are sorted by rule, so each rule's X row comes just before its Y row.
                     sRule = Dr("Rules")
                     sRuleNum = i
-                    UpdateRuleNumbers(sRuleNum, sRule)
+                    UpdateRuleNumbers(sRuleNum, Dr("ID"))
 
                 End If
 
                 If CStr(Dr("XY")) = "Y" Then
                     sRuleNum = i
-                    UpdateRuleNumbers(sRuleNum, sRule)
+                    UpdateRuleNumbers(sRuleNum, Dr("ID"))
 
                     ' i advances only after a Y row, so the X and Y rows of a rule share one
                     ' number. Pairs numbered 3, 7 and 9 become 0, 1 and 2.
@@ -383,13 +387,13 @@ Module modRuleTablesCGRDBRecords
                 iRule = iRule + 1
             Next
 
+            sMsg = "Table " & udtRuleTable.TableName & " has been renumbered."
+            CustomBox(sMsg, 1)
+
         Catch ex As Exception
             GeneralErrorNoDialog(MethodBase.GetCurrentMethod().Name, ex)
         Finally
             Dt.Dispose()
-            ' This is in Finally, so the message is shown even after an error has been logged.
-            sMsg = "Table " & udtRuleTable.TableName & " has been renumbered."
-            CustomBox(sMsg, 1)
         End Try
 
     End Sub
@@ -398,9 +402,9 @@ Module modRuleTablesCGRDBRecords
     ''' Update "X" Rule recordset with a new number
     ''' </summary>
     ''' <param name="sRuleNum"></param>
-    ''' <param name="sOldRule"></param>
-    ''' <remarks>sOldRule is used as the search key in the SQL string</remarks>
-    Private Sub UpdateRuleNumbers(ByVal sRuleNum As String, ByVal sOldRule As String)
+    ''' <param name="oID"></param>
+    ''' <remarks>oID is used as the search key in the SQL string</remarks>
+    Private Sub UpdateRuleNumbers(ByVal sRuleNum As String, ByVal oID As Object)
 
         ' This uses its own connection, opened and closed on each call, separate from the module's
         ' Conn.
@@ -411,12 +415,12 @@ Module modRuleTablesCGRDBRecords
         Try
             cmdUpdate.Connection = cn
             cn.Open()
-            ' Every row holding the old number is updated, so one call changes both the X and the
-            ' Y row of a rule.
-            sql = "UPDATE " & udtRuleTable.TableName & " SET Rules = @RuleNum WHERE Rules = @OldRule"
+            ' Only the row with this ID is updated, so the X and the Y row of a rule take one call
+            ' each.
+            sql = "UPDATE " & udtRuleTable.TableName & " SET Rules = @RuleNum WHERE ID = @ID"
             cmdUpdate.CommandText = sql
             cmdUpdate.Parameters.AddWithValue("@RuleNum", If(sRuleNum, ""))
-            cmdUpdate.Parameters.AddWithValue("@OldRule", If(sOldRule, ""))
+            cmdUpdate.Parameters.AddWithValue("@ID", oID)
             cmdUpdate.ExecuteNonQuery()
 
 

@@ -77,7 +77,7 @@ Module modRuleTablesPGRDBRecords
             For Each dRec In td.Rows
                 dRec = td.Rows(iIndex)
                 If CStr(dRec("XY")) = "X" Then
-                    If CStr(dRec("Description")) <> "" Then
+                    If Not DBNull.Value.Equals(dRec("Description")) AndAlso CStr(dRec("Description")) <> "" Then
                         If Not DBNull.Value.Equals(dRec("Description")) Then
                             CaseDesc = CStr(dRec("Description"))
                         End If
@@ -189,6 +189,7 @@ Module modRuleTablesPGRDBRecords
             GeneralError(ThisMethod, ex)
         Finally
             Conn.Close()
+            sCommand.Dispose()
         End Try
 
         ' Runs even if the inserts failed, because it is outside the Try.

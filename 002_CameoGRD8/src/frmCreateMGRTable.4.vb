@@ -351,6 +351,13 @@ Partial Public Class frmCreateMGRTable
             ' Spaces become underscores before the name is stored.
             udtRuleTable.TableName = ReplaceSpace(udtRuleTable.TableName, "_")
 
+            If CheckForRuleTableName() Then
+                sMsg = "Size table " & udtRuleTable.TableName & " already exists.  Please enter a different name."
+                udtRuleTable.TableName = ""
+                iResponse = CustomBox(sMsg, 1)
+                Return
+            End If
+
             'Tell the program we are copying table.
             gbCopyTableFlag = True
 

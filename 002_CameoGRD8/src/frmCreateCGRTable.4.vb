@@ -64,17 +64,9 @@ Partial Public Class frmCreateCGRTable
                         lblSizeFrom(iItemPtr).Font = New System.Drawing.Font(lblSizeFrom(iItemPtr).Font, FontStyle.Bold)
                     End If
 
-                    ' When row i grades into the base size, the previous row's "to" label is
-                    ' highlighted instead. On row 0 its own label is used.
                     If lblSizeTo(iItemPtr).Text = udtSizeRange.BaseSizeName Then
-                        If iItemPtr = 0 Then
-                            lblSizeTo(iItemPtr).ForeColor = Color.DarkBlue
-                            lblSizeTo(iItemPtr).Font = New System.Drawing.Font(lblSizeTo(iItemPtr).Font, FontStyle.Bold)
-                        Else
-                            lblSizeTo(iItemPtr - 1).ForeColor = Color.DarkBlue
-                            lblSizeTo(iItemPtr - 1).Font = New System.Drawing.Font(lblSizeTo(iItemPtr - 1).Font, FontStyle.Bold)
-                        End If
-
+                        lblSizeTo(iItemPtr).ForeColor = Color.DarkBlue
+                        lblSizeTo(iItemPtr).Font = New System.Drawing.Font(lblSizeTo(iItemPtr).Font, FontStyle.Bold)
                     End If
                     cboInc(iItemPtr).Visible = True
                     ' The increment list depends on body type and units, and body type 2 gets

@@ -150,7 +150,7 @@ Module modNotchTools
 			SplitPos = InStr(1, SNString, "TNotch")
 			If SplitPos > 0 Then
 				'found one
-				SSNum = SSNum + 1
+				SSNum = Math.Max(SSNum, CLng(Val(Mid(SNString, SplitPos + 6))) + 1)
 			End If
 			
 			SNString = gActiveCAD.GetNextSymbolDefName
@@ -235,7 +235,7 @@ Module modNotchTools
 			SplitPos = InStr(1, SNString, "VNotch")
 			If SplitPos > 0 Then
 				'found one
-				SSNum = SSNum + 1
+				SSNum = Math.Max(SSNum, CLng(Val(Mid(SNString, SplitPos + 6))) + 1)
 			End If
 			
 			SNString = gActiveCAD.GetNextSymbolDefName
@@ -338,7 +338,7 @@ Module modNotchTools
 			SplitPos = InStr(1, SNString, "UNotch")
 			If SplitPos > 0 Then
 				'found one
-				SSNum = SSNum + 1
+				SSNum = Math.Max(SSNum, CInt(Val(Mid(SNString, SplitPos + 6))) + 1)
 			End If
 			
 			SNString = gActiveCAD.GetNextSymbolDefName
@@ -436,7 +436,7 @@ Module modNotchTools
 			SplitPos = InStr(1, SNString, "Castle")
 			If SplitPos > 0 Then
 				'found one
-				SSNum = SSNum + 1
+				SSNum = Math.Max(SSNum, CInt(Val(Mid(SNString, SplitPos + 6))) + 1)
 			End If
 			
 			SNString = gActiveCAD.GetNextSymbolDefName

@@ -97,7 +97,7 @@ Module modRuleTablesCGRDBRecords
             For Each Dr In Dt.Rows
                 Dr = Dt.Rows(i)
                 If CStr(Dr("XY")) = "X" Then
-                    If CStr(Dr("Description")) <> "" Then
+                    If Not DBNull.Value.Equals(Dr("Description")) AndAlso CStr(Dr("Description")) <> "" Then
                         sRule = Dr("Description")
                         sRuleNum = Dr("Rules")
 

@@ -330,6 +330,8 @@ Partial Public Class frmEdit
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
+        Finally
+            bSelectAllFlag = False
         End Try
     End Sub
 
@@ -531,6 +533,8 @@ Partial Public Class frmEdit
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
+        Finally
+            bSelectAllFlag = False
         End Try
     End Sub
 

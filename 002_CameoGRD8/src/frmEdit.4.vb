@@ -76,6 +76,8 @@ UngroupNow:
 
 		Catch ex As Exception
 			Call GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
+		Finally
+			bSelectAllFlag = False
 		End Try
 
 	End Sub

@@ -54,6 +54,8 @@ Public Class CGRTableTests
             InsertSizeRange("CreateRange", "10", "8", "10", "12")
             Dim frm As frmCreateCGRTable = OpenTablesScreen()
             frm.cboSizeRange.SelectedIndex = frm.cboSizeRange.Properties.Items.IndexOf("CreateRange")
+            ' One increment row per step between sizes: 8 to 10 and 10 to 12.
+            Assert.Equal({"8", "10", ""}, {frm.lblSizeFrom0.Text, frm.lblSizeFrom1.Text, frm.lblSizeFrom2.Text})
             frm.txtTableName.Text = "Misses"
             frm.txtNotes.Text = "Basic misses rules"
             AnswerNextDialog("Yes")
@@ -109,6 +111,17 @@ Public Class CGRTableTests
         Assert.Equal("Neck", Dt.Rows(2)("Description"))
         Assert.Equal({-0.25, 0.0, 0.25}, {Dt.Rows(2)("Size_S"), Dt.Rows(2)("Size_M"), Dt.Rows(2)("Size_L")})
         Assert.Equal({0.125, 0.0, -0.125}, {Dt.Rows(3)("Size_S"), Dt.Rows(3)("Size_M"), Dt.Rows(3)("Size_L")})
+
+        ' A copy onto a name in use is refused and leaves that table as it was.
+        ClickTable(frm, "Tops")
+        AnswerNextForm(Of frmInput)(Sub(f)
+                                        f.txtInput.Text = "TopsCopy"
+                                        f.btnSelect.PerformClick()
+                                    End Sub)
+        AnswerNextDialog("OK")
+        frm.btnCopy.PerformClick()
+        Assert.Equal("Grade rule table TopsCopy already exists.  Please enter a different name.", sLastMessage)
+        Assert.Equal({0, 0, 1, 1}, RuleNumbers("TopsCopy"))
     End Sub
 
     <Fact>
@@ -123,6 +136,17 @@ Public Class CGRTableTests
         frm.btnRenumber.PerformClick()
         Assert.Equal("Table GAPS has been renumbered.", sLastMessage)
         Assert.Equal({0, 0, 1, 1, 2, 2}, RuleNumbers("Gaps"))
+
+        ' A rule whose new number is another rule's old one keeps its own rows.
+        InsertCGRTable("Swapped", "GapRange", 0, 16, "8", "10")
+        InsertCGRRule("Swapped", 2, "Hem", {1, 2}, {3, 4})
+        InsertCGRRule("Swapped", 1, "Neck", {5, 6}, {7, 8})
+        LoadCGRRuleTablesListBox()
+        ClickTable(frm, "Swapped")
+        AnswerNextDialog("Yes")
+        AnswerNextDialog("OK")
+        frm.btnRenumber.PerformClick()
+        Assert.Equal({0, 0, 2, 2, 1, 1}, RuleNumbers("Swapped"))
     End Sub
 
     <Fact>

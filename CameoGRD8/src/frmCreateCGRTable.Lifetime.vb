@@ -1,5 +1,5 @@
 Imports DevExpress.XtraEditors
-Imports CADEngineCameo.NET
+Imports CADEngine.NET
 Imports System.Data.SqlServerCe
 Imports IsmGeneral
 Imports System.Windows.Forms

@@ -4,7 +4,7 @@ Imports PLUSCommunicatorNet
 
 Imports System.Math
 
-Imports CADEngine.PlusNet.Units
+Imports CADEngineCameo.PlusNet.Units
 
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraEditors

@@ -123,7 +123,7 @@ Partial Public Class frmEdit
     End Sub
     Private Sub CAD1_OnDeleteKey() Handles CAD1.DeleteKey
         If Me.CAD1.IsAnythingSelected Then
-            glCurrUserTool = 2070
+            glCurrUserTool = eCameoCommands.cpErase
             If glCurrUserTool > 0 Then Call TrackUndo()
         End If
         Me.CAD1.RedrawTool()
@@ -145,10 +145,10 @@ Partial Public Class frmEdit
         ' Cleanup for the active tool. Move point (2135) clears its selection, and notch (2150)
         ' and text (2241) abort their pending operation.
         Select Case glCurrUserTool
-            Case 2135
+            Case eCameoCommands.cpMovePt
                 Dim bOK As Boolean
                 bOK = Me.CAD1.DeSelectAll
-            Case 2150, 2241
+            Case eCameoCommands.cpNotch, eCameoCommands.cpText
                 Me.CAD1.AbortOperation
         End Select
         Me.CAD1.ClearCommand
@@ -164,7 +164,7 @@ Partial Public Class frmEdit
             Case 2100 To 2101
             ' Zoom commands are handled apart, so they never replace the current or previous user
             ' tool.
-            Case 2270, 2273
+            Case eCameoCommands.cpZA, eCameoCommands.cpZW
                 glCurrZoomTool = CommandID
                 Call ProcessZoomCommands()
             Case Else
@@ -219,41 +219,41 @@ Partial Public Class frmEdit
         Call CADMouseDown(X, Y)
     End Sub
     Private Sub btnLine_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLine.ItemClick
-        glCurrUserTool = 2120
+        glCurrUserTool = eCameoCommands.cpLine
         Call TrackUndo()
     End Sub
     Private Sub btnArc_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArc.ItemClick
-        glCurrUserTool = 2004
+        glCurrUserTool = eCameoCommands.cpArc
         Call TrackUndo()
     End Sub
     Private Sub btnText_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnText.ItemClick
-        glCurrUserTool = 2241
+        glCurrUserTool = eCameoCommands.cpText
         Call TrackUndo()
     End Sub
     Private Sub btnCopy_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.ItemClick
-        glCurrUserTool = 2035
+        glCurrUserTool = eCameoCommands.cpCopy
         Call TrackUndo()
     End Sub
     Private Sub btnIntersect_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIntersect.ItemClick
-        glCurrUserTool = 2110
+        glCurrUserTool = eCameoCommands.cpTrim
         Call TrackUndo
     End Sub
     Private Sub btnMovePt_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMovePt.ItemClick
         ' Move point starts its tool directly instead of going through TrackUndo.
-        glCurrUserTool = 2135
+        glCurrUserTool = eCameoCommands.cpMovePt
         gActiveCAD.MovePointTool()
         gActiveCAD.RedrawTool()
     End Sub
     Private Sub btnRotate_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRotate.ItemClick
-        glCurrUserTool = 2190
+        glCurrUserTool = eCameoCommands.cpZD
         Call TrackUndo()
     End Sub
     Private Sub btnNotches_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNotches.ItemClick
-        glCurrUserTool = 2150
+        glCurrUserTool = eCameoCommands.cpNotch
         Call TrackUndo
     End Sub
     Private Sub btnSymbols_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSymbols.ItemClick
-        glCurrUserTool = 2182
+        glCurrUserTool = eCameoCommands.cpTM
         Call TrackUndo
     End Sub
 End Class

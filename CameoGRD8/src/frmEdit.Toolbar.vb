@@ -365,52 +365,52 @@ Partial Public Class frmEdit
     End Sub
 
     Private Sub btnUndo_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUndo.ItemClick
-        glCurrUserTool = 2163
+        glCurrUserTool = eCameoCommands.cpUndo
         Call TrackUndo()
     End Sub
 
     Private Sub btnFlipH_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFlipH.ItemClick
-        glCurrUserTool = 2083
+        glCurrUserTool = eCameoCommands.cpFlipH
         Call ProcessCameoCommands()
     End Sub
 
     Private Sub btnFlipV_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFlipV.ItemClick
-        glCurrUserTool = 2089
+        glCurrUserTool = eCameoCommands.cpFlipV
         Call ProcessCameoCommands()
     End Sub
 
     Private Sub btnMirror_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMirror.ItemClick
-        glCurrUserTool = 2133
+        glCurrUserTool = eCameoCommands.cpMirror
         Call ProcessCameoCommands()
     End Sub
 
     Private Sub btnScale_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScale.ItemClick
-        glCurrUserTool = 2229
+        glCurrUserTool = eCameoCommands.cpScale
         Call ProcessCameoCommands()
     End Sub
 
     Private Sub btnZoomAll_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomAll.ItemClick
-        glCurrZoomTool = 2270
+        glCurrZoomTool = eCameoCommands.cpZA
         Call ProcessZoomCommands()
     End Sub
 
     Private Sub btnZoomWindow_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomWindow.ItemClick
-        glCurrZoomTool = 2273
+        glCurrZoomTool = eCameoCommands.cpZW
         Call ProcessZoomCommands()
     End Sub
 
     Private Sub btnZoomIn_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomIn.ItemClick
-        glCurrZoomTool = 2271
+        glCurrZoomTool = eCameoCommands.cpZI
         Call ProcessZoomCommands()
     End Sub
 
     Private Sub btnZoomOut_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomOut.ItemClick
-        glCurrZoomTool = 2272
+        glCurrZoomTool = eCameoCommands.cpZO
         Call ProcessZoomCommands()
     End Sub
 
     Private Sub btnTM_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTM.ItemClick
-        glCurrUserTool = 2242
+        glCurrUserTool = eCameoCommands.cpSnap
         Call ProcessCameoCommands()
     End Sub
 

@@ -481,7 +481,7 @@ Partial Public Class frmPointGrade
             Case 2100, 2101
                 Exit Sub
 
-            Case 2270, 2273
+            Case eCameoCommands.cpZA, eCameoCommands.cpZW
                 glCurrZoomTool = CommandID
                 Call ProcessZoomCommands()
 
@@ -506,9 +506,9 @@ Partial Public Class frmPointGrade
         Dim bResult As Boolean
         lblCmd.Text = ""
         Select Case glCurrUserTool
-            Case 2135
+            Case eCameoCommands.cpMovePt
                 bResult = CAD1.DeSelectAll()
-            Case 2150, 2241
+            Case eCameoCommands.cpNotch, eCameoCommands.cpText
                 CAD1.AbortOperation()
         End Select
 

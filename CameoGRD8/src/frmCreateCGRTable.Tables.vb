@@ -21,7 +21,7 @@ Partial Public Class frmCreateCGRTable
             ReDim udtRuleTable.DartTypes(7)
             udtRuleTable.TableName = ""
             ' CGRD always grades to half units.
-            udtRuleTable.GradeMethod = 2
+            udtRuleTable.GradeMethod = enGradeMethod.CGR
             ' optFraction runs only on Click, so checking optFraction0 below does not set
             ' GradeUnits; it is set here to match that default.
             udtRuleTable.GradeUnits = 16
@@ -94,7 +94,7 @@ Partial Public Class frmCreateCGRTable
             End If
 
             ' CGRD always grades to half units.
-            udtRuleTable.GradeMethod = 2
+            udtRuleTable.GradeMethod = enGradeMethod.CGR
 
             '   Check if this is a duplicate grade rule.
             If CheckForRuleTableName() = True Then
@@ -334,7 +334,7 @@ Partial Public Class frmCreateCGRTable
             udtRuleTable.TableName = txtTableName.Text
 
             ' CGRD always grades to the half-unit.
-            udtRuleTable.GradeMethod = 2
+            udtRuleTable.GradeMethod = enGradeMethod.CGR
 
             '   Check to see if this table is already in DB.  If so, load the information
             '   for this table, otherwise, wait for the size range to be selected.
@@ -416,7 +416,7 @@ Partial Public Class frmCreateCGRTable
 
         Try
             ' Set this Rule Table to grade to the partial size by using half-units.
-            udtRuleTable.GradeMethod = 2
+            udtRuleTable.GradeMethod = enGradeMethod.CGR
 
             If udtRuleTable.TableName = "" Then
                 sMsg = "Please select a grade rule table."

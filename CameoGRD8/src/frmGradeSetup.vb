@@ -385,10 +385,10 @@ Public Class frmGradeSetup
                 Exit Sub
         End Select
         Select Case udtRuleTable.GradeMethod
-            Case 1
+            Case enGradeMethod.MGR
                 LoadMGRRuleTablesComboBox()
                 LoadMGRStylesToGrade()
-            Case 2
+            Case enGradeMethod.CGR
                 LoadCGRRuleTablesComboBox()
                 LoadCGRStylesToGrade()
             Case Else
@@ -407,10 +407,10 @@ Public Class frmGradeSetup
         CAD1.ClearDrawing()
         CAD1.RedrawTool()
         Select Case udtRuleTable.GradeMethod
-            Case 1
+            Case enGradeMethod.MGR
                 LoadMGRRuleTablesComboBox()
                 LoadMGRStylesToGrade()
-            Case 2
+            Case enGradeMethod.CGR
                 LoadCGRRuleTablesComboBox()
                 LoadCGRStylesToGrade()
             Case Else
@@ -431,10 +431,10 @@ Public Class frmGradeSetup
         CAD1.ClearDrawing()
         CAD1.RedrawTool()
         Select Case udtRuleTable.GradeMethod
-            Case 1
+            Case enGradeMethod.MGR
                 LoadMGRRuleTablesComboBox()
                 LoadMGRStylesToGrade()
-            Case 2
+            Case enGradeMethod.CGR
                 LoadCGRRuleTablesComboBox()
                 LoadCGRStylesToGrade()
             Case Else
@@ -452,10 +452,10 @@ Public Class frmGradeSetup
         CAD1.ClearDrawing()
         CAD1.RedrawTool()
         Select Case udtRuleTable.GradeMethod
-            Case 1
+            Case enGradeMethod.MGR
                 LoadMGRRuleTablesComboBox()
                 LoadMGRStylesToGrade()
-            Case 2
+            Case enGradeMethod.CGR
                 LoadCGRRuleTablesComboBox()
                 LoadCGRStylesToGrade()
             Case Else

@@ -247,7 +247,7 @@ Module modImportRuleTables
         Dim bFound As Boolean = False
         Try
             udtRuleTable.TableType = ""
-            udtRuleTable.GradeMethod = 2
+            udtRuleTable.GradeMethod = enGradeMethod.CGR
             If modCreateMGRTables.CheckForRuleTableName() Then
                 bFound = True
                 sMsg = "Add Grade Rule Table " & udtRuleTable.TableName & "?"

@@ -47,14 +47,14 @@ Module modRuleTablesCGRDBRecords
                 Select Case CInt(Dr("GradeUnits"))
                     Case 16, 32, 64
                         If udtGlobal.iUnits = 0 Then
-                            If CInt(Dr("BodyType")) = udtGlobal.BodyType And CInt(Dr("GradeMethod")) = 2 Then    '2 = CGR
+                            If CInt(Dr("BodyType")) = udtGlobal.BodyType And CInt(Dr("GradeMethod")) = enGradeMethod.CGR Then
                                 SetCGRRuleTableTree(Dr("TableName"), Dr("SizeRangeName"), Dr("BaseSize"), Dr("SizeCount"),
                                                     Dr("GradeUnits"))
                             End If
                         End If
                     Case 1
                         If udtGlobal.iUnits = 1 Then
-                            If CInt(Dr("BodyType")) = udtGlobal.BodyType And CInt(Dr("GradeMethod")) = 2 Then    '2 = CGR
+                            If CInt(Dr("BodyType")) = udtGlobal.BodyType And CInt(Dr("GradeMethod")) = enGradeMethod.CGR Then
                                 SetCGRRuleTableTree(Dr("TableName"), Dr("SizeRangeName"), Dr("BaseSize"), Dr("SizeCount"),
                                                     Dr("GradeUnits"))
                             End If
@@ -135,13 +135,13 @@ Module modRuleTablesCGRDBRecords
                 Select Case CInt(Dr("GradeUnits"))
                     Case 16, 32, 64
                         If udtGlobal.iUnits = 0 Then
-                            If CInt(Dr("BodyType")) = udtGlobal.BodyType And CInt(Dr("GradeMethod")) = 2 Then ''2 = CGR
+                            If CInt(Dr("BodyType")) = udtGlobal.BodyType And CInt(Dr("GradeMethod")) = enGradeMethod.CGR Then
                                 cboRuleTables.Properties.Items.Add(CStr(Dr("TableName")))
                             End If
                         End If
                     Case 1
                         If udtGlobal.iUnits = 1 Then
-                            If CInt(Dr("BodyType")) = udtGlobal.BodyType And CInt(Dr("GradeMethod")) = 2 Then ''2 = CGR
+                            If CInt(Dr("BodyType")) = udtGlobal.BodyType And CInt(Dr("GradeMethod")) = enGradeMethod.CGR Then
                                 cboRuleTables.Properties.Items.Add(CStr(Dr("TableName")))
                             End If
                         End If

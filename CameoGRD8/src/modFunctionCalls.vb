@@ -243,7 +243,7 @@ Module modFunctionCalls
 
         Try
             Select Case gActiveCAD.GetKind(lHandle)
-                Case 1
+                Case eCameoObjects.cpLine
                     GetPointBP(lHandle, 0, bpA)
                     GetPointBP(lHandle, 1, bpB)
                     dLen = LINELENGTH(bpA, bpB)
@@ -260,7 +260,7 @@ Module modFunctionCalls
                     bpResult.Y = bpA.Y + (bpB.Y - bpA.Y) * dT / dLen
                     Return True
 
-                Case 8
+                Case eCameoObjects.cpArc
                     GetPointBP(lHandle, 0, bpA)
                     GetPointBP(lHandle, 1, bpB)
                     GetPointBP(lHandle, 2, bpC)
@@ -278,7 +278,7 @@ Module modFunctionCalls
                     bpResult.Y = bpCentre.Y + dRadius * Math.Sin(dAngle)
                     Return True
 
-                Case 3
+                Case eCameoObjects.cpCircle
                     GetPointBP(lHandle, 0, bpCentre)
                     GetPointBP(lHandle, 1, bpB)
                     dRadius = LINELENGTH(bpCentre, bpB)

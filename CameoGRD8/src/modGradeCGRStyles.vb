@@ -255,7 +255,7 @@ Module modGradeCGRStyles
                 p2.y = 0
                 p3.x = 0
                 p3.y = 0
-                If Kind = 1 Then 'Line
+                If Kind = eCameoObjects.cpLine Then
                     'get rule numbers and base points for line
                     Call GetRule1(HandleIndex)
                     Call GetPointBP(HandleIndex, 0, Point1)
@@ -299,7 +299,7 @@ Module modGradeCGRStyles
                         End If
                     Next iSize
 
-                ElseIf Kind = 8 Then 'Arc
+                ElseIf Kind = eCameoObjects.cpArc Then
                     'get rule numbers and base points for arc
                     Call GetRule1(HandleIndex)
                     Call GetPointBP(HandleIndex, 0, Point1)
@@ -335,7 +335,7 @@ Module modGradeCGRStyles
                         gActiveCAD.SetXData(Last, 4, 50 + iSize)
                     Next iSize
 
-                ElseIf Kind = 3 Then
+                ElseIf Kind = eCameoObjects.cpCircle Then
                     'get rule numbers
                     Call GetRule1(HandleIndex)
                     Call GetPointBP(HandleIndex, 0, Point1)
@@ -361,7 +361,7 @@ Module modGradeCGRStyles
                         gActiveCAD.SetXData(Last, 4, 50 + iSize)
                     Next iSize
 
-                ElseIf Kind = 2 Then
+                ElseIf Kind = eCameoObjects.cpPoint Then
                     Call GetRule1(HandleIndex)
                     Call GetPointBP(HandleIndex, 0, Point1)
                     For iSize = 0 To udtRuleTable.SizeCount - 1
@@ -379,7 +379,7 @@ Module modGradeCGRStyles
                         gActiveCAD.SetXData(Last, 4, 50 + iSize)
                     Next iSize
 
-                ElseIf Kind = 7 Then
+                ElseIf Kind = eCameoObjects.cpText Then
                     Call GetPointBP(HandleIndex, 0, Point1)
                     ' Text attributes are set once before the loop. Text is not graded: every size
                     ' gets a copy at the same base point, each in its own colour.
@@ -407,7 +407,7 @@ Module modGradeCGRStyles
                         gActiveCAD.SetXData(Last, 4, 50 + iSize)
                     Next iSize
 
-                ElseIf Kind = 14 Then
+                ElseIf Kind = eCameoObjects.cpSymbol Then
                     'get rule number
                     Call GetRule1(HandleIndex)
                     Call GetPointBP(HandleIndex, 0, Point1)
@@ -497,14 +497,14 @@ Module modGradeCGRStyles
                         Select Case Kind
                             ' Lines and circles have two rule points, arcs three, points and
                             ' symbols one. Text gets no label.
-                            Case 1, 3
+                            Case eCameoObjects.cpLine, eCameoObjects.cpCircle
                                 Call GetPointBP(HandleIndex, 0, p1)
                                 Call GetPointBP(HandleIndex, 1, p2)
                                 ValueRule1 = gActiveCAD.GetXData(HandleIndex, 1)
                                 ValueRule2 = gActiveCAD.GetXData(HandleIndex, 2)
                                 Call AddTextBP(p1, ValueRule1)
                                 Call AddTextBP(p2, ValueRule2)
-                            Case 8
+                            Case eCameoObjects.cpArc
                                 Call GetPointBP(HandleIndex, 0, p1)
                                 Call GetPointBP(HandleIndex, 1, p2)
                                 Call GetPointBP(HandleIndex, 2, p3)
@@ -514,7 +514,7 @@ Module modGradeCGRStyles
                                 Call AddTextBP(p1, ValueRule1)
                                 Call AddTextBP(p2, ValueRule2)
                                 Call AddTextBP(p3, ValueRule3)
-                            Case 14, 2
+                            Case eCameoObjects.cpSymbol, eCameoObjects.cpPoint
                                 Call GetPointBP(HandleIndex, 0, p1)
                                 ValueRule1 = gActiveCAD.GetXData(HandleIndex, 1)
                                 Call AddTextBP(p1, ValueRule1)

@@ -104,7 +104,7 @@ Module modGradeMGRStyles
                 P2.Y = 0
                 tempP3.X = 0
                 tempP3.Y = 0
-                If glEntityType = 1 Then
+                If glEntityType = eCameoObjects.cpLine Then
                     GetPointBP(glTempHandle(lTempCEH), 0, tempP1)
                     GetPointBP(glTempHandle(lTempCEH), 1, tempP2)
                     i1 = gActiveCAD.GetXData(glTempHandle(lTempCEH), 1)
@@ -176,7 +176,7 @@ Module modGradeMGRStyles
                         End If
 
                     Next k
-                ElseIf glEntityType = 8 Then
+                ElseIf glEntityType = eCameoObjects.cpArc Then
                     GetPointBP(glTempHandle(lTempCEH), 0, tempP1)
                     GetPointBP(glTempHandle(lTempCEH), 1, tempP2)
                     GetPointBP(glTempHandle(lTempCEH), 2, tempP4)
@@ -230,7 +230,7 @@ Module modGradeMGRStyles
                         gActiveCAD.SetXData(OffSet, 4, 50 + k)
 
                     Next k
-                ElseIf glEntityType = 3 Then
+                ElseIf glEntityType = eCameoObjects.cpCircle Then
                     GetPointBP(glTempHandle(lTempCEH), 0, tempP1)
                     GetPointBP(glTempHandle(lTempCEH), 1, tempP2)
                     i1 = gActiveCAD.GetXData(glTempHandle(lTempCEH), 1)
@@ -267,7 +267,7 @@ Module modGradeMGRStyles
                         gActiveCAD.SetXData(OffSet, 4, 50 + k)
 
                     Next k
-                ElseIf glEntityType = 2 Then
+                ElseIf glEntityType = eCameoObjects.cpPoint Then
                     GetPointBP(glTempHandle(lTempCEH), 0, tempP1)
                     i1 = gActiveCAD.GetXData(glTempHandle(lTempCEH), 1)
 
@@ -295,7 +295,7 @@ Module modGradeMGRStyles
                         gActiveCAD.SetXData(OffSet, 4, 50 + k)
 
                     Next k
-                ElseIf glEntityType = 7 Then
+                ElseIf glEntityType = eCameoObjects.cpText Then
                     ' Font, height, angle and justification are read from the source once and
                     ' applied before the size loop. Only colour, layer and position change per
                     ' size. JT is narrowed to Short for SetTextJustification.
@@ -336,7 +336,7 @@ Module modGradeMGRStyles
                         gActiveCAD.SetXData(OffSet, 4, 50 + k)
 
                     Next k
-                ElseIf glEntityType = 14 Then
+                ElseIf glEntityType = eCameoObjects.cpSymbol Then
                     GetPointBP(glTempHandle(lTempCEH), 0, tempP1)
 
                     i1 = gActiveCAD.GetXData(glTempHandle(lTempCEH), 1)
@@ -441,17 +441,17 @@ Module modGradeMGRStyles
             'First, determine how many points there are to create for the graded pattern
             Do While bOK = True
                 GEK = gActiveCAD.GetKind(CEH)
-                If GEK = 1 Then
+                If GEK = eCameoObjects.cpLine Then
                     giNumPoints = giNumPoints + 2
-                ElseIf GEK = 8 Then
+                ElseIf GEK = eCameoObjects.cpArc Then
                     giNumPoints = giNumPoints + 3
-                ElseIf GEK = 3 Then
+                ElseIf GEK = eCameoObjects.cpCircle Then
                     giNumPoints = giNumPoints + 2
-                ElseIf GEK = 14 Then
+                ElseIf GEK = eCameoObjects.cpSymbol Then
                     giNumPoints = giNumPoints + 1
-                ElseIf GEK = 2 Then
+                ElseIf GEK = eCameoObjects.cpPoint Then
                     giNumPoints = giNumPoints + 1
-                ElseIf GEK = 7 Then
+                ElseIf GEK = eCameoObjects.cpText Then
                     giNumPoints = giNumPoints + 1
                 End If
 

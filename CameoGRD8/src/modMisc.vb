@@ -342,7 +342,7 @@ Module modMisc
             bOk = gActiveCAD.First(llHandle)
             While bOk
                 iType = gActiveCAD.GetKind(llHandle)
-                If Not iType = 14 Then
+                If Not iType = eCameoObjects.cpSymbol Then
                     lLayerIndex = gActiveCAD.GetLayerIndex(llHandle)
                     If gActiveCAD.GetLayerDisplay(lLayerIndex) Then
                         CheckForSymbols = True
@@ -370,7 +370,7 @@ Module modMisc
         Try
             bOk = gActiveCAD.FirstSelected(llHandle)
             iType = gActiveCAD.GetKind(llHandle)
-            If iType = 14 Then
+            If iType = eCameoObjects.cpSymbol Then
                 gActiveCAD.GetSymbolName(llHandle)
             End If
 
@@ -581,7 +581,7 @@ Module modMisc
                     iType = gActiveCAD.GetKind(llHandle)
                     ' Only text entities (kind 7) change height. Other objects on the rules layer
                     ' are left unchanged.
-                    If iType = 7 Then
+                    If iType = eCameoObjects.cpText Then
                         gActiveCAD.SetTextHeight(llHandle, dTextHeight)
                     End If
                     bOk = gActiveCAD.NextSelected(llHandle)
@@ -687,11 +687,11 @@ Module modMisc
             gActiveCAD.GetPoint(llHandle, 0, bpP1.X, bpP1.Y)
             gActiveCAD.GetPoint(llHandle, 1, bpP2.X, bpP2.Y)
 
-            If iType = 1 Then
+            If iType = eCameoObjects.cpLine Then
                 dLineLength = LINELENGTH(bpP1, bpP2)
                 dArcLength = 0
                 sType = "Line"
-            ElseIf iType = 8 Then
+            ElseIf iType = eCameoObjects.cpArc Then
                 ' Arcs need a third point. Lines use only points 0 and 1.
                 gActiveCAD.GetPoint(llHandle, 2, bpP3.X, bpP3.Y)
                 dArcLength = LENGTHOFARC(bpP1, bpP2, bpP3)

@@ -74,7 +74,7 @@ Partial Public Class frmCreateCGRTable
                     Select Case udtGlobal.BodyType
                         Case 2
                             Select Case udtGlobal.iUnits
-                                Case 0
+                                Case Units.Inches
 
                                     cboInc(iItemPtr).Properties.Items.Add(".5")
                                     cboInc(iItemPtr).Properties.Items.Add("1")
@@ -83,7 +83,7 @@ Partial Public Class frmCreateCGRTable
                                     cboInc(iItemPtr).Properties.Items.Add("2.5")
                                     cboInc(iItemPtr).Properties.Items.Add("3")
                                     cboInc(iItemPtr).Text = "2"
-                                Case 1 'metric
+                                Case Units.Metric
                                     cboInc(iItemPtr).Properties.Items.Add("2")
                                     cboInc(iItemPtr).Properties.Items.Add("2.5")
                                     cboInc(iItemPtr).Properties.Items.Add("3")
@@ -96,7 +96,7 @@ Partial Public Class frmCreateCGRTable
 
                         Case Else
                             Select Case udtGlobal.iUnits
-                                Case 0
+                                Case Units.Inches
                                     cboInc(iItemPtr).Properties.Items.Add("1")
                                     cboInc(iItemPtr).Properties.Items.Add("1.5")
                                     cboInc(iItemPtr).Properties.Items.Add("2")
@@ -105,7 +105,7 @@ Partial Public Class frmCreateCGRTable
                                     cboInc(iItemPtr).Properties.Items.Add("3.5")
                                     cboInc(iItemPtr).Properties.Items.Add("4")
                                     cboInc(iItemPtr).Text = "2"
-                                Case 1 'metric
+                                Case Units.Metric
                                     cboInc(iItemPtr).Properties.Items.Add("2.5")
                                     cboInc(iItemPtr).Properties.Items.Add("3")
                                     cboInc(iItemPtr).Properties.Items.Add("3.5")

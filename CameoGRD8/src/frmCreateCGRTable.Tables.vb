@@ -42,7 +42,7 @@ Partial Public Class frmCreateCGRTable
                 LoadSizeRangesComboBox()
             End If
 
-            If udtGlobal.iUnits = 1 Then grpUnits.Visible = False
+            If udtGlobal.iUnits = Units.Metric Then grpUnits.Visible = False
 
             ' Rule Table Type combobox. Fill the combo with rule types.
             cboTableType.Properties.Items.Add("Torso")

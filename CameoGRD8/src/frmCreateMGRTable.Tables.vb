@@ -86,7 +86,7 @@ Partial Public Class frmCreateMGRTable
                         Select Case udtGlobal.BodyType
                             Case 2
                                 Select Case udtGlobal.iUnits
-                                    Case 0
+                                    Case Units.Inches
                                         cboInc(X).Properties.Items.Add(",5")
                                         cboInc(X).Properties.Items.Add("1")
                                         cboInc(X).Properties.Items.Add("1,5")
@@ -94,7 +94,7 @@ Partial Public Class frmCreateMGRTable
                                         cboInc(X).Properties.Items.Add("2,5")
                                         cboInc(X).Properties.Items.Add("3")
                                         CType(cboInc(X), TextEdit).Text = "2"
-                                    Case 1
+                                    Case Units.Metric
                                         cboInc(X).Properties.Items.Add("1,5")
                                         cboInc(X).Properties.Items.Add("2")
                                         cboInc(X).Properties.Items.Add("2,5")
@@ -107,7 +107,7 @@ Partial Public Class frmCreateMGRTable
                                 End Select
                             Case Else
                                 Select Case udtGlobal.iUnits
-                                    Case 0
+                                    Case Units.Inches
                                         cboInc(X).Properties.Items.Add("1")
                                         cboInc(X).Properties.Items.Add("1,5")
                                         cboInc(X).Properties.Items.Add("2")
@@ -116,7 +116,7 @@ Partial Public Class frmCreateMGRTable
                                         cboInc(X).Properties.Items.Add("3,5")
                                         cboInc(X).Properties.Items.Add("4")
                                         CType(cboInc(X), TextEdit).Text = "2"
-                                    Case 1
+                                    Case Units.Metric
                                         cboInc(X).Properties.Items.Add("2,5")
                                         cboInc(X).Properties.Items.Add("3")
                                         cboInc(X).Properties.Items.Add("3,5")
@@ -132,7 +132,7 @@ Partial Public Class frmCreateMGRTable
                         Select Case udtGlobal.BodyType
                             Case 2
                                 Select Case udtGlobal.iUnits
-                                    Case 0
+                                    Case Units.Inches
                                         cboInc(X).Properties.Items.Add(".5")
                                         cboInc(X).Properties.Items.Add("1")
                                         cboInc(X).Properties.Items.Add("1.5")
@@ -140,7 +140,7 @@ Partial Public Class frmCreateMGRTable
                                         cboInc(X).Properties.Items.Add("2.5")
                                         cboInc(X).Properties.Items.Add("3")
                                         CType(cboInc(X), TextEdit).Text = "2"
-                                    Case 1
+                                    Case Units.Metric
                                         cboInc(X).Properties.Items.Add("1.5")
                                         cboInc(X).Properties.Items.Add("2")
                                         cboInc(X).Properties.Items.Add("2.5")
@@ -153,7 +153,7 @@ Partial Public Class frmCreateMGRTable
                                 End Select
                             Case Else
                                 Select Case udtGlobal.iUnits
-                                    Case 0
+                                    Case Units.Inches
                                         cboInc(X).Properties.Items.Add("1")
                                         cboInc(X).Properties.Items.Add("1.5")
                                         cboInc(X).Properties.Items.Add("2")
@@ -162,7 +162,7 @@ Partial Public Class frmCreateMGRTable
                                         cboInc(X).Properties.Items.Add("3.5")
                                         cboInc(X).Properties.Items.Add("4")
                                         CType(cboInc(X), TextEdit).Text = "2"
-                                    Case 1
+                                    Case Units.Metric
                                         cboInc(X).Properties.Items.Add("2.5")
                                         cboInc(X).Properties.Items.Add("3")
                                         cboInc(X).Properties.Items.Add("3.5")

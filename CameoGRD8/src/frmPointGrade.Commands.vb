@@ -52,7 +52,7 @@ Partial Public Class frmPointGrade
             sbTableName.Caption = "Rule Table: " & udtRuleTable.TableName
 
             ' Set the caption for the grade units for display.
-            If udtGlobal.iUnits = 0 Then
+            If udtGlobal.iUnits = Units.Inches Then
                 sbGradeUnits.Caption = "Grade Units: " & udtRuleTable.GradeUnits
             Else
                 sbGradeUnits.Visibility = BarItemVisibility.Never
@@ -587,14 +587,14 @@ Partial Public Class frmPointGrade
             X = gdpP1.X - gdpP0.X
             Y = gdpP1.Y - gdpP0.Y
 
-            If udtGlobal.iUnits = 1 Then
+            If udtGlobal.iUnits = Units.Metric Then
                 ' This writes 3 into the shared rule table whenever metric units are active, so
                 ' every later reader of GradeUnits sees 3, not the stored table value. In metric,
                 ' a measured 1.25 is entered as 3.75.
                 udtRuleTable.GradeUnits = 3
             End If
 
-            If udtGlobal.iUnits = 1 Then
+            If udtGlobal.iUnits = Units.Metric Then
                 X = X * udtRuleTable.GradeUnits
                 Y = Y * udtRuleTable.GradeUnits
             Else

@@ -589,7 +589,7 @@ Module modCameoCommands
                             ' With iUnits 1 the length is scaled by dUnits before it is rounded to
                             ' RoundUnits places. Example: 1.2345 with dUnits 2 and RoundUnits 2
                             ' shows 2.47.
-                            If udtGlobal.iUnits = 1 Then
+                            If udtGlobal.iUnits = Units.Metric Then
                                 dLength = dLength * udtGlobal.dUnits
                             End If
 
@@ -608,7 +608,7 @@ Module modCameoCommands
                             GetObjectType(lLayer)
                             bStatus = gActiveCAD.EntityLength(lEHandle, dLength)
 
-                            If udtGlobal.iUnits = 1 Then
+                            If udtGlobal.iUnits = Units.Metric Then
                                 dLength = dLength * udtGlobal.dUnits
                             End If
 
@@ -626,7 +626,7 @@ Module modCameoCommands
                             GetObjectType(lLayer)
                             bStatus = gActiveCAD.EntityLength(lEHandle, dLength)
 
-                            If udtGlobal.iUnits = 1 Then
+                            If udtGlobal.iUnits = Units.Metric Then
                                 dLength = dLength * udtGlobal.dUnits
                             End If
 
@@ -700,7 +700,7 @@ Module modCameoCommands
                     bStatus = gActiveCAD.NextSelected(lEHandle)
                 Next
 
-                If udtGlobal.iUnits = 1 Then
+                If udtGlobal.iUnits = Units.Metric Then
                     dTotalLength = dTotalLength * udtGlobal.dUnits
                 End If
 

@@ -68,7 +68,7 @@ Module modEditTools
                         gdpP1 = bpClick
                         giClickCount = 0
                         dLength = LINELENGTH(gdpP0, gdpP1)
-                        If udtGlobal.iUnits = 1 Then dLength = dLength * udtGlobal.dUnits
+                        If udtGlobal.iUnits = Units.Metric Then dLength = dLength * udtGlobal.dUnits
                         frmDocker.lblResult.Text = "Distance: " & Math.Round(dLength, udtGlobal.RoundUnits)
                         lblCmd.Text = "Tape Measure: " & frmDocker.lblResult.Text & "   SNAP to the first point."
                     End If

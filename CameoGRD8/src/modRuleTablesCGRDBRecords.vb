@@ -46,14 +46,14 @@ Module modRuleTablesCGRDBRecords
                 ' value is never shown.
                 Select Case CInt(Dr("GradeUnits"))
                     Case 16, 32, 64
-                        If udtGlobal.iUnits = 0 Then
+                        If udtGlobal.iUnits = Units.Inches Then
                             If CInt(Dr("BodyType")) = udtGlobal.BodyType And CInt(Dr("GradeMethod")) = enGradeMethod.CGR Then
                                 SetCGRRuleTableTree(Dr("TableName"), Dr("SizeRangeName"), Dr("BaseSize"), Dr("SizeCount"),
                                                     Dr("GradeUnits"))
                             End If
                         End If
                     Case 1
-                        If udtGlobal.iUnits = 1 Then
+                        If udtGlobal.iUnits = Units.Metric Then
                             If CInt(Dr("BodyType")) = udtGlobal.BodyType And CInt(Dr("GradeMethod")) = enGradeMethod.CGR Then
                                 SetCGRRuleTableTree(Dr("TableName"), Dr("SizeRangeName"), Dr("BaseSize"), Dr("SizeCount"),
                                                     Dr("GradeUnits"))
@@ -134,13 +134,13 @@ Module modRuleTablesCGRDBRecords
                 Dr = Dt.Rows(i)
                 Select Case CInt(Dr("GradeUnits"))
                     Case 16, 32, 64
-                        If udtGlobal.iUnits = 0 Then
+                        If udtGlobal.iUnits = Units.Inches Then
                             If CInt(Dr("BodyType")) = udtGlobal.BodyType And CInt(Dr("GradeMethod")) = enGradeMethod.CGR Then
                                 cboRuleTables.Properties.Items.Add(CStr(Dr("TableName")))
                             End If
                         End If
                     Case 1
-                        If udtGlobal.iUnits = 1 Then
+                        If udtGlobal.iUnits = Units.Metric Then
                             If CInt(Dr("BodyType")) = udtGlobal.BodyType And CInt(Dr("GradeMethod")) = enGradeMethod.CGR Then
                                 cboRuleTables.Properties.Items.Add(CStr(Dr("TableName")))
                             End If
@@ -489,7 +489,7 @@ Module modRuleTablesCGRDBRecords
         Nodx.Tag = sTableName.ToUpper
 
         ' The Grade Units node is added only when udtGlobal.iUnits is 0.
-        If udtGlobal.iUnits = 0 Then
+        If udtGlobal.iUnits = Units.Inches Then
             Nodx = RootNode.Nodes.Add("Grade Units: " & iGradeUnits)
             Nodx.ImageIndex = 4
             Nodx.SelectedImageIndex = 4

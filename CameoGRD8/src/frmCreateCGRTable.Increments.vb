@@ -388,7 +388,7 @@ Partial Public Class frmCreateCGRTable
                 ' a message.
                 If (udtASTMTable.version <> "D 6673 - 01" And udtASTMTable.version <> "D 6673-04") Then
                     sMsg = "The selected file is not an ASTM DXF grade rule table.  It cannot be imported."
-                    iResponse = modUtilities.CustomBox(sMsg, 1)
+                    iResponse = modUtilities.CustomBox(sMsg, eMsgType.eOkayOnly)
                     Exit Sub
                 Else
                     ImportGradeRuleTable(CD1.FileName)
@@ -411,7 +411,7 @@ Partial Public Class frmCreateCGRTable
 
             If udtRuleTable.TableName = "" Then
                 sMsg = "Please select a grade rule table"
-                iResponse = modUtilities.CustomBox(sMsg, 1)
+                iResponse = modUtilities.CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 
@@ -419,7 +419,7 @@ Partial Public Class frmCreateCGRTable
             ' path, including a declined prompt or an error.
             Cursor = Cursors.WaitCursor
             sMsg = "This command will renumber the grade rules consecutively in table " & udtRuleTable.TableName & "." & vbNewLine & vbNewLine & "If you have used this table to attach grade rules, the rule numbers will no longer match the attached grade rules." & vbNewLine & vbNewLine & "This command CANNOT be undone.  Proceed with renumbering?"
-            iResponse = modUtilities.CustomBox(sMsg, 2)
+            iResponse = modUtilities.CustomBox(sMsg, eMsgType.eYesNo)
             ' Renumbering runs only on response 2 from the two-button box. Errors in this handler
             ' are logged without a dialog.
             If (iResponse = 2) Then

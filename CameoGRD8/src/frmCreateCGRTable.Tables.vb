@@ -73,13 +73,13 @@ Partial Public Class frmCreateCGRTable
             ' Both conditions are always evaluated, and either one blocks saving.
             If gbRetailMode = False Or udtModules.GRD = False Then
                 sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-                iResponse = modUtilities.CustomBox(sMsg, vbOK)
+                iResponse = modUtilities.CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 
             If txtTableName.Text = "" Then
                 sMsg = "Please enter a name for this grade rule table."
-                iResponse = modUtilities.CustomBox(sMsg, vbOK)
+                iResponse = modUtilities.CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 
@@ -89,7 +89,7 @@ Partial Public Class frmCreateCGRTable
             ' A table type is required only when giRuleTableType is 1.
             If giRuleTableType = 1 And udtRuleTable.TableType = "" Then
                 sMsg = "Please select a table type."
-                iResponse = modUtilities.CustomBox(sMsg, vbOK)
+                iResponse = modUtilities.CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 
@@ -101,7 +101,7 @@ Partial Public Class frmCreateCGRTable
                 bDuplicateNameFlag = True
                 sMsg = "Edit grade rule table " & udtRuleTable.TableName & "?"
                 ' With style 2, a response of 1 cancels; DeleteCGRTable continues only on 2.
-                iResponse = modUtilities.CustomBox(sMsg, 2)
+                iResponse = modUtilities.CustomBox(sMsg, eMsgType.eYesNo)
                 If iResponse = 1 Then
                     Exit Sub
                 End If
@@ -114,7 +114,7 @@ Partial Public Class frmCreateCGRTable
             '   Add new grade rule to the Master Table.
             If bDuplicateNameFlag = False Then
                 sMsg = "Create new grade rule table " & udtRuleTable.TableName & "?"
-                iResponse = modUtilities.CustomBox(sMsg, 2)
+                iResponse = modUtilities.CustomBox(sMsg, eMsgType.eYesNo)
                 If iResponse = 1 Then
                     Exit Sub
                 End If
@@ -193,14 +193,14 @@ Partial Public Class frmCreateCGRTable
 
             If sCopyTable = "" Then
                 sMsg = "Please select the table to copy."
-                iResponse = modUtilities.CustomBox(sMsg, vbOK)
+                iResponse = modUtilities.CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 
 
             If CheckForRuleTableNameToCopy(sCopyTable) = False Then
                 sMsg = "Please select an existing table to copy."
-                iResponse = modUtilities.CustomBox(sMsg, vbOK)
+                iResponse = modUtilities.CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 
@@ -215,7 +215,7 @@ Partial Public Class frmCreateCGRTable
             If CheckForRuleTableName() = True Then
                 sMsg = "Grade rule table " & udtRuleTable.TableName & " already exists.  Please enter a different name."
                 udtRuleTable.TableName = ""
-                iResponse = modUtilities.CustomBox(sMsg, vbOK)
+                iResponse = modUtilities.CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 
@@ -235,7 +235,7 @@ Partial Public Class frmCreateCGRTable
             gbCopyTableFlag = False
 
             sMsg = "Grade rule table " & sCopyTable & " has been copied to " & udtRuleTable.TableName & "."
-            iResponse = modUtilities.CustomBox(sMsg, vbOK)
+            iResponse = modUtilities.CustomBox(sMsg, eMsgType.eOkayOnly)
 
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
@@ -252,14 +252,14 @@ Partial Public Class frmCreateCGRTable
 
         If (udtRuleTable.TableName = "") Then
             sMsg = "Please select a rule table to delete."
-            iResponse = modUtilities.CustomBox(sMsg, vbOK)
+            iResponse = modUtilities.CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
 
         sMsg = "This command cannot be undone."
         Dim sMsg2 As String = "  Press YES to delete the rule table.  Press NO to cancel deletion."
 
-        iResponse = modUtilities.CustomBox(sMsg & sMsg2, 2)
+        iResponse = modUtilities.CustomBox(sMsg & sMsg2, eMsgType.eYesNo)
         ' Any response other than 2 (Yes) cancels the delete.
         If iResponse <> 2 Then Exit Sub
 
@@ -368,19 +368,19 @@ Partial Public Class frmCreateCGRTable
 
         If gbRetailMode = False Or udtModules.GRD = False Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            CustomBox(sMsg, vbOK)
+            CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
 
         If CheckForInvalidText(txtTableName.Text) Then
             sMsg = "Table names can contain only letters, numbers, and underscores and must start with a letter."
-            iResponse = CustomBox(sMsg, vbOK)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
 
         If CheckFirstLetterInTableName(txtTableName.Text) Then
             sMsg = "Table names can contain only letters, numbers, and underscores and must start with a letter."
-            iResponse = CustomBox(sMsg, vbOK)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
         AddCGRTable()
@@ -420,14 +420,14 @@ Partial Public Class frmCreateCGRTable
 
             If udtRuleTable.TableName = "" Then
                 sMsg = "Please select a grade rule table."
-                iResponse = modUtilities.CustomBox(sMsg, vbOK)
+                iResponse = modUtilities.CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 
             '   Check to see if this is a new grade rule table or grade rule table from list box.
             If CheckForRuleTableName() = False Then
                 sMsg = "Press the Save button to save the size table."
-                iResponse = modUtilities.CustomBox(sMsg, vbOK)
+                iResponse = modUtilities.CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
             ' The grid form is made an MDI child of frmMain before it is shown, and this form is

@@ -223,12 +223,12 @@ Partial Public Class frmCreateMGRTable
         Try
             If Not gbRetailMode Or Not udtModules.GRD Then
                 sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Return
             End If
             If txtTableName.Text = "" Then
                 sMsg = "Please enter a name for this grade rule table."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Return
             End If
 
@@ -241,7 +241,7 @@ Partial Public Class frmCreateMGRTable
             If CheckForRuleTableName() Then
                 bEditFlag = True
                 sMsg = "Edit size table " & udtRuleTable.TableName & "?"
-                iResponse = CustomBox(sMsg, 2)
+                iResponse = CustomBox(sMsg, eMsgType.eYesNo)
                 If iResponse = 1 Then
                     Return
                 End If
@@ -252,14 +252,14 @@ Partial Public Class frmCreateMGRTable
             Select Case udtGlobal.BodyType
                 Case -1
                     sMsg = "Please select a body type."
-                    iResponse = CustomBox(sMsg, 1)
+                    iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                     Return
 
             End Select
 
             If Not bEditFlag Then
                 sMsg = "Create new size table " & udtRuleTable.TableName & "?"
-                iResponse = CustomBox(sMsg, 2)
+                iResponse = CustomBox(sMsg, eMsgType.eYesNo)
 
                 If iResponse <> 1 Then
 
@@ -268,7 +268,7 @@ Partial Public Class frmCreateMGRTable
 
                         If cboBaseChart.Text = "" Then
                             sMsg = "Please select a base measurement chart."
-                            iResponse = CustomBox(sMsg, 1)
+                            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                             Return
                         End If
 
@@ -326,14 +326,14 @@ Partial Public Class frmCreateMGRTable
 
             If sFromTableName = "" Then
                 sMsg = "Please select the table to copy."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Return
             End If
 
             ' The source is whatever name is in txtTableName, not the tree selection.
             If Not CheckForRuleTableNameToCopy(sFromTableName) Then
                 sMsg = "Please select an existing table to copy."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Return
             End If
 
@@ -354,7 +354,7 @@ Partial Public Class frmCreateMGRTable
             If CheckForRuleTableName() Then
                 sMsg = "Size table " & udtRuleTable.TableName & " already exists.  Please enter a different name."
                 udtRuleTable.TableName = ""
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Return
             End If
 
@@ -373,7 +373,7 @@ Partial Public Class frmCreateMGRTable
             gbCopyTableFlag = False
 
             sMsg = "Size table " & sFromTableName & " has been copied to " & udtRuleTable.TableName & "."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
 
             Return
 
@@ -388,13 +388,13 @@ Partial Public Class frmCreateMGRTable
 
         If udtRuleTable.TableName = "" Then
             sMsg = "Please select a rule table to delete."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
             Return
         End If
 
         sMsg = "This command cannot be undone."
         Dim sMsg2 As String = "  Press YES to delete the rule table.  Press NO to cancel deletion."
-        iResponse = CustomBox(sMsg & sMsg2, 2)
+        iResponse = CustomBox(sMsg & sMsg2, eMsgType.eYesNo)
 
         Select Case iResponse
 
@@ -535,18 +535,18 @@ Partial Public Class frmCreateMGRTable
         ' Both retail mode and the GRD module are needed. AddTable repeats this check.
         If Not gbRetailMode Or Not udtModules.GRD Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, eMsgType.eOkayOnly)
             Return
         End If
 
         ' Either check failing shows the same message and skips AddTable.
         If CheckForInvalidText(txtTableName.Text) Then
             sMsg = "Table names can contain only letters, numbers, and underscores and must start with a letter."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
         Else
             If CheckFirstLetterInTableName(txtTableName.Text) Then
                 sMsg = "Table names can contain only letters, numbers, and underscores and must start with a letter."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
             Else
                 AddTable()
                 ' Enabled even when AddTable returned early or was declined; btnNext_Click checks
@@ -566,13 +566,13 @@ Partial Public Class frmCreateMGRTable
         udtRuleTable.GradeMethod = GradeMethod.eMGR
         If udtRuleTable.TableName = "" Then
             sMsg = "Please select a Size Table."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
             Return
         End If
         'Make sure user saves the new table.
         If CheckForRuleTableName() = False Then
             sMsg = "Press the Save button to save the size table."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
             Return
         End If
         ' Shown before this form disposes itself.

@@ -48,7 +48,7 @@ Partial Public Class frmEdit
         ' message.
         If gbRetailMode = False Or udtModules.GRD = False Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            Call CustomBox(sMsg, 1)
+            Call CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
 
@@ -83,7 +83,7 @@ Partial Public Class frmEdit
     Private Sub btnDXF_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDXF.ItemClick
         If gbRetailMode = False Or udtModules.GRD = False Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            Call CustomBox(sMsg, 1)
+            Call CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
 
@@ -102,7 +102,7 @@ Partial Public Class frmEdit
                 gsSaveFile = gsFilePath & udtStyle.StyleNum & ".dxf"
                 CAD1.SaveDXF(gsSaveFile)
                 sMsg = "Style " & udtStyle.StyleNum & " has been saved as a DXF formatted file."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 bSavePatternFlag = True
             End If
         Catch ex As Exception
@@ -116,7 +116,7 @@ Partial Public Class frmEdit
         ' .dxf, the same as the DXF button.
         If gbRetailMode = False Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
 
@@ -135,7 +135,7 @@ Partial Public Class frmEdit
                 gsSaveFile = gsFilePath & udtStyle.StyleNum & ".dxf"
                 CAD1.SaveDXF(gsSaveFile)
                 sMsg = "Style " & udtStyle.StyleNum & " has been saved as a .DXF formatted file."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 bSavePatternFlag = True
             End If
         Catch ex As Exception

@@ -69,13 +69,13 @@ Public Class frmEditSetup
         Try
             If udtStyle.StyleNum = "" Then
                 sMsg = "Please select a style to edit."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Return
             End If
             udtRuleTable.TableName = cboRuleTable.Text
             If udtRuleTable.TableName = "" Then
                 sMsg = "Please select a grade rule table."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Return
             End If
             If udtRuleTable.GradeMethod = enGradeMethod.CGR Then
@@ -86,7 +86,7 @@ Public Class frmEditSetup
             udtSizeRange.SizeRangeName = udtRuleTable.SizeRangeName
             If Not CheckForSizeRangeName() Then
                 sMsg = "The selected size range could not be found.  It may have been deleted from the system.  Please select a grade rule table with an existing size range."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Return
             End If
             LoadSizeRangeRecord()

@@ -114,17 +114,17 @@ Public Class frmGradeSetup
         Try
             If udtStyle.StyleNum = "" Then
                 sMsg = "Please select a style to grade."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Return
             End If
             If udtRuleTable.TableName = "" Then
                 sMsg = "Please select a grade rule table."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Return
             End If
             If udtStyle.StyleNum = "" Then
                 sMsg = "Please select a style to grade."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Return
             End If
 
@@ -137,10 +137,10 @@ Public Class frmGradeSetup
                 sMsg = sMsg & "Choose YES to edit the graded nest." & vbCrLf & vbCrLf
                 sMsg = sMsg & "Choose NO to grade the base patterns." & vbCrLf & vbCrLf
                 sMsg = sMsg & "Choose CANCEL to return to the Grade Setup screen."
-                iResponse = CustomBox(sMsg, 3)
+                iResponse = CustomBox(sMsg, eMsgType.eYesNoCancel)
                 ' A response of 3 stays on this screen, and 2 switches PatternType to 4. Any other
                 ' response keeps the base patterns (1).
-                If iResponse = 3 Then
+                If iResponse = gCancel Then
                     Return
                 ElseIf iResponse = 2 Then
                     udtGlobal.PatternType = 4
@@ -162,7 +162,7 @@ Public Class frmGradeSetup
                     '*** Check that the selected size range name exists in the database ***
                     If Not CheckForSizeRangeName() Then
                         sMsg = "The selected size range could not be found.  It may have been deleted from the system.  Please select a grade rule table with an existing size range."
-                        iResponse = CustomBox(sMsg, 1)
+                        iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                         Return
                     End If
                     LoadSizeRangeRecord()
@@ -176,7 +176,7 @@ Public Class frmGradeSetup
                     '*** Check that the selected size range name exists in the database ***
                     If Not CheckForSizeRangeName() Then
                         sMsg = "The selected size range could not be found.  It may have been deleted from the system.  Please select a grade rule table with an existing size range."
-                        iResponse = CustomBox(sMsg, 1)
+                        iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                         Return
                     End If
                     LoadSizeRangeRecord()
@@ -189,7 +189,7 @@ Public Class frmGradeSetup
                     '*** Check that the selected size range name exists in the database ***
                     If Not CheckForSizeRangeName() Then
                         sMsg = "The selected size range could not be found.  It may have been deleted from the system.  Please select a grade rule table with an existing size range."
-                        iResponse = CustomBox(sMsg, 1)
+                        iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                         Return
                     End If
                     LoadSizeRangeRecord()

@@ -116,14 +116,14 @@ Public Class frmGradeStyle
     Private Sub btnSave_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnSave.ItemClick
         If gbRetailMode = False Or udtModules.GRD = False Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            Call CustomBox(sMsg, 1)
+            Call CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
 
         Try
             If gbSave Then
                 sMsg = "Erase base patterns prior to saving?"
-                iResponse = CustomBox(sMsg, 2)
+                iResponse = CustomBox(sMsg, eMsgType.eYesNo)
 
                 ' Erase base patterns and annotation.
                 If iResponse = 2 Then Call EraseLayers()

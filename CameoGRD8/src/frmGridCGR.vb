@@ -43,7 +43,7 @@ Public Class frmGridCGR
     Private Sub btnSave_ItemClick(sender As Object, e As EventArgs) Handles btnSave.ItemClick
         If gbRetailMode = False Or udtModules.GRD = False Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
 
@@ -65,7 +65,7 @@ Public Class frmGridCGR
             Next
             da.Update(dtRules)
             sMsg = "Grade rule table " & udtRuleTable.TableName & " has been saved."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try

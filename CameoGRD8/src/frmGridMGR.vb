@@ -34,7 +34,7 @@ Public Class frmGridMGR
     Private Sub btnSave_ItemClick(sender As Object, e As EventArgs) Handles btnSave.ItemClick
         If Not gbRetailMode Or Not udtModules.GRD Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
             Return
         End If
         Try
@@ -43,7 +43,7 @@ Public Class frmGridMGR
             BindingContext(DtSizes).EndCurrentEdit()
             daSizes.Update(DtSizes)
             sMsg = "Size table " & udtRuleTable.TableName & " has been saved."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try

@@ -22,10 +22,10 @@ Public Class frmInput
     Private Sub btnSelect_Click(sender As Object, e As EventArgs) Handles btnSelect.Click
         If CheckForInvalidText(txtInput.Text) = True Then
             sMsg = "Table names can contain only letters, numbers, and underscores and must start with a letter."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
         ElseIf CheckFirstLetterInTableName(txtInput.Text) = True Then
             sMsg = "Table names can contain only letters, numbers, and underscores and must start with a letter."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
         ElseIf txtInput.Text <> "" Then
             ' Only text that passes both checks reaches gsInputBox; a rejected name leaves the
             ' dialog open for another try.
@@ -33,7 +33,7 @@ Public Class frmInput
             Me.Dispose()
         Else
             sMsg = "Please enter a table name."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
         End If
     End Sub
 

@@ -114,7 +114,7 @@ Partial Public Class frmPointGrade
             ' attach.
             If txtXCoor(i).Text = "" Or txtYCoor(i).Text = "" Then
                 sMsg = "Please enter the grade rules."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
         Next i
@@ -151,7 +151,7 @@ Partial Public Class frmPointGrade
             ' Grade a zero rule.
             If Not CAD1.IsAnythingSelected Then
                 sMsg = "Please select an object."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             Else
                 sMsg = "Attach a zero grade rule?"
@@ -234,7 +234,7 @@ Partial Public Class frmPointGrade
     ''' </summary>
     Private Sub btnClear_ItemClick(sender As Object, e As EventArgs) Handles btnClear.ItemClick
         sMsg = "Clear all points and reset to start?"
-        iResponse = CustomBox(sMsg, 2)
+        iResponse = CustomBox(sMsg, eMsgType.eYesNo)
         If iResponse <> 2 Then Exit Sub
         Call EraseCircle()
         Call ErasePoints()
@@ -303,7 +303,7 @@ Partial Public Class frmPointGrade
         ' Saving needs both retail mode and the GRD module. Failing either one blocks it.
         If gbRetailMode = False Or udtModules.GRD = False Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            Call CustomBox(sMsg, 1)
+            Call CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
 
@@ -312,7 +312,7 @@ Partial Public Class frmPointGrade
                 sMsg = "Erase base patterns prior to saving?"
                 ' Throughout this form, a CustomBox result of 2 is treated as the confirming
                 ' answer.
-                iResponse = CustomBox(sMsg, 2)
+                iResponse = CustomBox(sMsg, eMsgType.eYesNo)
 
                 ' Erase base patterns and annotation.
                 If iResponse = 2 Then Call EraseLayers()
@@ -365,7 +365,7 @@ Partial Public Class frmPointGrade
         ' If a grade rule was added, prompt user with option to update the rule table before leaving this form.
         If bGradeRuleAdded And gbRetailMode = True Then
             sMsg = "Grade rules were added to the grade rule table?  Update grade rule table prior to exiting Point Grade?"
-            iResponse = CustomBox(sMsg, 2)
+            iResponse = CustomBox(sMsg, eMsgType.eYesNo)
             If iResponse = 2 Then
                 Call UpdateGradeRuleTable()
             End If
@@ -375,7 +375,7 @@ Partial Public Class frmPointGrade
         ' closes and every step flag is cleared without asking.
         If bSavedFlag = False And gbRetailMode = True Then
             sMsg = "The style has not been saved.  Exit without saving?"
-            iResponse = CustomBox(sMsg, 2)
+            iResponse = CustomBox(sMsg, eMsgType.eYesNo)
         Else
             gbAttach = False
             gbChange = False
@@ -424,7 +424,7 @@ Partial Public Class frmPointGrade
         Dim bResult As Boolean
 
         sMsg = "Erase selected objects?  This command CANNOT be undone."
-        iResponse = CustomBox(sMsg, 2)
+        iResponse = CustomBox(sMsg, eMsgType.eYesNo)
         If iResponse <> 2 Then
             Exit Sub
         Else
@@ -643,14 +643,14 @@ Partial Public Class frmPointGrade
         Try
             If Not CAD1.IsAnythingSelected Then
                 sMsg = "Please select the pattern to rotate."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 
             ' Check for a grainline.
             If Not CheckForGrainLine(GrainP0, GrainP1) Then
                 sMsg = "Grainline is not present on this pattern.  The pattern cannot be rotated."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             Else    ' Rotate the component.
                 ' Rotation uses the reference line stored by btnSet and the direction from the
@@ -677,7 +677,7 @@ Partial Public Class frmPointGrade
         Try
             If Not CAD1.IsAnythingSelected Then
                 sMsg = "Please select the grade reference line for rotation."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
 
             Else    ' Get the start and end point of the line grade rule and set the direction options.

@@ -66,7 +66,7 @@ Public Class frmSizeRanges
         ' When gbRetailMode is False, saving is blocked.
         If gbRetailMode = False Then
             sMsg = "This program is running in evaluation mode.  " & "This feature has been disabled."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
 
@@ -74,19 +74,19 @@ Public Class frmSizeRanges
         ' the same message.
         If CheckForInvalidText(txtSizeRangeName.Text) Then
             sMsg = "Size range names can contain only letters, numbers, " + "and underscores and must start with a letter."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
         If CheckFirstLetterInTableName(txtSizeRangeName.Text) Then
             sMsg = "Size range names can contain only letters, numbers, " + "and underscores and must start with a letter."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
         If bBodyTypeClickedFlag = True Then
             AddRange()
         Else
             sMsg = "Please select the body type."
-            iResponse = CustomBox(sMsg, 1)
+            iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
             Exit Sub
         End If
     End Sub
@@ -100,7 +100,7 @@ Public Class frmSizeRanges
             End If
             If udtSizeRange.SizeRangeName = "" Then
                 sMsg = "Please select a size range to open."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 
@@ -137,7 +137,7 @@ Public Class frmSizeRanges
     Private Sub btnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNew.ItemClick
         Try
             sMsg = "Clear the size range?"
-            iResponse = CustomBox(sMsg, 2)
+            iResponse = CustomBox(sMsg, eMsgType.eYesNo)
             Select Case iResponse
                 ' Only a response of 2 clears the range. Any other answer leaves everything as it
                 ' is.
@@ -177,7 +177,7 @@ Public Class frmSizeRanges
                 udtSizeRange.SizeRangeName = lstSizeRanges.Text
             End If
             sMsg = "This command CANNOT be undone.  Delete the size range " + udtSizeRange.SizeRangeName + "?"
-            iResponse = CustomBox(sMsg, 2)
+            iResponse = CustomBox(sMsg, eMsgType.eYesNo)
             ' Any answer other than 2 cancels the delete.
             If iResponse <> 2 Then
                 Exit Sub
@@ -290,13 +290,13 @@ Public Class frmSizeRanges
                 Dim iCountEntered As Integer = CInt(txtNumSizes.Text)
                 If iCountEntered > 20 Then
                     sMsg = "Size ranges cannot have more than 20 sizes."
-                    iResponse = CustomBox(sMsg, 1)
+                    iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                     Exit Sub
                 End If
                 udtSizeRange.SizeCount = iCountEntered
             Else
                 sMsg = "Please enter the number of sizes."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
             ' Counts above twenty are refused above, and the control lists hold twenty entries,
@@ -317,7 +317,7 @@ Public Class frmSizeRanges
         Try
             If CheckForInvalidText(txtBaseSize.Text) = True Then
                 sMsg = "Base size names can contain only letters, numbers, " + "and underscores."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 
@@ -326,14 +326,14 @@ Public Class frmSizeRanges
             For iCount As Integer = 0 To udtSizeRange.SizeCount - 1
                 If CheckForInvalidText(txtSize.Item(iCount).Text) Then
                     sMsg = "Size names can contain only letters, numbers, " + "and underscores."
-                    iResponse = CustomBox(sMsg, 1)
+                    iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                     Exit Sub
                 End If
             Next
 
             If txtSizeRangeName.Text = "" Then
                 sMsg = "Please enter a size range name."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             Else
                 udtSizeRange.SizeRangeName = Trim(txtSizeRangeName.Text)
@@ -341,7 +341,7 @@ Public Class frmSizeRanges
 
             If txtBaseSize.Text = "" Then
                 sMsg = "Please enter a base size."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             Else
                 udtSizeRange.BaseSizeName = txtBaseSize.Text
@@ -349,7 +349,7 @@ Public Class frmSizeRanges
 
             If txtNumSizes.Text = "" Then
                 sMsg = "Please enter the number of size in the range."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             Else
                 udtSizeRange.SizeCount = CInt(txtNumSizes.Text)
@@ -358,13 +358,13 @@ Public Class frmSizeRanges
             ' Valid counts run from 2 to 20.
             If udtSizeRange.SizeCount < 2 Then
                 sMsg = "Please enter at least two sizes."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 
             If udtSizeRange.SizeCount > 20 Then
                 sMsg = "Size ranges cannot have more than 20 sizes."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 
@@ -379,7 +379,7 @@ Public Class frmSizeRanges
 
             If bFound = False Then
                 sMsg = "Base size must match one of the sizes in the range.  " + "Please re-enter."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 Exit Sub
             End If
 

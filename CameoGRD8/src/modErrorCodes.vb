@@ -9,7 +9,7 @@ Module modErrorCodes
     ''' </summary>
     Friend Sub GeneralError(ByVal sProcName As String, ByVal ex As Exception)
         GeneralErrorNoDialog(sProcName, ex)
-        CustomBox("An error occurred in " & sProcName & ":" & vbCrLf & ex.Message, 1)
+        CustomBox("An error occurred in " & sProcName & ":" & vbCrLf & ex.Message, eMsgType.eOkayOnly)
     End Sub
 
     ''' <summary>

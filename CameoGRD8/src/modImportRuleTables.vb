@@ -251,7 +251,7 @@ Module modImportRuleTables
             If modCreateMGRTables.CheckForRuleTableName() Then
                 bFound = True
                 sMsg = "Add Grade Rule Table " & udtRuleTable.TableName & "?"
-                iResponse = CustomBox(sMsg, 2)
+                iResponse = CustomBox(sMsg, eMsgType.eYesNo)
                 If iResponse = 1 Then Return
             End If
 

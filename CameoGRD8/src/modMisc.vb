@@ -400,7 +400,7 @@ Module modMisc
                 bOk = gActiveCAD.SymbolCreateAutoRefPoint(sNewName)
                 If bOk = False Then
                     sMsg = "Objects were not grouped.  Please try again."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, eMsgType.eOkayOnly)
                     ' The tool is reset on both the failure and success paths so no user tool
                     ' remains active.
                     glCurrUserTool = 0

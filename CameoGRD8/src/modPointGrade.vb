@@ -82,7 +82,7 @@ Module modPointGrade
             ' Stop here when nothing is selected, so no handle or point is read.
             If gActiveCAD.IsAnythingSelected = 0 Then
                 sMsg = "Please select an object to grade."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                 gActiveCAD.ClearSelectionFilter()
                 Exit Sub
             End If
@@ -170,7 +170,7 @@ Module modPointGrade
                 ' makes CDbl throw, which is reported through GeneralError.
                 If txtXCoor(i).Text = "" Or txtYCoor(i).Text = "" Then
                     sMsg = "Please enter grade rules."
-                    iResponse = CustomBox(sMsg, 1)
+                    iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
                     Exit Sub
                 End If
 
@@ -352,7 +352,7 @@ Module modPointGrade
 
         SaveNewPGRGradeRule(sRuleDesc, iLastRule)
         sMsg = "Rule number " & CStr(iLastRule) & " " & UCase(sRuleDesc) & " has been added to the table."
-        iResponse = CustomBox(sMsg, 1)
+        iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
 
         txtXCoor(0).Focus()
 
@@ -372,7 +372,7 @@ Module modPointGrade
         UpdatePGRGradeRule(iSelectedIndex)
 
         sMsg = "Rule number " & rulename & " updated."
-        iResponse = CustomBox(sMsg, 1)
+        iResponse = CustomBox(sMsg, eMsgType.eOkayOnly)
 
         txtXCoor(0).Focus()
 
@@ -382,7 +382,7 @@ Module modPointGrade
 
         Try
             sMsg = "Clear all points and reset to start?"
-            iResponse = CustomBox(sMsg, 2)
+            iResponse = CustomBox(sMsg, eMsgType.eYesNo)
             ' Only a response of 2 clears the preview points and markers and resets the buttons.
             If iResponse = 2 Then
                 EraseCircle()

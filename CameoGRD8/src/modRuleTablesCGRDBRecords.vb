@@ -388,7 +388,7 @@ Module modRuleTablesCGRDBRecords
             Next
 
             sMsg = "Table " & udtRuleTable.TableName & " has been renumbered."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, eMsgType.eOkayOnly)
 
         Catch ex As Exception
             GeneralErrorNoDialog(MethodBase.GetCurrentMethod().Name, ex)

@@ -416,7 +416,7 @@ Module modPointGrade
     Friend Sub GradePoints()
 
         Dim ColorInt As System.Drawing.Color
-        Dim nParentDrawingItemSelectedHandle As Long = -1
+        Dim nNewItemHandle As Long = -1
         Dim i As Integer
         Dim x As Integer
         Dim nGetKind As Long
@@ -463,20 +463,20 @@ Module modPointGrade
                     AddLineBP(dpP0, dpP1)
 
                     ' Last returns the entity just added, so it must follow the Add call directly.
-                    gActiveCAD.Last(nParentDrawingItemSelectedHandle)
+                    gActiveCAD.Last(nNewItemHandle)
 
                     'set new ID and rule description number X-Data
-                    gActiveCAD.SetCurrentEntity(nParentDrawingItemSelectedHandle)
+                    gActiveCAD.SetCurrentEntity(nNewItemHandle)
                     x = iBand
                     ' New ID is the band digits followed by 50 + size index, for example band 12
                     ' and size index 3 give 1253. Slot 4 holds 50 + size index on its own.
                     iNewXData = CInt(CStr(x) & CStr(50 + i))
-                    gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 0, iNewXData)
-                    gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 4, 50 + i)
+                    gActiveCAD.SetXData(nNewItemHandle, XDataIndex.ID, iNewXData)
+                    gActiveCAD.SetXData(nNewItemHandle, 4, 50 + i)
                     ' Only line and symbol copies receive the rule description number, and only
                     ' when the original has one.
                     If iRDC > 0 Then
-                        gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 5, iRDC)
+                        gActiveCAD.SetXData(nNewItemHandle, XDataIndex.RuleDescNum, iRDC)
                     End If
 
                 ElseIf nGetKind = DrawingItemKind.Arc Then
@@ -495,14 +495,14 @@ Module modPointGrade
 
                     AddArcBP(dpP0, dpP1, dpP2)
 
-                    gActiveCAD.Last(nParentDrawingItemSelectedHandle)
+                    gActiveCAD.Last(nNewItemHandle)
 
                     'set new ID and rule description number X-Data
-                    gActiveCAD.SetCurrentEntity(nParentDrawingItemSelectedHandle)
+                    gActiveCAD.SetCurrentEntity(nNewItemHandle)
                     x = iBand
                     iNewXData = CInt(CStr(x) & CStr(50 + i))
-                    gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 0, iNewXData)
-                    gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 4, 50 + i)
+                    gActiveCAD.SetXData(nNewItemHandle, XDataIndex.ID, iNewXData)
+                    gActiveCAD.SetXData(nNewItemHandle, 4, 50 + i)
 
                 ElseIf nGetKind = DrawingItemKind.Circle Then
                     dpP0.X = PointX5(i)
@@ -518,14 +518,14 @@ Module modPointGrade
 
                     AddCircleBP(dpP0, dpP1)
 
-                    gActiveCAD.Last(nParentDrawingItemSelectedHandle)
+                    gActiveCAD.Last(nNewItemHandle)
 
                     'set new ID and rule description number X-Data
-                    gActiveCAD.SetCurrentEntity(nParentDrawingItemSelectedHandle)
+                    gActiveCAD.SetCurrentEntity(nNewItemHandle)
                     x = iBand
                     iNewXData = CInt(CStr(x) & CStr(50 + i))
-                    gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 0, iNewXData)
-                    gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 4, 50 + i)
+                    gActiveCAD.SetXData(nNewItemHandle, XDataIndex.ID, iNewXData)
+                    gActiveCAD.SetXData(nNewItemHandle, 4, 50 + i)
 
                 ElseIf nGetKind = DrawingItemKind.Symbol Then
                     dpP0.X = PointX7(i)
@@ -536,19 +536,19 @@ Module modPointGrade
 
                     gActiveCAD.SetLayer(-1, iLayer)
                     AddSymbolBP(sSymbName, dpP0)
-                    gActiveCAD.Last(nParentDrawingItemSelectedHandle)
-                    gActiveCAD.SetCurrentEntity(nParentDrawingItemSelectedHandle)
+                    gActiveCAD.Last(nNewItemHandle)
+                    gActiveCAD.SetCurrentEntity(nNewItemHandle)
                     ' AddSymbolBP takes no angle, so the original's rotation is copied onto the
                     ' new symbol afterwards.
-                    gActiveCAD.SetSymAngle(nParentDrawingItemSelectedHandle, dDegrees)
+                    gActiveCAD.SetSymAngle(nNewItemHandle, dDegrees)
 
                     'set new ID and rule description number X-Data
                     x = iBand
                     iNewXData = CInt(CStr(x) & CStr(50 + i))
-                    gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 0, iNewXData)
-                    gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 4, 50 + i)
+                    gActiveCAD.SetXData(nNewItemHandle, XDataIndex.ID, iNewXData)
+                    gActiveCAD.SetXData(nNewItemHandle, 4, 50 + i)
                     If iRDC > 0 Then
-                        gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 5, iRDC)
+                        gActiveCAD.SetXData(nNewItemHandle, XDataIndex.RuleDescNum, iRDC)
                     End If
 
                 ElseIf nGetKind = DrawingItemKind.Text Then
@@ -576,14 +576,14 @@ Module modPointGrade
                     'add text
                     AddTextBP(dpP0, sText2)
 
-                    gActiveCAD.Last(nParentDrawingItemSelectedHandle)
-                    gActiveCAD.SetCurrentEntity(nParentDrawingItemSelectedHandle)
+                    gActiveCAD.Last(nNewItemHandle)
+                    gActiveCAD.SetCurrentEntity(nNewItemHandle)
 
                     'set new ID and rule description number X-Data
                     x = iBand
                     iNewXData = CInt(CStr(x) & CStr(50 + i))
-                    gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 0, iNewXData)
-                    gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 4, 50 + i)
+                    gActiveCAD.SetXData(nNewItemHandle, XDataIndex.ID, iNewXData)
+                    gActiveCAD.SetXData(nNewItemHandle, 4, 50 + i)
 
                 ElseIf nGetKind = DrawingItemKind.Point Then
                     dpP0.X = PointX9(i)
@@ -594,14 +594,14 @@ Module modPointGrade
                     gActiveCAD.SetColor(-1, ColorInt)
                     AddPointBP(dpP0)
 
-                    gActiveCAD.Last(nParentDrawingItemSelectedHandle)
-                    gActiveCAD.SetCurrentEntity(nParentDrawingItemSelectedHandle)
+                    gActiveCAD.Last(nNewItemHandle)
+                    gActiveCAD.SetCurrentEntity(nNewItemHandle)
 
                     'set new ID and rule description number X-Data
                     x = iBand
                     iNewXData = CInt(CStr(x) & CStr(50 + i))
-                    gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 0, iNewXData)
-                    gActiveCAD.SetXData(nParentDrawingItemSelectedHandle, 4, 50 + i)
+                    gActiveCAD.SetXData(nNewItemHandle, XDataIndex.ID, iNewXData)
+                    gActiveCAD.SetXData(nNewItemHandle, 4, 50 + i)
                 End If
             Next
 

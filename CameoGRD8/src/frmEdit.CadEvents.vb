@@ -83,7 +83,7 @@ Partial Public Class frmEdit
     ''' </summary>
     Private Sub GetPatternLocations()
         Dim bOK As Boolean
-        Dim lSelCnt As Long = 0
+        Dim lSymbolHandle As Long = 0
         Dim i As Integer
         Dim j As Integer
         Dim sPieceSize As String
@@ -96,8 +96,8 @@ Partial Public Class frmEdit
                 For j = 0 To udtRuleTable.SizeCount - 1
                     sPieceSize = udtPatterns.PieceNames(i) & udtRuleTable.Sizes(j)
                     Call Me.CAD1.SelectSymbolsByName(sPieceSize)
-                    bOK = Me.CAD1.FirstSelected(lSelCnt)
-                    Call GetPointBP(lSelCnt, 0, dpPatternPt(i, j))
+                    bOK = Me.CAD1.FirstSelected(lSymbolHandle)
+                    Call GetPointBP(lSymbolHandle, 0, dpPatternPt(i, j))
                     ' Deselecting after each name makes the next FirstSelected see only the next
                     ' symbol's matches.
                     bOK = Me.CAD1.DeSelectAll

@@ -671,7 +671,7 @@ Partial Public Class frmPointGrade
 
 
     Private Sub btnSet_Click(sender As Object, e As EventArgs) Handles btnSet.Click
-        Dim lKind As Integer = -1
+        Dim lHandle As Integer = -1
         Dim bResult As Boolean
 
         Try
@@ -683,9 +683,9 @@ Partial Public Class frmPointGrade
             Else    ' Get the start and end point of the line grade rule and set the direction options.
                 ' Only the first selected entity is read. Its points 0 and 1 become the reference
                 ' line ends.
-                bResult = CAD1.FirstSelected(lKind)
-                Call GetPointBP(lKind, 0, GradeP0)
-                Call GetPointBP(lKind, 1, GradeP1)
+                bResult = CAD1.FirstSelected(lHandle)
+                Call GetPointBP(lHandle, 0, GradeP0)
+                Call GetPointBP(lHandle, 1, GradeP1)
                 optDirection0.Enabled = True
                 optDirection1.Enabled = True
                 btnRotate.Enabled = True

@@ -114,7 +114,7 @@ Partial Public Class frmPointGrade
 
         Dim n As Long
         Dim iPieceNum As Integer   'this is the PieceNum for each pattern piece selected
-        Dim sDartName As String
+        Dim sPieceCode As String
         Dim bMoreEntities As Boolean
         n = -1
         Try
@@ -122,9 +122,9 @@ Partial Public Class frmPointGrade
             gActiveCAD.DeSelectAll()
             bMoreEntities = gActiveCAD.First(n)		'get first entity
             Do While bMoreEntities
-                sDartName = gActiveCAD.GetXData(n, gXData_PatternType)	 'store sDartName as Xdata for the nth entity
+                sPieceCode = gActiveCAD.GetXData(n, gXData_PatternType)	 'store sPieceCode as Xdata for the nth entity
                 ' A non-numeric prefix matches no piece, so the scan goes on to the next entity.
-                If IsNumeric(Mid(sDartName, 1, 2)) Then iPieceNum = CInt(Mid(sDartName, 1, 2)) Else iPieceNum = -1	 'get  xData
+                If IsNumeric(Mid(sPieceCode, 1, 2)) Then iPieceNum = CInt(Mid(sPieceCode, 1, 2)) Else iPieceNum = -1	 'get  xData
                 ' Entity piece numbers are offset by 10 from tree indices, e.g. tree piece 3
                 ' matches XData starting "13".
                 If iPieceNum = (iSelectedPieceNum + 10) Then

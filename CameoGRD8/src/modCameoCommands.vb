@@ -811,7 +811,7 @@ Module modCameoCommands
         Try
 
             Dim bStatus As Boolean
-            Dim lEHandle As Long
+            Dim lSortedCount As Long
             Dim lSelCount As Long
             Dim i As Long
             Dim vArray As System.Collections.ArrayList
@@ -820,20 +820,19 @@ Module modCameoCommands
             ' ReDim takes an upper bound, so the array has lSelCount + 1 slots.
             ReDim gTempEHandles(lSelCount)
 
-            ' lEHandle comes back as the number of sorted entities, not as a handle. It sets how
-            ' many entries are copied and is also the return value. On an exception the function
-            ' returns 0.
-            vArray = gActiveCAD.SortSelected(lEHandle)
+            ' lSortedCount comes back as the number of sorted entities. It sets how many entries
+            ' are copied and is also the return value. On an exception the function returns 0.
+            vArray = gActiveCAD.SortSelected(lSortedCount)
 
-            If lEHandle > 0 Then
-                For i = 0 To lEHandle - 1
+            If lSortedCount > 0 Then
+                For i = 0 To lSortedCount - 1
                     gTempEHandles(i) = vArray(i)
                 Next
             End If
 
-            giEntityCount = lEHandle
+            giEntityCount = lSortedCount
 
-            GetSortedEntityCounter = lEHandle
+            GetSortedEntityCounter = lSortedCount
 
         Catch ex As Exception
             Dim sProcName As String

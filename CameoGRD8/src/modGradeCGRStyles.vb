@@ -217,7 +217,7 @@ Module modGradeCGRStyles
         Dim scolor As Color
         Dim LinePattern As Integer
         Dim Last As Long = -1
-        Dim EntityHandle As Integer
+        Dim iNewID As Integer
         Dim HandleIndex As Long
         Dim PieceNum As Long
         Dim NewIDFlag As Integer
@@ -291,8 +291,8 @@ Module modGradeCGRStyles
                         ' flag 13, and size 0 gives "13" & "50" = 1350. SelectPieces reads back
                         ' the first two digits, so the flag must stay two digits, which means
                         ' giPieceCounter from 0 to 89.
-                        EntityHandle = NewIDFlag & (50 + iSize)
-                        gActiveCAD.SetXData(Last, 0, EntityHandle)
+                        iNewID = NewIDFlag & (50 + iSize)
+                        gActiveCAD.SetXData(Last, 0, iNewID)
                         gActiveCAD.SetXData(Last, 4, 50 + iSize)
                         If Color > 0 Then
                             gActiveCAD.SetXData(Last, 5, Color)
@@ -330,8 +330,8 @@ Module modGradeCGRStyles
                         gActiveCAD.Last(Last)
                         gActiveCAD.SetCurrentEntity(Last)
                         NewIDFlag = giPieceCounter + 10
-                        EntityHandle = NewIDFlag & (50 + iSize)
-                        gActiveCAD.SetXData(Last, 0, EntityHandle)
+                        iNewID = NewIDFlag & (50 + iSize)
+                        gActiveCAD.SetXData(Last, 0, iNewID)
                         gActiveCAD.SetXData(Last, 4, 50 + iSize)
                     Next iSize
 
@@ -356,8 +356,8 @@ Module modGradeCGRStyles
                         gActiveCAD.Last(Last)
                         gActiveCAD.SetCurrentEntity(Last)
                         NewIDFlag = giPieceCounter + 10
-                        EntityHandle = NewIDFlag & (50 + iSize)
-                        gActiveCAD.SetXData(Last, 0, EntityHandle)
+                        iNewID = NewIDFlag & (50 + iSize)
+                        gActiveCAD.SetXData(Last, 0, iNewID)
                         gActiveCAD.SetXData(Last, 4, 50 + iSize)
                     Next iSize
 
@@ -374,8 +374,8 @@ Module modGradeCGRStyles
                         gActiveCAD.Last(Last)
                         gActiveCAD.SetCurrentEntity(Last)
                         NewIDFlag = giPieceCounter + 10
-                        EntityHandle = NewIDFlag & (50 + iSize)
-                        gActiveCAD.SetXData(Last, 0, EntityHandle)
+                        iNewID = NewIDFlag & (50 + iSize)
+                        gActiveCAD.SetXData(Last, 0, iNewID)
                         gActiveCAD.SetXData(Last, 4, 50 + iSize)
                     Next iSize
 
@@ -402,8 +402,8 @@ Module modGradeCGRStyles
                         gActiveCAD.Last(Last)
                         gActiveCAD.SetCurrentEntity(Last)
                         NewIDFlag = giPieceCounter + 10
-                        EntityHandle = NewIDFlag & (50 + iSize)
-                        gActiveCAD.SetXData(Last, 0, EntityHandle)
+                        iNewID = NewIDFlag & (50 + iSize)
+                        gActiveCAD.SetXData(Last, 0, iNewID)
                         gActiveCAD.SetXData(Last, 4, 50 + iSize)
                     Next iSize
 
@@ -425,8 +425,8 @@ Module modGradeCGRStyles
                         gActiveCAD.SetCurrentEntity(Last)
                         gActiveCAD.SetSymAngle(Last, SymAngle)
                         NewIDFlag = giPieceCounter + 10
-                        EntityHandle = NewIDFlag & (50 + iSize)
-                        gActiveCAD.SetXData(Last, 0, EntityHandle)
+                        iNewID = NewIDFlag & (50 + iSize)
+                        gActiveCAD.SetXData(Last, 0, iNewID)
                         gActiveCAD.SetXData(Last, 4, 50 + iSize)
                     Next iSize
                 End If

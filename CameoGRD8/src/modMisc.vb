@@ -433,7 +433,7 @@ Module modMisc
         Dim bOk As Boolean
         Dim i As Integer
         Dim sNewName As String
-        Dim iHandle As Integer
+        Dim iUID As Integer
         Dim llHandle As Long
         Dim bStatus As Boolean
         Dim s As Integer
@@ -451,11 +451,11 @@ Module modMisc
                 Call gActiveCAD.DeSelectAll()
                 bOk = gActiveCAD.First(glEHandle)
                 While bOk
-                    iHandle = CInt(gActiveCAD.GetXData(glEHandle, 0))
-                    If iHandle > 0 Then
+                    iUID = CInt(gActiveCAD.GetXData(glEHandle, 0))
+                    If iUID > 0 Then
                         ' The first two digits of the UID are the piece prefix, which is the piece
                         ' index plus 10.
-                        s = CInt(Mid(CStr(iHandle), 1, 2))
+                        s = CInt(Mid(CStr(iUID), 1, 2))
                         If s = i + 10 Then
                             bOk = gActiveCAD.SetSelected(glEHandle, True)
                         End If
@@ -469,7 +469,7 @@ Module modMisc
 
                 gActiveCAD.Last(llHandle)
                 gActiveCAD.SetCurrentEntity(llHandle)
-                bStatus = gActiveCAD.SetXData(llHandle, 0, iHandle)
+                bStatus = gActiveCAD.SetXData(llHandle, 0, iUID)
                 ' XData slot 4 stores the size layer as 50 + giEditSizeLayer, which EraseLayers
                 ' keeps while it lies within 50 to 69.
                 bStatus = gActiveCAD.SetXData(llHandle, 4, 50 + giEditSizeLayer)
@@ -492,7 +492,7 @@ Module modMisc
     Friend Sub ResetUIDS()
         Dim bOk As Boolean
         Dim i As Integer
-        Dim iHandle As Integer
+        Dim iUID As Integer
         Dim iPartOfPiece As Integer
         Dim llHandle As Long
         Dim s As Integer
@@ -519,9 +519,9 @@ Module modMisc
             For t = giPieceIndexDeleted To giPrevPieceNum
                 bOk = gActiveCAD.First(llHandle)
                 While bOk
-                    iHandle = CInt(gActiveCAD.GetXData(llHandle, 0))
-                    If iHandle > 0 Then
-                        iPartOfPiece = CInt(Mid(CStr(iHandle), 1, 2))
+                    iUID = CInt(gActiveCAD.GetXData(llHandle, 0))
+                    If iUID > 0 Then
+                        iPartOfPiece = CInt(Mid(CStr(iUID), 1, 2))
                         If iPartOfPiece = t + 10 Then
                             bOk = gActiveCAD.SetSelected(llHandle, True)
                         End If
@@ -539,8 +539,8 @@ Module modMisc
                         ' deleted piece.
                         lSetUID = t - 1 + 10
                         lOnLayer = gActiveCAD.GetLayerIndex(llHandle)
-                        iHandle = CInt(CStr(lSetUID) & CStr(lOnLayer))
-                        bOk = gActiveCAD.SetXData(llHandle, 0, iHandle)
+                        iUID = CInt(CStr(lSetUID) & CStr(lOnLayer))
+                        bOk = gActiveCAD.SetXData(llHandle, 0, iUID)
                         bOk = gActiveCAD.NextSelected(llHandle)
                     Next
                 End If
@@ -666,14 +666,14 @@ Module modMisc
         Dim bpP1 As Point2d
         Dim bpP2 As Point2d
         Dim bpP3 As Point2d
-        Dim dTempValue As Double = 0
+        Dim dTotalLength As Double = 0
         Dim sType As String = ""
 
         llHandle = -1
         iType = 0
         dLineLength = 0
         dArcLength = 0
-        dTempValue = 0
+        dTotalLength = 0
         ' With nothing selected the loop is skipped and the label shows a total of 0 with zeroes
         ' for layer, size and UID.
         iNumObjects = CInt(gActiveCAD.GetSelectionCount)
@@ -704,13 +704,13 @@ Module modMisc
 
             ' Lines and arcs are summed, e.g. lines of 2.5 and 1.25 show 3.75. The type, layer,
             ' size and UID shown come from the last selected object only.
-            dTempValue = dTempValue + dLineLength + dArcLength
+            dTotalLength = dTotalLength + dLineLength + dArcLength
             gActiveCAD.NextSelected(llHandle)
 
         Next
 
         ' The total is rounded to three decimals for display only.
-        frmGradeStyle.lblMeasure.Caption = sType & "   " & Math.Round(dTempValue, 3).ToString + " Layer: " & iLayer & " Size: " & iSize & " UID: " & iUID
+        frmGradeStyle.lblMeasure.Caption = sType & "   " & Math.Round(dTotalLength, 3).ToString + " Layer: " & iLayer & " Size: " & iSize & " UID: " & iUID
 
 
     End Sub
@@ -722,7 +722,7 @@ Module modMisc
         Dim s As Integer
         Dim p As Integer
         Dim sNewName As String
-        Dim lExistingLayer As Long
+        Dim lUID As Long
         Dim iCompare As Integer
         Dim llHandle As Long
         Dim lHandle As Long
@@ -737,14 +737,14 @@ Module modMisc
                 For p = 0 To udtPatterns.NumPieces - 1
                     bStatus = gActiveCAD.First(llHandle)
                     While bStatus
-                        lExistingLayer = CInt(gActiveCAD.GetXData(llHandle, 0))
+                        lUID = CInt(gActiveCAD.GetXData(llHandle, 0))
                         ' UIDs of three digits or fewer are skipped, e.g. piece 0 on layer 1 gives
                         ' 101. Only objects on two-digit layers can match a size layer.
-                        If Len(CStr(lExistingLayer)) > 3 Then
+                        If Len(CStr(lUID)) > 3 Then
                             ' The first four digits hold piece prefix and size layer, e.g. piece 2
                             ' for size index 3 is "12" & "53" = 1253. With Option Strict Off the
                             ' concatenated string on the right is compared as a number.
-                            iCompare = CInt(Mid(CStr(lExistingLayer), 1, 4))
+                            iCompare = CInt(Mid(CStr(lUID), 1, 4))
                             If iCompare = CStr(p + 10) & CStr(50 + s) Then
                                 gActiveCAD.SetSelected(llHandle, True)
                             End If

@@ -66,19 +66,19 @@ Module modGradeMGRStyles
         Dim lGradedEh As Long
         Dim lOldLayer As Long
         Dim lTempCEH As Long
-        Dim lOldLineType As Long
+        Dim lLineType As Long
         Dim lOldColor As Long
         Dim Q As Integer
         Dim i1 As Integer, i2 As Integer, i3 As Integer, i4 As Integer, i5 As Integer, i6 As Integer
         Dim j1 As Integer
         Dim bLineAdded As Boolean
-        Dim OffSet As Long
+        Dim lNewHandle As Long
         Dim tempP1 As Point2d, P1 As Point2d, P2 As Point2d
         Dim tempP2 As Point2d
         Dim tempP3 As Point2d
         Dim tempP4 As Point2d
 
-        OffSet = 0
+        lNewHandle = 0
 
         Try
             'so the pattern can be restored, save the graded handles to a 
@@ -121,8 +121,8 @@ Module modGradeMGRStyles
                         gActiveCAD.SetColor(-1, ColorNum)
                         lOldLayer = gActiveCAD.GetLayer(glTempHandle(lTempCEH))
                         gActiveCAD.SetLayer(-1, lOldLayer)
-                        lOldLineType = SetLineType(k)
-                        gActiveCAD.SetLineType(-1, lOldLineType)
+                        lLineType = SetLineType(k)
+                        gActiveCAD.SetLineType(-1, lLineType)
                         ' The base coordinate is rounded to two decimals, the offset at the index
                         ' stored in XData slot 1 is added, and the sum is rounded again. For
                         ' example, 3.146 becomes 3.15, and adding an offset of 0.25 gives 3.40.
@@ -154,8 +154,8 @@ Module modGradeMGRStyles
                         ' copy.
                         i4 = gActiveCAD.GetXData(glTempHandle(lTempCEH), 5)
 
-                        gActiveCAD.Last(OffSet)
-                        gActiveCAD.SetCurrentEntity(OffSet)
+                        gActiveCAD.Last(lNewHandle)
+                        gActiveCAD.SetCurrentEntity(lNewHandle)
 
                         ' Put all points in the same group but modified by the size number
                         Dim p As Integer = giPieceCounter + 10
@@ -164,14 +164,14 @@ Module modGradeMGRStyles
                         ' 1052. SelectPieces compares only the first two characters with
                         ' giPieceCounter + 10, so this tag keeps pieces apart only while p has two
                         ' digits, that is, giPieceCounter from 0 to 89.
-                        Dim ssStr As Integer = p & 50 + k
-                        gActiveCAD.SetXData(OffSet, 0, ssStr)
+                        Dim iNewID As Integer = p & 50 + k
+                        gActiveCAD.SetXData(lNewHandle, 0, iNewID)
                         ' XData slot 4 holds only the size number 50 + k, so size 0 is 50 and size
                         ' 3 is 53.
-                        gActiveCAD.SetXData(OffSet, 4, 50 + k)
+                        gActiveCAD.SetXData(lNewHandle, 4, 50 + k)
 
                         If i4 > 0 Then
-                            gActiveCAD.SetXData(OffSet, 5, i4)
+                            gActiveCAD.SetXData(lNewHandle, 5, i4)
 
                         End If
 
@@ -192,8 +192,8 @@ Module modGradeMGRStyles
                         gActiveCAD.SetColor(-1, ColorNum)
                         lOldLayer = gActiveCAD.GetLayer(glTempHandle(lTempCEH))
                         gActiveCAD.SetLayer(-1, lOldLayer)
-                        lOldLineType = SetLineType(k)
-                        gActiveCAD.SetLineType(-1, lOldLineType)
+                        lLineType = SetLineType(k)
+                        gActiveCAD.SetLineType(-1, lLineType)
                         P1.X = Math.Round(tempP1.X, 2) + XCoor(i1)
                         P1.Y = Math.Round(tempP1.Y, 2) + YCoor(i1)
                         P2.X = Math.Round(tempP2.X, 2) + XCoor(i2)
@@ -220,14 +220,14 @@ Module modGradeMGRStyles
                         End If
 
 
-                        gActiveCAD.Last(OffSet)
-                        gActiveCAD.SetCurrentEntity(OffSet)
+                        gActiveCAD.Last(lNewHandle)
+                        gActiveCAD.SetCurrentEntity(lNewHandle)
 
                         ' Put all points in the same group but modified by the size number
                         Dim p As Integer = giPieceCounter + 10
-                        Dim ssStr As Integer = p & 50 + k
-                        gActiveCAD.SetXData(OffSet, 0, ssStr)
-                        gActiveCAD.SetXData(OffSet, 4, 50 + k)
+                        Dim iNewID As Integer = p & 50 + k
+                        gActiveCAD.SetXData(lNewHandle, 0, iNewID)
+                        gActiveCAD.SetXData(lNewHandle, 4, 50 + k)
 
                     Next k
                 ElseIf glEntityType = eCameoObjects.cpCircle Then
@@ -244,8 +244,8 @@ Module modGradeMGRStyles
                         gActiveCAD.SetColor(-1, ColorNum)
                         lOldLayer = gActiveCAD.GetLayer(glTempHandle(lTempCEH))
                         gActiveCAD.SetLayer(-1, lOldLayer)
-                        lOldLineType = SetLineType(k)
-                        gActiveCAD.SetLineType(-1, lOldLineType)
+                        lLineType = SetLineType(k)
+                        gActiveCAD.SetLineType(-1, lLineType)
                         P1.X = tempP1.X + XCoor(i1)
                         P1.Y = tempP1.Y + YCoor(i1)
                         P2.X = tempP2.X + XCoor(i2)
@@ -257,14 +257,14 @@ Module modGradeMGRStyles
                         P2.Y = Math.Round(P2.Y, 2)
                         'Add the circle
                         bLineAdded = AddCircleBP(P1, P2)
-                        gActiveCAD.Last(OffSet)
-                        gActiveCAD.SetCurrentEntity(OffSet)
+                        gActiveCAD.Last(lNewHandle)
+                        gActiveCAD.SetCurrentEntity(lNewHandle)
 
                         ' Put all points in the same group but modified by the size number
                         Dim p As Integer = giPieceCounter + 10
-                        Dim ssStr As Integer = p & 50 + k
-                        gActiveCAD.SetXData(OffSet, 0, ssStr)
-                        gActiveCAD.SetXData(OffSet, 4, 50 + k)
+                        Dim iNewID As Integer = p & 50 + k
+                        gActiveCAD.SetXData(lNewHandle, 0, iNewID)
+                        gActiveCAD.SetXData(lNewHandle, 4, 50 + k)
 
                     Next k
                 ElseIf glEntityType = eCameoObjects.cpPoint Then
@@ -285,14 +285,14 @@ Module modGradeMGRStyles
                         P1.Y = Math.Round(P1.Y, 2)
                         'Add the point
                         bLineAdded = AddPointBP(P1)
-                        gActiveCAD.Last(OffSet)
-                        gActiveCAD.SetCurrentEntity(OffSet)
+                        gActiveCAD.Last(lNewHandle)
+                        gActiveCAD.SetCurrentEntity(lNewHandle)
 
                         ' Put all points in the same group but modified by the size number
                         Dim p As Integer = giPieceCounter + 10
-                        Dim ssStr As Integer = p & 50 + k
-                        gActiveCAD.SetXData(OffSet, 0, ssStr)
-                        gActiveCAD.SetXData(OffSet, 4, 50 + k)
+                        Dim iNewID As Integer = p & 50 + k
+                        gActiveCAD.SetXData(lNewHandle, 0, iNewID)
+                        gActiveCAD.SetXData(lNewHandle, 4, 50 + k)
 
                     Next k
                 ElseIf glEntityType = eCameoObjects.cpText Then
@@ -326,14 +326,14 @@ Module modGradeMGRStyles
                         P1.Y = Math.Round(P1.Y, 2)
                         'Add the text
                         bLineAdded = AddTextBP(P1, OldText)
-                        gActiveCAD.Last(OffSet)
-                        gActiveCAD.SetCurrentEntity(OffSet)
+                        gActiveCAD.Last(lNewHandle)
+                        gActiveCAD.SetCurrentEntity(lNewHandle)
 
                         ' Put all points in the same group but modified by the size number
                         Dim p As Integer = giPieceCounter + 10
-                        Dim ssStr As Integer = p & 50 + k
-                        gActiveCAD.SetXData(OffSet, 0, ssStr)
-                        gActiveCAD.SetXData(OffSet, 4, 50 + k)
+                        Dim iNewID As Integer = p & 50 + k
+                        gActiveCAD.SetXData(lNewHandle, 0, iNewID)
+                        gActiveCAD.SetXData(lNewHandle, 4, 50 + k)
 
                     Next k
                 ElseIf glEntityType = eCameoObjects.cpSymbol Then
@@ -365,15 +365,15 @@ Module modGradeMGRStyles
                         gActiveCAD.SetLayer(-1, lOldLayer)
                         'Add the symbol 
                         bLineAdded = AddSymbolBP(SymName, P1)
-                        gActiveCAD.Last(OffSet)
-                        gActiveCAD.SetCurrentEntity(OffSet)
-                        gActiveCAD.SetSymAngle(OffSet, SymAng)
+                        gActiveCAD.Last(lNewHandle)
+                        gActiveCAD.SetCurrentEntity(lNewHandle)
+                        gActiveCAD.SetSymAngle(lNewHandle, SymAng)
 
                         ' Put all points in the same group but modified by the size number
                         Dim p As Integer = giPieceCounter + 10
-                        Dim ssStr As Integer = p & 50 + k
-                        gActiveCAD.SetXData(OffSet, 0, ssStr)
-                        gActiveCAD.SetXData(OffSet, 4, 50 + k)
+                        Dim iNewID As Integer = p & 50 + k
+                        gActiveCAD.SetXData(lNewHandle, 0, iNewID)
+                        gActiveCAD.SetXData(lNewHandle, 4, 50 + k)
                     Next k
 
                 End If

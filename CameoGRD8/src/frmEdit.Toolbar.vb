@@ -456,22 +456,22 @@ Partial Public Class frmEdit
         Dim sSymbolName As String
         Dim lGroupData As Long
         Dim lPieceData As Long
-        Dim lEntityCnt, lTempLayer As Long
-        Dim temp As Long = 0
+        Dim lSymbolHandle, lTempLayer As Long
+        Dim lEHandle As Long = 0
         Dim ptPiece As Point2d
 
         Try
             bSelectAllFlag = True
-            Call gActiveCAD.PurgeErased()      'eliminate LMP bug
-            gActiveCAD.UnloadUnusedSymbolDefinitions()      'eliminate LMP bug
+            Call gActiveCAD.PurgeErased()
+            gActiveCAD.UnloadUnusedSymbolDefinitions()
             bResult = gActiveCAD.DeSelectAll()
-            bResult = gActiveCAD.First(temp)
+            bResult = gActiveCAD.First(lEHandle)
             Do While bResult
-                lTempLayer = gActiveCAD.GetLayerIndex(temp)
+                lTempLayer = gActiveCAD.GetLayerIndex(lEHandle)
                 ' Only entities on displayed layers are considered, so hidden sizes are never
                 ' pulled into the new group.
                 If gActiveCAD.GetLayerDisplay(lTempLayer) = True Then
-                    lGroupData = gActiveCAD.GetXData(temp, 0)
+                    lGroupData = gActiveCAD.GetXData(lEHandle, 0)
                     ' XData values with fewer than four digits cannot carry a piece-and-layer key,
                     ' so they are skipped before Mid takes the first four characters.
                     If Len(CStr(lGroupData)) > 3 Then
@@ -481,12 +481,12 @@ Partial Public Class frmEdit
                         ' 1253. This only fits the four leading digits while the piece index is 0
                         ' to 89 and the size index is 0 to 49.
                         If xData = CInt((giEditPieceNum + 10) & (giEditSizeLayer + 50)) Then
-                            gActiveCAD.SetSelected(temp, True)
+                            gActiveCAD.SetSelected(lEHandle, True)
                             lPieceData = lGroupData
                         End If
                     End If
                 End If
-                bResult = gActiveCAD.Next(temp)
+                bResult = gActiveCAD.Next(lEHandle)
             Loop
             If gActiveCAD.IsAnythingSelected = True Then
                 CAD1.SetLayer(-1, giEditSizeLayer + 50)
@@ -495,18 +495,18 @@ Partial Public Class frmEdit
                 ' for. It is then taken as the last entity in the drawing.
                 bResult = gActiveCAD.SymbolCreateAutoRefPoint(sSymbolName)
                 gActiveCAD.SetDoNotExplodeDef(sSymbolName, False)
-                bResult = gActiveCAD.Last(lEntityCnt)
-                gActiveCAD.SetCurrentEntity(lEntityCnt)
-                gActiveCAD.SetSelected(lEntityCnt, True)
-                bResult = gActiveCAD.GetPoint(lEntityCnt, 0, ptPiece.X, ptPiece.Y)
+                bResult = gActiveCAD.Last(lSymbolHandle)
+                gActiveCAD.SetCurrentEntity(lSymbolHandle)
+                gActiveCAD.SetSelected(lSymbolHandle, True)
+                bResult = gActiveCAD.GetPoint(lSymbolHandle, 0, ptPiece.X, ptPiece.Y)
                 If gActiveCAD.IsAnythingSelected = True Then
                     ' Point 0 of the rebuilt symbol is moved back to the stored position for this
                     ' piece and size, so the regrouped piece returns to its place in the layout.
                     gActiveCAD.MoveSelected(ptPiece.X, ptPiece.Y, dpPatternPt(giEditPieceNum, giEditSizeLayer).X, dpPatternPt(giEditPieceNum, giEditSizeLayer).Y)
                 End If
-                bResult = gActiveCAD.SetXData(lEntityCnt, 0, lPieceData)
+                bResult = gActiveCAD.SetXData(lSymbolHandle, 0, lPieceData)
                 ' Slot 4 receives the layer number of the edited size (size index + 50).
-                bResult = gActiveCAD.SetXData(lEntityCnt, 4, 50 + giEditSizeLayer)
+                bResult = gActiveCAD.SetXData(lSymbolHandle, 4, 50 + giEditSizeLayer)
             End If
 
             ' After regrouping, the drawing tools are disabled until a piece is ungrouped again.

@@ -16,7 +16,7 @@ Module modCameoCommands
             ' 0 means no tool is active, so nothing is saved or run.
             If glCurrUserTool = 0 Then Exit Sub
 
-            Dim Support As String
+            Dim sUndoFile As String
 
             'Save current tool, check it
             Select Case glCurrUserTool
@@ -41,8 +41,8 @@ Module modCameoCommands
 
                 ' 2160 saves a snapshot like the default case but keeps the docker open.
                 Case 2160
-                    Support = gsSystemPath & "\Contents\Undo\TempUndo" & giUndoLevel & ".las"
-                    bReturnVal = gActiveCAD.SaveLAS(Support)
+                    sUndoFile = gsSystemPath & "\Contents\Undo\TempUndo" & giUndoLevel & ".las"
+                    bReturnVal = gActiveCAD.SaveLAS(sUndoFile)
 
                     ' A snapshot is saved under the level it had before the increment, so undo
                     ' from level N+1 reloads TempUndoN.las. Example: level 3 writes TempUndo3.las,
@@ -62,8 +62,8 @@ Module modCameoCommands
                 Case Else
                     If gbShowDocker Then CloseDocker()
 
-                    Support = gsSystemPath & "\Contents\Undo\TempUndo" & giUndoLevel & ".las"
-                    bReturnVal = gActiveCAD.SaveLAS(Support)
+                    sUndoFile = gsSystemPath & "\Contents\Undo\TempUndo" & giUndoLevel & ".las"
+                    bReturnVal = gActiveCAD.SaveLAS(sUndoFile)
 
                     If giUndoLevel < 25 Then
                         giUndoLevel = giUndoLevel + 1
@@ -135,12 +135,12 @@ Module modCameoCommands
                         gActiveCAD.PurgeErased()
                         gActiveCAD.UnloadUnusedSymbolDefinitions()
 
-                        Dim fsupport As String
+                        Dim sUndoFile As String
 
-                        fsupport = gsSystemPath & "\Contents\Undo\TempUndo" & giUndoLevel & ".las"
+                        sUndoFile = gsSystemPath & "\Contents\Undo\TempUndo" & giUndoLevel & ".las"
 
-                        If System.IO.File.Exists(fsupport) Then
-                            bStatus = gActiveCAD.LoadLAS(fsupport)
+                        If System.IO.File.Exists(sUndoFile) Then
+                            bStatus = gActiveCAD.LoadLAS(sUndoFile)
                             gActiveCAD.DeSelectAll()
                             gActiveCAD.ZoomPreviousTool()
                         End If

@@ -15,10 +15,10 @@ Partial Public Class frmCreateMGRTable
             'This clears all the Increment dropdowns.
             For X = 0 To 19
                 If txtSize(X) IsNot Nothing Then
-                    CType(txtSize(X), TextBox).Text = ""
+                    txtSize(X).Text = ""
                 End If
                 If cboInc(X) IsNot Nothing Then
-                    CType(cboInc(X), ComboBoxEdit).Properties.Items.Clear()
+                    cboInc(X).Properties.Items.Clear()
                 End If
             Next X
 
@@ -26,9 +26,9 @@ Partial Public Class frmCreateMGRTable
             ' cboInc, so indexes 0 to 18 must exist.
             For X = 0 To 18
                 lblSizeTo(X).Visible = False
-                CType(lblSizeTo(X), TextBox).Text = ""
+                lblSizeTo(X).Text = ""
                 lblSizeFrom(X).Visible = False
-                CType(lblSizeFrom(X), TextBox).Text = ""
+                lblSizeFrom(X).Text = ""
                 If cboInc(X) IsNot Nothing Then
                     cboInc(X).Visible = False
                 End If
@@ -45,16 +45,16 @@ Partial Public Class frmCreateMGRTable
             udtSizeRange.SizeRangeName = cboSizeRange.Text
             udtRuleTable.SizeRangeName = cboSizeRange.Text
 
-            If CType(cboSizeRange, ComboBoxEdit).Text <> "" Then
+            If cboSizeRange.Text <> "" Then
 
                 LoadSizeRangeRecord()
 
                 ' Sizes fill txtSize by index, so SizeCount must not exceed 20. iBaseSize changes
                 ' only when a size matches BaseSizeName.
                 For X = 0 To udtSizeRange.SizeCount - 1
-                    CType(txtSize(X), TextBox).Text = udtSizeRange.Sizes(X)
+                    txtSize(X).Text = udtSizeRange.Sizes(X)
                     txtSize(X).BackColor = udtSizeRange.Colors(X)
-                    If CType(txtSize(X), TextBox).Text = udtSizeRange.BaseSizeName Then
+                    If txtSize(X).Text = udtSizeRange.BaseSizeName Then
                         udtRuleTable.iBaseSize = X
                         txtSize(X).ForeColor = Color.DarkBlue
                         txtSize(X).Font = New Font(txtSize(X).Font, FontStyle.Bold)
@@ -65,14 +65,14 @@ Partial Public Class frmCreateMGRTable
                 ' Example: 6 sizes show rows 0 to 4. A range with one size shows none.
                 For X = 0 To udtSizeRange.SizeCount - 2
                     lblSizeFrom(X).Visible = True
-                    CType(lblSizeFrom(X), TextBox).Text = udtSizeRange.Sizes(X)
+                    lblSizeFrom(X).Text = udtSizeRange.Sizes(X)
                     lblSizeTo(X).Visible = True
-                    CType(lblSizeTo(X), TextBox).Text = udtSizeRange.Sizes(X + 1)
-                    If CType(lblSizeFrom(X), TextBox).Text = udtSizeRange.BaseSizeName Then
+                    lblSizeTo(X).Text = udtSizeRange.Sizes(X + 1)
+                    If lblSizeFrom(X).Text = udtSizeRange.BaseSizeName Then
                         lblSizeFrom(X).ForeColor = Color.DarkBlue
                         lblSizeFrom(X).Font = New Font(lblSizeFrom(X).Font, FontStyle.Bold)
                     End If
-                    If CType(lblSizeTo(X), TextBox).Text = udtSizeRange.BaseSizeName Then
+                    If lblSizeTo(X).Text = udtSizeRange.BaseSizeName Then
                         lblSizeTo(X).ForeColor = Color.DarkBlue
                         lblSizeTo(X).Font = New Font(lblSizeTo(X).Font, FontStyle.Bold)
                     End If
@@ -93,7 +93,7 @@ Partial Public Class frmCreateMGRTable
                                         cboInc(X).Properties.Items.Add("2")
                                         cboInc(X).Properties.Items.Add("2,5")
                                         cboInc(X).Properties.Items.Add("3")
-                                        CType(cboInc(X), TextEdit).Text = "2"
+                                        cboInc(X).Text = "2"
                                     Case Units.Metric
                                         cboInc(X).Properties.Items.Add("1,5")
                                         cboInc(X).Properties.Items.Add("2")
@@ -103,7 +103,7 @@ Partial Public Class frmCreateMGRTable
                                         cboInc(X).Properties.Items.Add("4")
                                         cboInc(X).Properties.Items.Add("4,5")
                                         cboInc(X).Properties.Items.Add("5")
-                                        CType(cboInc(X), TextEdit).Text = "2,5"
+                                        cboInc(X).Text = "2,5"
                                 End Select
                             Case Else
                                 Select Case udtGlobal.iUnits
@@ -115,7 +115,7 @@ Partial Public Class frmCreateMGRTable
                                         cboInc(X).Properties.Items.Add("3")
                                         cboInc(X).Properties.Items.Add("3,5")
                                         cboInc(X).Properties.Items.Add("4")
-                                        CType(cboInc(X), TextEdit).Text = "2"
+                                        cboInc(X).Text = "2"
                                     Case Units.Metric
                                         cboInc(X).Properties.Items.Add("2,5")
                                         cboInc(X).Properties.Items.Add("3")
@@ -125,7 +125,7 @@ Partial Public Class frmCreateMGRTable
                                         cboInc(X).Properties.Items.Add("5")
                                         cboInc(X).Properties.Items.Add("5,5")
                                         cboInc(X).Properties.Items.Add("6")
-                                        CType(cboInc(X), TextEdit).Text = "5"
+                                        cboInc(X).Text = "5"
                                 End Select
                         End Select
                     Else
@@ -139,7 +139,7 @@ Partial Public Class frmCreateMGRTable
                                         cboInc(X).Properties.Items.Add("2")
                                         cboInc(X).Properties.Items.Add("2.5")
                                         cboInc(X).Properties.Items.Add("3")
-                                        CType(cboInc(X), TextEdit).Text = "2"
+                                        cboInc(X).Text = "2"
                                     Case Units.Metric
                                         cboInc(X).Properties.Items.Add("1.5")
                                         cboInc(X).Properties.Items.Add("2")
@@ -149,7 +149,7 @@ Partial Public Class frmCreateMGRTable
                                         cboInc(X).Properties.Items.Add("4")
                                         cboInc(X).Properties.Items.Add("4.5")
                                         cboInc(X).Properties.Items.Add("5")
-                                        CType(cboInc(X), TextEdit).Text = "2.5"
+                                        cboInc(X).Text = "2.5"
                                 End Select
                             Case Else
                                 Select Case udtGlobal.iUnits
@@ -161,7 +161,7 @@ Partial Public Class frmCreateMGRTable
                                         cboInc(X).Properties.Items.Add("3")
                                         cboInc(X).Properties.Items.Add("3.5")
                                         cboInc(X).Properties.Items.Add("4")
-                                        CType(cboInc(X), TextEdit).Text = "2"
+                                        cboInc(X).Text = "2"
                                     Case Units.Metric
                                         cboInc(X).Properties.Items.Add("2.5")
                                         cboInc(X).Properties.Items.Add("3")
@@ -171,7 +171,7 @@ Partial Public Class frmCreateMGRTable
                                         cboInc(X).Properties.Items.Add("5")
                                         cboInc(X).Properties.Items.Add("5.5")
                                         cboInc(X).Properties.Items.Add("6")
-                                        CType(cboInc(X), TextEdit).Text = "5"
+                                        cboInc(X).Text = "5"
                                 End Select
                         End Select
                     End If
@@ -204,7 +204,7 @@ Partial Public Class frmCreateMGRTable
 
                 ' Rows 1 to SizeCount - 2 are all the visible rows after row 0.
                 For X As Integer = 1 To udtSizeRange.SizeCount - 2
-                    CType(cboInc(X), TextEdit).Text = CType(cboInc(0), TextEdit).Text
+                    cboInc(X).Text = cboInc(0).Text
                 Next X
 
         End Select
@@ -289,7 +289,7 @@ Partial Public Class frmCreateMGRTable
                         ' Relies on txtSize having been filled by LoadMGRIncrements for the same
                         ' range. With no match, iBaseSize keeps its earlier value.
                         For x = 0 To udtRuleTable.SizeCount - 1
-                            If CType(txtSize(x), TextBox).Text = udtRuleTable.BaseSizeName Then
+                            If txtSize(x).Text = udtRuleTable.BaseSizeName Then
                                 udtRuleTable.iBaseSize = x
                             End If
                         Next x
@@ -297,7 +297,7 @@ Partial Public Class frmCreateMGRTable
                         ' All increments are parsed before AddNewMGRTableToMasterTable, so a box
                         ' CDbl cannot read throws into GeneralError and nothing is written.
                         For x = 0 To udtRuleTable.SizeCount - 2
-                            gdSizeIncrements(x) = CDbl(CType(cboInc(x), TextEdit).Text)
+                            gdSizeIncrements(x) = CDbl(cboInc(x).Text)
                         Next x
 
                         AddNewMGRTableToMasterTable()
@@ -417,7 +417,7 @@ Partial Public Class frmCreateMGRTable
         Dim X As Integer
 
         For X = 0 To 19
-            CType(txtSize(X), TextBox).Text = ""
+            txtSize(X).Text = ""
             txtSize(X).BackColor = Color.White
         Next X
 
@@ -456,7 +456,7 @@ Partial Public Class frmCreateMGRTable
             udtSizeRange.SizeRangeName = udtRuleTable.SizeRangeName
             cboBaseChart.Text = udtRuleTable.BaseChartName
             For X = 0 To udtRuleTable.SizeCount - 1
-                CType(txtSize(X), TextBox).Text = udtRuleTable.Sizes(X).ToString
+                txtSize(X).Text = udtRuleTable.Sizes(X).ToString
                 txtSize(X).BackColor = udtSizeRange.Colors(X)
             Next X
             If udtRuleTable.Notes <> "" Then
@@ -496,7 +496,7 @@ Partial Public Class frmCreateMGRTable
         Dim X As Integer
 
         For X = 0 To 19
-            CType(txtSize(X), TextBox).Text = ""
+            txtSize(X).Text = ""
             txtSize(X).BackColor = Color.White
         Next X
         ReDim udtRuleTable.Sizes(1)
@@ -623,7 +623,7 @@ Partial Public Class frmCreateMGRTable
         txtNotes.Text = ""
         Dim X As Integer
         For X = 0 To 19
-            CType(txtSize(X), TextBox).Text = ""
+            txtSize(X).Text = ""
         Next X
 
         'Clear the udtRuleTable variables.

@@ -34,12 +34,12 @@ Module modRuleTablesPGRDBRecords
                     For ndx = 0 To modStructures.udtRuleTable.SizeCount - 1
                         ' A null size value makes CDbl throw, so the remaining boxes are left as
                         ' they were.
-                        CType(txtXCoor(ndx), TextBox).Text = CDbl(dRec("Size_" & modStructures.udtRuleTable.Sizes(ndx))).ToString
+                        txtXCoor(ndx).Text = CDbl(dRec("Size_" & modStructures.udtRuleTable.Sizes(ndx))).ToString
                     Next
                 End If
                 If CStr(dRec("XY")) = "Y" Then
                     For ndx = 0 To modStructures.udtRuleTable.SizeCount - 1
-                        CType(txtYCoor(ndx), TextBox).Text = CDbl(dRec("Size_" & modStructures.udtRuleTable.Sizes(ndx))).ToString
+                        txtYCoor(ndx).Text = CDbl(dRec("Size_" & modStructures.udtRuleTable.Sizes(ndx))).ToString
                     Next
                 End If
                 iIndex += 1
@@ -161,7 +161,7 @@ Module modRuleTablesPGRDBRecords
             sCommand.Parameters.AddWithValue("@Rules", iRuleNum.ToString)
             For ndx As Integer = 0 To modStructures.udtRuleTable.SizeCount - 1
                 sValues &= "@Size" & ndx
-                sCommand.Parameters.AddWithValue("@Size" & ndx, CType(txtXCoor(ndx), TextBox).Text)
+                sCommand.Parameters.AddWithValue("@Size" & ndx, txtXCoor(ndx).Text)
                 If ndx <> modStructures.udtRuleTable.SizeCount - 1 Then
                     sValues &= ", "
                 End If
@@ -177,7 +177,7 @@ Module modRuleTablesPGRDBRecords
             sCommand.Parameters.AddWithValue("@Rules", iRuleNum.ToString)
             For ndx As Integer = 0 To modStructures.udtRuleTable.SizeCount - 1
                 sValues &= "@Size" & ndx
-                sCommand.Parameters.AddWithValue("@Size" & ndx, CType(txtYCoor(ndx), TextBox).Text)
+                sCommand.Parameters.AddWithValue("@Size" & ndx, txtYCoor(ndx).Text)
                 If ndx <> modStructures.udtRuleTable.SizeCount - 1 Then
                     sValues &= ", "
                 End If
@@ -221,7 +221,7 @@ Module modRuleTablesPGRDBRecords
                             ' The text is converted to the column type when it is assigned. Text
                             ' that cannot be converted throws before Update runs, so nothing is
                             ' saved.
-                            dRec("Size_" & modStructures.udtRuleTable.Sizes(ndx)) = CType(txtXCoor(ndx), TextBox).Text
+                            dRec("Size_" & modStructures.udtRuleTable.Sizes(ndx)) = txtXCoor(ndx).Text
                             bHit = True
                         Next
                     End If
@@ -245,7 +245,7 @@ Module modRuleTablesPGRDBRecords
                 If CInt(dRec("Rules")) = iRuleNum Then
                     If CStr(dRec("XY")) = "Y" Then
                         For ndx = 0 To modStructures.udtRuleTable.SizeCount - 1
-                            dRec("Size_" & modStructures.udtRuleTable.Sizes(ndx)) = CType(txtYCoor(ndx), TextBox).Text
+                            dRec("Size_" & modStructures.udtRuleTable.Sizes(ndx)) = txtYCoor(ndx).Text
                             bHit = True
                         Next
                     End If

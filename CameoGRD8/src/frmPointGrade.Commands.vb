@@ -713,7 +713,6 @@ Partial Public Class frmPointGrade
     Private Sub cboRules_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboRules.SelectedIndexChanged
         Try
             Dim i As Integer
-            Dim sRuleName As String
             Dim iRuleNumber As Integer
 
             ' Erase the old rule values from the grid.
@@ -722,8 +721,7 @@ Partial Public Class frmPointGrade
                 txtYCoor(i).Text = ""
             Next
 
-            sRuleName = CType(cboRules.Text, String)
-            iRuleNumber = GetPointGradeRule(sRuleName)
+            iRuleNumber = GetPointGradeRule(cboRules.Text)
             Call LoadPointGradeGrid(iRuleNumber)
 
         Catch ex As Exception

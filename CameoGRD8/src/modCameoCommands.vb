@@ -194,7 +194,7 @@ Module modCameoCommands
                     Else
                         If GetSelectedTextCount() = 1 Then
                             glCurrUserTool = 1048
-                            CType(frmTextEditor, System.Windows.Forms.Control).Show()
+                            frmTextEditor.Show()
                         Else
                             glCurrUserTool = 1048
                             ShowDocker()

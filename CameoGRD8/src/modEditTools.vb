@@ -28,7 +28,7 @@ Module modEditTools
                     ' The new text goes where the user clicked; the text editor asks for it.
                     gdpP0 = bpClick
                     glEHandle0 = 0
-                    CType(frmTextEditor, System.Windows.Forms.Control).Show()
+                    frmTextEditor.Show()
 
                 Case eCameoCommands.cpNotch
                     If GetNotchEdge(bpClick) Then

@@ -418,7 +418,6 @@ Module modPointGrade
         Dim ColorInt As System.Drawing.Color
         Dim nNewItemHandle As Long = -1
         Dim i As Integer
-        Dim x As Integer
         Dim nGetKind As Long
         Dim iLine, iLayer, iBand, iRDC, iID As Integer
         Dim iNewXData As Integer
@@ -467,10 +466,9 @@ Module modPointGrade
 
                     'set new ID and rule description number X-Data
                     gActiveCAD.SetCurrentEntity(nNewItemHandle)
-                    x = iBand
                     ' New ID is the band digits followed by 50 + size index, for example band 12
                     ' and size index 3 give 1253. Slot 4 holds 50 + size index on its own.
-                    iNewXData = CInt(CStr(x) & CStr(50 + i))
+                    iNewXData = CInt(CStr(iBand) & CStr(50 + i))
                     gActiveCAD.SetXData(nNewItemHandle, XDataIndex.ID, iNewXData)
                     gActiveCAD.SetXData(nNewItemHandle, 4, 50 + i)
                     ' Only line and symbol copies receive the rule description number, and only
@@ -499,8 +497,7 @@ Module modPointGrade
 
                     'set new ID and rule description number X-Data
                     gActiveCAD.SetCurrentEntity(nNewItemHandle)
-                    x = iBand
-                    iNewXData = CInt(CStr(x) & CStr(50 + i))
+                    iNewXData = CInt(CStr(iBand) & CStr(50 + i))
                     gActiveCAD.SetXData(nNewItemHandle, XDataIndex.ID, iNewXData)
                     gActiveCAD.SetXData(nNewItemHandle, 4, 50 + i)
 
@@ -522,8 +519,7 @@ Module modPointGrade
 
                     'set new ID and rule description number X-Data
                     gActiveCAD.SetCurrentEntity(nNewItemHandle)
-                    x = iBand
-                    iNewXData = CInt(CStr(x) & CStr(50 + i))
+                    iNewXData = CInt(CStr(iBand) & CStr(50 + i))
                     gActiveCAD.SetXData(nNewItemHandle, XDataIndex.ID, iNewXData)
                     gActiveCAD.SetXData(nNewItemHandle, 4, 50 + i)
 
@@ -543,8 +539,7 @@ Module modPointGrade
                     gActiveCAD.SetSymAngle(nNewItemHandle, dDegrees)
 
                     'set new ID and rule description number X-Data
-                    x = iBand
-                    iNewXData = CInt(CStr(x) & CStr(50 + i))
+                    iNewXData = CInt(CStr(iBand) & CStr(50 + i))
                     gActiveCAD.SetXData(nNewItemHandle, XDataIndex.ID, iNewXData)
                     gActiveCAD.SetXData(nNewItemHandle, 4, 50 + i)
                     If iRDC > 0 Then
@@ -580,8 +575,7 @@ Module modPointGrade
                     gActiveCAD.SetCurrentEntity(nNewItemHandle)
 
                     'set new ID and rule description number X-Data
-                    x = iBand
-                    iNewXData = CInt(CStr(x) & CStr(50 + i))
+                    iNewXData = CInt(CStr(iBand) & CStr(50 + i))
                     gActiveCAD.SetXData(nNewItemHandle, XDataIndex.ID, iNewXData)
                     gActiveCAD.SetXData(nNewItemHandle, 4, 50 + i)
 
@@ -598,8 +592,7 @@ Module modPointGrade
                     gActiveCAD.SetCurrentEntity(nNewItemHandle)
 
                     'set new ID and rule description number X-Data
-                    x = iBand
-                    iNewXData = CInt(CStr(x) & CStr(50 + i))
+                    iNewXData = CInt(CStr(iBand) & CStr(50 + i))
                     gActiveCAD.SetXData(nNewItemHandle, XDataIndex.ID, iNewXData)
                     gActiveCAD.SetXData(nNewItemHandle, 4, 50 + i)
                 End If

@@ -471,7 +471,7 @@ Module modGradeCGRStyles
     Friend Sub ShowGradeRules()
 
         Dim HandleIndex As Long
-        Dim Temp As Boolean
+        Dim bMore As Boolean
         Dim ValueRule1 As Integer
         Dim ValueRule2 As Integer
         Dim ValueRule3 As Integer
@@ -487,8 +487,8 @@ Module modGradeCGRStyles
             gActiveCAD.SetLayer(-1, 47)
 
             For PieceNumber = 0 To giPieceCounter - 1
-                Temp = gActiveCAD.First(HandleIndex)
-                Do While Temp
+                bMore = gActiveCAD.First(HandleIndex)
+                Do While bMore
                     Index = gActiveCAD.GetXData(HandleIndex, 0)
                     Index = Mid(Index, 1, 2)
                     ' Graded copies (a size layer in XData slot 4) carry no rule numbers.
@@ -520,7 +520,7 @@ Module modGradeCGRStyles
                                 Call AddTextBP(p1, ValueRule1)
                         End Select
                     End If
-                    Temp = gActiveCAD.Next(HandleIndex)
+                    bMore = gActiveCAD.Next(HandleIndex)
                 Loop
             Next PieceNumber
 

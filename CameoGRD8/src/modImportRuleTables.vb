@@ -20,150 +20,150 @@ Module modImportRuleTables
             ' grade-units line only when units are not METRIC, then the table name, base size,
             ' size count and size list. Each field is the text after ": ".
             Using clsStreamReader As New IO.StreamReader(sFileName)
-            Dim sRecord As String = ""
-            sRecord = clsStreamReader.ReadLine()
+                Dim sRecord As String = ""
+                sRecord = clsStreamReader.ReadLine()
 
-            Dim iStart As Integer
-            Dim iLength As Integer
+                Dim iStart As Integer
+                Dim iLength As Integer
 
-            iStart = InStr(1, sRecord, ":", CompareMethod.Text)
-            If iStart > 0 Then
-                ' Mid starts two characters past the colon and stops at the end of the line. For
-                ' "Units: METRIC" the colon is at 6, so reading starts at 8 and returns "METRIC".
-                iLength = Len(sRecord) - iStart + 2
-                udtASTMTable.version = Mid(sRecord, iStart + 2, iLength)
-            End If
+                iStart = InStr(1, sRecord, ":", CompareMethod.Text)
+                If iStart > 0 Then
+                    ' Mid starts two characters past the colon and stops at the end of the line. For
+                    ' "Units: METRIC" the colon is at 6, so reading starts at 8 and returns "METRIC".
+                    iLength = Len(sRecord) - iStart + 2
+                    udtASTMTable.version = Mid(sRecord, iStart + 2, iLength)
+                End If
 
-            sRecord = clsStreamReader.ReadLine()
-            iStart = InStr(1, sRecord, ":", CompareMethod.Text)
-            If iStart > 0 Then
-                iLength = Len(sRecord) - iStart + 2
-                udtASTMTable.Author = Mid(sRecord, iStart + 2, iLength)
-            End If
-
-            sRecord = clsStreamReader.ReadLine()
-            iStart = InStr(1, sRecord, ":", CompareMethod.Text)
-            If iStart > 0 Then
-                iLength = Len(sRecord) - iStart + 2
-                udtASTMTable.CreationDate = Mid(sRecord, iStart + 2, iLength)
-            End If
-
-            sRecord = clsStreamReader.ReadLine()
-            iStart = InStr(1, sRecord, ":", CompareMethod.Text)
-            If iStart > 0 Then
-                iLength = Len(sRecord) - iStart + 2
-                udtASTMTable.CreationTime = Mid(sRecord, iStart + 2, iLength)
-            End If
-
-            sRecord = clsStreamReader.ReadLine()
-            iStart = InStr(1, sRecord, ":", CompareMethod.Text)
-            If iStart > 0 Then
-                iLength = Len(sRecord) - iStart + 2
-                udtASTMTable.Units = Mid(sRecord, iStart + 2, iLength)
-            End If
-
-            ' Only non-metric files carry the grade-units line. Reading it for METRIC would shift
-            ' every later field by one line.
-            If udtASTMTable.Units <> "METRIC" Then
                 sRecord = clsStreamReader.ReadLine()
                 iStart = InStr(1, sRecord, ":", CompareMethod.Text)
                 If iStart > 0 Then
                     iLength = Len(sRecord) - iStart + 2
-                    ' A non-numeric value makes CInt throw, which ends the import through the
-                    ' Catch below.
-                    udtRuleTable.GradeUnits = CInt(Mid(sRecord, iStart + 2, iLength))
+                    udtASTMTable.Author = Mid(sRecord, iStart + 2, iLength)
                 End If
-            End If
 
-
-            sRecord = clsStreamReader.ReadLine()
-            iStart = InStr(1, sRecord, ":", CompareMethod.Text)
-            If iStart > 0 Then
-                iLength = Len(sRecord) - iStart + 2
-                udtRuleTable.TableName = Mid(sRecord, iStart + 2, iLength)
-            End If
-
-
-            sRecord = clsStreamReader.ReadLine()
-            iStart = InStr(1, sRecord, ":", CompareMethod.Text)
-            If iStart > 0 Then
-                iLength = Len(sRecord) - iStart + 2
-                udtRuleTable.BaseSizeName = Mid(sRecord, iStart + 2, iLength)
-                udtSizeRange.BaseSizeName = udtRuleTable.BaseSizeName
-            End If
-
-            sRecord = clsStreamReader.ReadLine()
-            iStart = InStr(1, sRecord, ":", CompareMethod.Text)
-            If iStart > 0 Then
-                iLength = Len(sRecord) - iStart + 2
-                udtRuleTable.SizeCount = CInt(Mid(sRecord, iStart + 2, iLength))
-            End If
-            ' This is copied even when the line has no colon, so a missing count keeps the
-            ' previous value.
-            udtSizeRange.SizeCount = udtRuleTable.SizeCount
-
-            sRecord = clsStreamReader.ReadLine()
-            iStart = InStr(1, sRecord, ":", CompareMethod.Text)
-            If iStart > 0 Then
-                iLength = Len(sRecord) - iStart + 2
-                udtASTMTable.SizeList = Mid(sRecord, iStart + 2, iLength)
-            End If
-
-            ' ReDim gives an upper bound of SizeCount, so each array has SizeCount + 1 slots. Only
-            ' 0 to SizeCount - 1 are filled.
-            ReDim udtRuleTable.Sizes(udtRuleTable.SizeCount)
-            ReDim udtSizeRange.Sizes(udtSizeRange.SizeCount)
-            ReDim udtSizeRange.Colors(udtSizeRange.SizeCount)
-
-            Dim iStartPos As Integer = 0
-            Dim iEndPos As Integer = 0
-            Dim sSearchString As String = ""
-            Dim sSeparator As String = ""
-
-
-            Dim sSizeName As String = ""
-
-            sSeparator = GetSeparator(udtASTMTable.SizeList)
-            ' The trailing separator ends the last name so the search below finds it. "2 4 6"
-            ' becomes "2 4 6 ", giving 2, 4 and 6.
-            sSearchString = udtASTMTable.SizeList & sSeparator
-            sSearchString = LTrim(sSearchString)
-            Dim i As Integer
-            ' The size list must hold at least SizeCount names. They are taken in order from the
-            ' left.
-            For i = 0 To udtRuleTable.SizeCount - 1
-
-                If iStartPos = 0 Then
-                    iStartPos = 1
-                Else
-                    iStartPos = iEndPos + 1
+                sRecord = clsStreamReader.ReadLine()
+                iStart = InStr(1, sRecord, ":", CompareMethod.Text)
+                If iStart > 0 Then
+                    iLength = Len(sRecord) - iStart + 2
+                    udtASTMTable.CreationDate = Mid(sRecord, iStart + 2, iLength)
                 End If
-                iEndPos = InStr(iStartPos, sSearchString, sSeparator, CompareMethod.Binary)
-                sSizeName = Mid(sSearchString, iStartPos, iEndPos - iStartPos)
-                udtRuleTable.Sizes(i) = sSizeName
-                udtSizeRange.Sizes(i) = sSizeName
-                udtSizeRange.Colors(i) = Color.Black
-                ' If no name matches the base size, iBaseSize keeps whatever value it had before.
-                If udtRuleTable.Sizes(i) = udtRuleTable.BaseSizeName Then
-                    udtRuleTable.iBaseSize = i
-                    udtSizeRange.iBaseSize = udtRuleTable.iBaseSize
-                End If
-            Next
-            ' The range is named after its first and last sizes, for example "ASTM Import 2-16".
-            udtRuleTable.SizeRangeName = "ASTM Import " & udtRuleTable.Sizes(0) & "-" & udtRuleTable.Sizes(udtRuleTable.SizeCount - 1)
-            udtSizeRange.SizeRangeName = udtRuleTable.SizeRangeName
-            ' A range with this name is saved only once, so importing the same size list again
-            ' reuses the stored range.
-            If Not CheckForSizeRangeName() Then
-                SaveSizeRangeRecord()
-            End If
-            LoadRuleTableSetupForm()
 
-            AddTable()
-            ' This opens the file again from its first line while the reader above is still open.
-            ' Both open it for reading only.
-            GetGradeRules(sFileName)
-            clsStreamReader.Close()
+                sRecord = clsStreamReader.ReadLine()
+                iStart = InStr(1, sRecord, ":", CompareMethod.Text)
+                If iStart > 0 Then
+                    iLength = Len(sRecord) - iStart + 2
+                    udtASTMTable.CreationTime = Mid(sRecord, iStart + 2, iLength)
+                End If
+
+                sRecord = clsStreamReader.ReadLine()
+                iStart = InStr(1, sRecord, ":", CompareMethod.Text)
+                If iStart > 0 Then
+                    iLength = Len(sRecord) - iStart + 2
+                    udtASTMTable.Units = Mid(sRecord, iStart + 2, iLength)
+                End If
+
+                ' Only non-metric files carry the grade-units line. Reading it for METRIC would shift
+                ' every later field by one line.
+                If udtASTMTable.Units <> "METRIC" Then
+                    sRecord = clsStreamReader.ReadLine()
+                    iStart = InStr(1, sRecord, ":", CompareMethod.Text)
+                    If iStart > 0 Then
+                        iLength = Len(sRecord) - iStart + 2
+                        ' A non-numeric value makes CInt throw, which ends the import through the
+                        ' Catch below.
+                        udtRuleTable.GradeUnits = CInt(Mid(sRecord, iStart + 2, iLength))
+                    End If
+                End If
+
+
+                sRecord = clsStreamReader.ReadLine()
+                iStart = InStr(1, sRecord, ":", CompareMethod.Text)
+                If iStart > 0 Then
+                    iLength = Len(sRecord) - iStart + 2
+                    udtRuleTable.TableName = Mid(sRecord, iStart + 2, iLength)
+                End If
+
+
+                sRecord = clsStreamReader.ReadLine()
+                iStart = InStr(1, sRecord, ":", CompareMethod.Text)
+                If iStart > 0 Then
+                    iLength = Len(sRecord) - iStart + 2
+                    udtRuleTable.BaseSizeName = Mid(sRecord, iStart + 2, iLength)
+                    udtSizeRange.BaseSizeName = udtRuleTable.BaseSizeName
+                End If
+
+                sRecord = clsStreamReader.ReadLine()
+                iStart = InStr(1, sRecord, ":", CompareMethod.Text)
+                If iStart > 0 Then
+                    iLength = Len(sRecord) - iStart + 2
+                    udtRuleTable.SizeCount = CInt(Mid(sRecord, iStart + 2, iLength))
+                End If
+                ' This is copied even when the line has no colon, so a missing count keeps the
+                ' previous value.
+                udtSizeRange.SizeCount = udtRuleTable.SizeCount
+
+                sRecord = clsStreamReader.ReadLine()
+                iStart = InStr(1, sRecord, ":", CompareMethod.Text)
+                If iStart > 0 Then
+                    iLength = Len(sRecord) - iStart + 2
+                    udtASTMTable.SizeList = Mid(sRecord, iStart + 2, iLength)
+                End If
+
+                ' ReDim gives an upper bound of SizeCount, so each array has SizeCount + 1 slots. Only
+                ' 0 to SizeCount - 1 are filled.
+                ReDim udtRuleTable.Sizes(udtRuleTable.SizeCount)
+                ReDim udtSizeRange.Sizes(udtSizeRange.SizeCount)
+                ReDim udtSizeRange.Colors(udtSizeRange.SizeCount)
+
+                Dim iStartPos As Integer = 0
+                Dim iEndPos As Integer = 0
+                Dim sSearchString As String = ""
+                Dim sSeparator As String = ""
+
+
+                Dim sSizeName As String = ""
+
+                sSeparator = GetSeparator(udtASTMTable.SizeList)
+                ' The trailing separator ends the last name so the search below finds it. "2 4 6"
+                ' becomes "2 4 6 ", giving 2, 4 and 6.
+                sSearchString = udtASTMTable.SizeList & sSeparator
+                sSearchString = LTrim(sSearchString)
+                Dim i As Integer
+                ' The size list must hold at least SizeCount names. They are taken in order from the
+                ' left.
+                For i = 0 To udtRuleTable.SizeCount - 1
+
+                    If iStartPos = 0 Then
+                        iStartPos = 1
+                    Else
+                        iStartPos = iEndPos + 1
+                    End If
+                    iEndPos = InStr(iStartPos, sSearchString, sSeparator, CompareMethod.Binary)
+                    sSizeName = Mid(sSearchString, iStartPos, iEndPos - iStartPos)
+                    udtRuleTable.Sizes(i) = sSizeName
+                    udtSizeRange.Sizes(i) = sSizeName
+                    udtSizeRange.Colors(i) = Color.Black
+                    ' If no name matches the base size, iBaseSize keeps whatever value it had before.
+                    If udtRuleTable.Sizes(i) = udtRuleTable.BaseSizeName Then
+                        udtRuleTable.iBaseSize = i
+                        udtSizeRange.iBaseSize = udtRuleTable.iBaseSize
+                    End If
+                Next
+                ' The range is named after its first and last sizes, for example "ASTM Import 2-16".
+                udtRuleTable.SizeRangeName = "ASTM Import " & udtRuleTable.Sizes(0) & "-" & udtRuleTable.Sizes(udtRuleTable.SizeCount - 1)
+                udtSizeRange.SizeRangeName = udtRuleTable.SizeRangeName
+                ' A range with this name is saved only once, so importing the same size list again
+                ' reuses the stored range.
+                If Not CheckForSizeRangeName() Then
+                    SaveSizeRangeRecord()
+                End If
+                LoadRuleTableSetupForm()
+
+                AddTable()
+                ' This opens the file again from its first line while the reader above is still open.
+                ' Both open it for reading only.
+                GetGradeRules(sFileName)
+                clsStreamReader.Close()
             End Using
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name

@@ -105,7 +105,6 @@ Partial Public Class frmEdit
             Next i
             bOK = Me.CAD1.DeSelectAll
             Call Me.CAD1.RedrawTool
-            bSelectAllFlag = False
             Exit Sub
         Catch ex As Exception
             Call GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)

@@ -69,7 +69,6 @@ UngroupNow:
             btnScale.Enabled = bRegroupFlag
             lblCmd.Text = ""
             bSavePatternFlag = False
-            bSelectAllFlag = False
 
 			Call gActiveCAD.RedrawTool()
 			Call gActiveCAD.SetFocus()

@@ -307,7 +307,6 @@ Partial Public Class frmEdit
                     Next iSizeNum
                 Next iPieceNum
                 gActiveCAD.ZoomAllTool()
-                bSelectAllFlag = False
                 bRegroupFlag = False
                 btnNest.Caption = "UnNest"
                 btnLabels.Enabled = True
@@ -529,7 +528,6 @@ Partial Public Class frmEdit
             btnScale.Enabled = bRegroupFlag
 
             If btnNest.Caption = "UnNest" Then btnLabels.Enabled = True
-            bSelectAllFlag = False
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)

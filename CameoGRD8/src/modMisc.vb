@@ -433,7 +433,7 @@ Module modMisc
         Dim bOk As Boolean
         Dim i As Integer
         Dim sNewName As String
-        Dim iUID As Integer
+        Dim iUID, iPieceUID As Integer
         Dim llHandle As Long
         Dim bStatus As Boolean
         Dim s As Integer
@@ -458,6 +458,7 @@ Module modMisc
                         s = CInt(Mid(CStr(iUID), 1, 2))
                         If s = i + 10 Then
                             bOk = gActiveCAD.SetSelected(glEHandle, True)
+                            iPieceUID = iUID
                         End If
                     End If
                     bOk = gActiveCAD.Next(glEHandle)
@@ -469,7 +470,7 @@ Module modMisc
 
                 gActiveCAD.Last(llHandle)
                 gActiveCAD.SetCurrentEntity(llHandle)
-                bStatus = gActiveCAD.SetXData(llHandle, 0, iUID)
+                bStatus = gActiveCAD.SetXData(llHandle, 0, iPieceUID)
                 ' XData slot 4 stores the size layer as 50 + giEditSizeLayer, which EraseLayers
                 ' keeps while it lies within 50 to 69.
                 bStatus = gActiveCAD.SetXData(llHandle, 4, 50 + giEditSizeLayer)

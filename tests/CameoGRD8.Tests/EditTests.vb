@@ -152,6 +152,19 @@ Public Class EditTests
     End Sub
 
     <Fact>
+    Public Sub CustomBlocksTagEachPieceWithItsOwnUID()
+        gActiveCAD = New CADEngine.NET.CADControl()
+        udtPatterns.NumPieces = 2
+        udtPatterns.PieceNames = {"FRONT", "BACK"}
+        For p As Integer = 0 To 1
+            gActiveCAD.SetXData(gActiveCAD.AddLine(p * 10, 0, p * 10 + 4, 0), 0, (p + 10) & "50")
+        Next
+        CreateCustomBlocks()
+        Dim cad As CADEngine.NET.CADControl = gActiveCAD
+        Assert.Equal({"1050", "1150"}, AllHandles(cad).FindAll(Function(h) cad.GetKind(h) = 14).Select(Function(h) cad.GetXData(h, 0)).ToArray)
+    End Sub
+
+    <Fact>
     Public Sub UndoAfterEraseBringsTheLineBack()
         Dim frm As frmEdit = OpenFrontSizeS()
         Try

@@ -160,8 +160,7 @@ Public Class EditTests
             gActiveCAD.SetXData(gActiveCAD.AddLine(p * 10, 0, p * 10 + 4, 0), 0, (p + 10) & "50")
         Next
         CreateCustomBlocks()
-        Dim cad As CADEngine.NET.CADControl = gActiveCAD
-        Assert.Equal({"1050", "1150"}, AllHandles(cad).FindAll(Function(h) cad.GetKind(h) = 14).Select(Function(h) cad.GetXData(h, 0)).ToArray)
+        Assert.Equal({"1050", "1150"}, AllHandles(gActiveCAD).FindAll(Function(h) gActiveCAD.GetKind(h) = 14).Select(Function(h) gActiveCAD.GetXData(h, 0)).ToArray)
     End Sub
 
     <Fact>
